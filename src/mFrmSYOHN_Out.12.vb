@@ -1,0 +1,376 @@
+Option Strict Off
+Option Explicit On
+
+Imports FrmSYOHN_Out.ModSYOHN_Out_Main
+
+Partial Public Class mFrmSYOHN_Out
+    Inherits System.Windows.Forms.Form
+
+    Private Sub txt30ダミー3From_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt30ダミー3From.LostFocus
+        mblnERR_On = False
+        mconCONTROL = Me.ActiveControl
+        ' The empty branch skips all checks when a cancel was requested or the box already reports
+        ' an error.
+        If mblnChk_Cancel Or txt30ダミー3From.NnsErrValue = True Then
+        ElseIf txt30ダミー3From.Text Is Nothing Then
+            txt30ダミー3From.Text = gudt項目Data(C_ダミー3).mlngInitFrom
+            txt30ダミー3From.Focus()
+            mblnERR_On = True
+        End If
+        ' Cleared at the end so one cancel request suppresses only one focus-loss check.
+        mblnChk_Cancel = False
+    End Sub
+
+    Private Sub txt30ダミー3To_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt30ダミー3To.LostFocus
+
+        mblnERR_On = False
+        mconCONTROL = Me.ActiveControl
+        If mblnChk_Cancel Or txt30ダミー3To.NnsErrValue = True Then
+        Else
+
+            If txt30ダミー3To.Text Is Nothing Then
+                txt30ダミー3To.Text = gudt項目Data(C_ダミー3).mlngInitTo
+                txt30ダミー3To.Focus()
+                mblnERR_On = True
+            End If
+
+            ' From must not be greater than To. Otherwise message 16 is shown and focus returns to
+            ' To.
+            If txt30ダミー3From.Text > txt30ダミー3To.Text Then
+
+                With gobjCommDB
+                    If .FncGET_MSG(16, 16) = True Then
+                        CntFP.mcntFPstrMsg = .mstrMsg_1
+                    End If
+                    CntFP.cntsubFP_Disp(5)        'ファンクションSET
+                    txt30ダミー3To.Focus()   'TOにフォーカス
+                    mblnERR_On = True
+                End With
+
+            Else
+
+                ' A valid range clears any earlier message before the panel is redrawn.
+                CntFP.mcntFPstrMsg = ""
+                CntFP.cntsubFP_Disp(5)        'ファンクションSET
+
+            End If
+
+        End If
+
+        mblnChk_Cancel = False
+
+    End Sub
+
+    ''' <summary>
+    ''' Returns the write status, where 0 means the file was written. Each status shows its own
+    ''' message: 0 uses 29, 1 uses 21, 2 uses 22, and any other value uses 20. The C_ constants
+    ''' serve here only as those message numbers.
+    ''' </summary>
+    Private Function subPDFFile_Out() As Integer
+        Dim strPDFfile_name As String
+
+        With gobjCommDB
+            'ファイル出力
+            '────────────────────────────────────
+            .mstrCSV_Write_Title = Replace(gHeaderTitle, "　", "") & "ＰＤＦ書出し"
+            .mstrCSV_Write_Path = gstrIniPDF_PATH
+            ' Full-width spaces are removed from the header title, and the file name becomes
+            ' title, underscore, program ID and ".PDF".
+            .mstrCSV_Write_Name = Replace(gHeaderTitle, "　", "") & "_" & gstrPGMID & ".PDF"
+            .mstrCSV_Write_Filter = "PDFファイル(*.pdf)|*.PDF"
+            .mstrCSV_Write_Filter_Chk = ".PDF"
+            .pfcCSV_Write_Main()
+            strPDFfile_name = .mstrCSV_Write_File_Name
+            subPDFFile_Out = .mintCSV_Write_Status
+
+            Select Case .mintCSV_Write_Status
+                Case 0 '完了
+
+                    If .FncGET_MSG(C_ダミー2, C_ダミー2) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+                    CntFP.cntsubFP_Disp(5) 'ファンクションSET
+
+                Case 1 'キャンセル
+
+                    If .FncGET_MSG(C_特売, C_特売) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+                    CntFP.cntsubFP_Disp(5) 'ファンクションSET
+
+                Case 2 'ファイル名空白
+
+                    If .FncGET_MSG(22, 22) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+                    CntFP.cntsubFP_Disp(5) 'ファンクションSET
+
+                Case Else
+
+                    If .FncGET_MSG(C_伝票番号, C_伝票番号) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+                    CntFP.cntsubFP_Disp(5)    'ファンクションSET
+
+            End Select
+
+        End With
+
+    End Function
+
+    Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
+        ' One print form serves F5, F6 and F7, and gintPrintType tells it which output to make: 1,
+        ' 2 or 3.
+        Dim frmPrint As New mFrmRptPrint
+        Dim intPDFFileOut_status As Integer
+
+        gcntFP = CntFP
+
+        gcntFP.mcntFPintPbar(1) = 0 'ファンクションのバー明るく(F1終了のみ)
+        gcntFP.cntsubFP_Disp(6)
+
+        Select Case e
+            Case 1
+                ' The connection is closed only if it was opened, and it is closed before the
+                ' form.
+                If gblnDBOpen Then
+                    gobjCommDB.mcnnMate.Close()
+                End If
+                Me.Close()
+
+            Case 3
+                sub画面初期化()
+
+            Case 5
+                gintPrintType = 1
+                frmPrint.ShowDialog()
+
+                frmPrint = Nothing
+
+            Case 6
+                gintPrintType = 2
+                frmPrint.ShowDialog()
+
+                frmPrint = Nothing
+
+            Case 7
+                ' The PDF output runs only when the file write returned 0. A cancel, a blank name
+                ' or a failure skips it.
+                intPDFFileOut_status = subPDFFile_Out()
+                If intPDFFileOut_status = 0 Then
+                    gintPrintType = 3
+                    frmPrint.ShowDialog()
+
+                    frmPrint = Nothing
+                End If
+
+            Case 8
+                subＣＳＶ書出処理()
+
+            Case 11
+                sub検索処理()
+
+            Case 12
+                subOutData_Set()
+                ' Set only by F12, and only after subOutData_Set has returned.
+                mblnOutFlag = True             'フラグセット
+
+        End Select
+        e = 0
+
+    End Sub
+
+    ''' <summary>
+    ''' Binds the class combos the same way as subコンボボックスデータ設定, but without checking the item flag.
+    ''' </summary>
+    Private Sub subCbo09クラス_FT_Set()
+
+        With cbo09クラス_F
+            .DataSource = gdtbClass
+            .DisplayMember = "NM"
+        End With
+
+        With cbo09クラス_T
+            .DataSource = gdtbClass
+            .DisplayMember = "NM"
+        End With
+
+    End Sub
+
+    Private Sub cbo09クラス_F_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo09クラス_F.DropDown
+
+        With cbo09クラス_F
+            intSaveClassLeft = .Left
+            intSaveClassSize = .Width
+            ' Widens the list leftward to start at the text box while keeping the right edge
+            ' fixed. With the text box Left 100, combo Left 160 and Width 40, the bounds become
+            ' Left 100 and Width 100, so the right edge stays at 200.
+            .SetBounds(txt09クラスFrom.Left, .Top, intSaveClassLeft - txt09クラスFrom.Left + .Size.Width, .Height)
+            ' C_商品 (10) is used here only as the number of visible list rows.
+            .MaxDropDownItems = C_商品
+        End With
+
+    End Sub
+
+    Private Sub cbo09クラス_F_DropDownClose(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo09クラス_F.DropDownClosed
+
+        With cbo09クラス_F
+            .SetBounds(intSaveClassLeft, .Top, intSaveClassSize, .Height)
+            .Refresh()
+        End With
+
+        ' Moves focus to the control after the From text box in tab order, not after the combo.
+        SelectNextControl(txt09クラスFrom, True, True, True, True)
+
+    End Sub
+
+    Private Sub cbo09クラス_F_SelectionChangeCommited(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo09クラス_F.SelectionChangeCommitted
+        Dim dtrRow As DataRow
+        ' SelectedIndex is used directly as a row number in gdtbClass, which relies on the combo
+        ' listing that table's rows in table order.
+        dtrRow = gdtbClass.Rows(cbo09クラス_F.SelectedIndex)
+
+        With cbo09クラス_F
+            ' Bounds are restored here as well as on close, so restoring twice must give the same
+            ' result.
+            .SetBounds(intSaveClassLeft, .Top, intSaveClassSize, .Height)
+            .Refresh()
+        End With
+
+        ' The format "####0" shows the code without separators and keeps a single 0 for zero, for
+        ' example 12345 becomes "12345".
+        txt09クラスFrom.Text = Format(CLng(dtrRow("CD")), "####0")
+        lbl09クラスNmFrom.Text = dtrRow("NM").ToString()
+
+        SelectNextControl(txt09クラスFrom, True, True, True, True)
+
+    End Sub
+
+    Private Sub cbo09クラス_T_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo09クラス_T.DropDown
+
+        With cbo09クラス_T
+            intSaveClassLeft = .Left
+            intSaveClassSize = .Width
+            .SetBounds(txt09クラスTo.Left, .Top, intSaveClassLeft - txt09クラスTo.Left + .Size.Width, .Height)
+            .MaxDropDownItems = C_商品
+        End With
+
+    End Sub
+
+    Private Sub cbo09クラス_T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo09クラス_T.DropDownClosed
+
+        With cbo09クラス_T
+            .SetBounds(intSaveClassLeft, .Top, intSaveClassSize, .Height)
+            .Refresh()
+        End With
+        SelectNextControl(txt09クラスTo, True, True, True, True)
+
+    End Sub
+
+    Private Sub cbo09クラス_T_SelectionChangeCommited(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo09クラス_T.SelectionChangeCommitted
+        Dim dtrRow As DataRow
+        dtrRow = gdtbClass.Rows(cbo09クラス_T.SelectedIndex)
+
+        With cbo09クラス_T
+            .SetBounds(intSaveClassLeft, .Top, intSaveClassSize, .Height)
+            .Refresh()
+        End With
+
+        txt09クラスTo.Text = Format(CInt(dtrRow("CD")), "####0")
+        lbl09クラスNmTo.Text = dtrRow("NM").ToString()
+        SelectNextControl(txt09クラスTo, True, True, True, True)
+
+    End Sub
+
+    ''' <summary>
+    ''' A From/To pair is bound only when its item flag is 1. The item numbers 3 to 9 match the
+    ''' numbers in the control names.
+    ''' </summary>
+    Public Sub subコンボボックスデータ設定()
+
+        '店舗
+        If gudt項目Data(3).mintFlag = 1 Then
+            With cbo03店舗_F
+                .DataSource = gdtbTenpo
+                .DisplayMember = "NM"
+            End With
+
+            With cbo03店舗_T
+                .DataSource = gdtbTenpo
+                .DisplayMember = "NM"
+            End With
+        End If
+
+        '大分類
+        If gudt項目Data(4).mintFlag = 1 Then
+            With cbo04大分類_F
+                .DataSource = gdtbDbnri
+                .DisplayMember = "NM"
+            End With
+
+            With cbo04大分類_T
+                .DataSource = gdtbDbnri
+                .DisplayMember = "NM"
+            End With
+        End If
+
+        '分類
+        If gudt項目Data(5).mintFlag = 1 Then
+            With cbo05分類_F
+                .DataSource = gdtbBunri
+                .DisplayMember = "NM"
+            End With
+
+            With cbo05分類_T
+                .DataSource = gdtbBunri
+                .DisplayMember = "NM"
+            End With
+        End If
+
+        '部門
+        If gudt項目Data(6).mintFlag = 1 Then
+            With cbo06部門_F
+                .DataSource = gdtbBumon
+                .DisplayMember = "NM"
+            End With
+
+            With cbo06部門_T
+                .DataSource = gdtbBumon
+                .DisplayMember = "NM"
+            End With
+        End If
+
+        '仕入
+        If gudt項目Data(7).mintFlag = 1 Then
+            With cbo07仕入_F
+                .DataSource = gdtbSiire
+                .DisplayMember = "NM"
+            End With
+
+            With cbo07仕入_T
+                .DataSource = gdtbSiire
+                .DisplayMember = "NM"
+            End With
+        End If
+
+        'メーカー
+        If gudt項目Data(8).mintFlag = 1 Then
+            With cbo08メーカー_F
+                .DataSource = gdtbMaker
+                .DisplayMember = "NM"
+            End With
+
+            With cbo08メーカー_T
+                .DataSource = gdtbMaker
+                .DisplayMember = "NM"
+            End With
+        End If
+
+        'クラス
+        If gudt項目Data(9).mintFlag = 1 Then
+            With cbo09クラス_F
+                .DataSource = gdtbClass
+                .DisplayMember = "NM"
+            End With
+
+            With cbo09クラス_T
+                .DataSource = gdtbClass
+                .DisplayMember = "NM"
+            End With
+        End If
+
+    End Sub
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class mFrmSYOHN_Out
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lbl27発注日付 As System.Windows.Forms.Label
+    Friend WithEvents lbl29ダミー2NmFrom As System.Windows.Forms.Label
+    Private WithEvents txt29ダミー2From As NnsTextBox.NnsTextBox
+    Private WithEvents txt30ダミー3From As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl30ダミー3 As System.Windows.Forms.Label
+    Friend WithEvents lbl07仕入NmTo As System.Windows.Forms.Label
+    Friend WithEvents lbl07仕入NmFrom As System.Windows.Forms.Label
+    Friend WithEvents lbl07仕入から As System.Windows.Forms.Label
+    Private WithEvents txt07仕入To As NnsTextBox.NnsTextBox
+    Private WithEvents txt07仕入From As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl07仕入 As System.Windows.Forms.Label
+    Friend WithEvents lbl10商品NmTo As System.Windows.Forms.Label
+    Friend WithEvents lbl10商品NmFrom As System.Windows.Forms.Label
+    Friend WithEvents lbl10商品から As System.Windows.Forms.Label
+    Private WithEvents txt10商品To As NnsTextBox.NnsTextBox
+    Private WithEvents txt10商品From As NnsTextBox.NnsTextBox
+    Friend WithEvents lbl10商品 As System.Windows.Forms.Label
+    Friend WithEvents lbl02時間NmTo As System.Windows.Forms.Label
+    Friend WithEvents lbl02時間NmFrom As System.Windows.Forms.Label
+    Friend WithEvents lbl02時間から As System.Windows.Forms.Label
+    Friend WithEvents lbl02時間 As System.Windows.Forms.Label
+    Friend WithEvents lbl04大分類から As System.Windows.Forms.Label
+    Friend WithEvents lbl04大分類 As System.Windows.Forms.Label
+    Friend WithEvents lbl05分類NmTo As System.Windows.Forms.Label
+    Friend WithEvents lbl05分類NmFrom As System.Windows.Forms.Label
+    Friend WithEvents lbl05分類から As System.Windows.Forms.Label
+    Friend WithEvents lbl05分類 As System.Windows.Forms.Label
+    Friend WithEvents lbl01日付NmFrom As System.Windows.Forms.Label
+    Friend WithEvents lbl01日付NmTo As System.Windows.Forms.Label
+    Friend WithEvents lbl01日付から As System.Windows.Forms.Label
+    Friend WithEvents lbl01日付 As System.Windows.Forms.Label
+    Friend WithEvents lbl09クラスNmTo As System.Windows.Forms.Label
+    Friend WithEvents lbl09クラスから As System.Windows.Forms.Label
+    Friend WithEvents lbl09クラスNmFrom As System.Windows.Forms.Label
+    Friend WithEvents lbl09クラス As System.Windows.Forms.Label
+    Friend WithEvents lbl08メーカーNmTo As System.Windows.Forms.Label
+    Friend WithEvents lbl08メーカーから As System.Windows.Forms.Label
+    Friend WithEvents lbl08メーカーNmFrom As System.Windows.Forms.Label
+    Friend WithEvents lbl08メーカー As System.Windows.Forms.Label
+    Friend WithEvents lbl06部門NmTo As System.Windows.Forms.Label
+    Friend WithEvents lbl06部門NmFrom As System.Windows.Forms.Label
+    Friend WithEvents lbl06部門から As System.Windows.Forms.Label
+    Friend WithEvents lbl03店舗 As System.Windows.Forms.Label
+    Friend WithEvents lbl03店舗から As System.Windows.Forms.Label
+    Friend WithEvents lbl06部門 As System.Windows.Forms.Label
+    Friend WithEvents lbl28ダミー1 As System.Windows.Forms.Label
+    Friend WithEvents lbl03店舗NmFrom As System.Windows.Forms.Label
+    Friend WithEvents lbl03店舗NmTo As System.Windows.Forms.Label
+    Friend WithEvents lbl03店舗Note As System.Windows.Forms.Label
+    Friend WithEvents lbl29ダミー2 As System.Windows.Forms.Label
+    Friend WithEvents lbl06部門Note As System.Windows.Forms.Label
+    Friend WithEvents lbl08メーカーNote As System.Windows.Forms.Label
+    Friend WithEvents lbl01日付Note As System.Windows.Forms.Label
+End Class
