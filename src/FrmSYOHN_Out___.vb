@@ -85,6 +85,8 @@ Public Class FrmSYOHN_Out_設定
         If gobjPassWord.mintPassWord <> gintIniSuperPassWord Then
             MsgBox("パスワードが違います。処理を終了します。")
             Me.Close()
+        Else
+            Me.Enabled = True
         End If
     End Sub
 

@@ -167,6 +167,11 @@ Partial Public Class mFrmSYOHN_Out
                 ' Set only by F12, and only after subOutData_Set has returned.
                 mblnOutFlag = True             'フラグセット
 
+            Case 17
+                '設定
+                Dim frm設定 As New FrmSYOHN_Out_設定
+                frm設定.ShowDialog()
+
         End Select
         e = 0
 

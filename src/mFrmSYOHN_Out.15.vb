@@ -63,10 +63,10 @@ Partial Public Class mFrmSYOHN_Out
         txt06部門From.Text = CType(gudt項目Data(C_部門).mlngInitFrom, String)
 
         '===>仕入先
-        txt07仕入From.Text = CType(gudt項目Data(C_仕入先).mlngInitFrom, String)
+        txt07仕入From.Text = CType(gudt項目Data(C_仕入).mlngInitFrom, String)
 
         '===>メーカー
-        txt08メーカーFrom.Text = CType(gudt項目Data(C_ﾒｰｶｰ).mlngInitFrom, String)
+        txt08メーカーFrom.Text = CType(gudt項目Data(C_メーカー).mlngInitFrom, String)
 
         '===>クラス
         txt09クラスFrom.Text = CType(gudt項目Data(C_クラス).mlngInitFrom, String)
@@ -148,10 +148,10 @@ Partial Public Class mFrmSYOHN_Out
         txt06部門To.Text = CType(gudt項目Data(C_部門).mlngInitTo, String)
 
         '===>仕入先
-        txt07仕入To.Text = CType(gudt項目Data(C_仕入先).mlngInitTo, String)
+        txt07仕入To.Text = CType(gudt項目Data(C_仕入).mlngInitTo, String)
 
         '===>メーカー
-        txt08メーカーTo.Text = CType(gudt項目Data(C_ﾒｰｶｰ).mlngInitTo, String)
+        txt08メーカーTo.Text = CType(gudt項目Data(C_メーカー).mlngInitTo, String)
 
         '===>クラス
         txt09クラスTo.Text = CType(gudt項目Data(C_クラス).mlngInitTo, String)
@@ -439,10 +439,10 @@ Partial Public Class mFrmSYOHN_Out
         Call sub各項目定義変換処理(strData, C_部門)
 
         strData = Split(mXml画面定義.Xml仕入, ",")
-        Call sub各項目定義変換処理(strData, C_仕入先)
+        Call sub各項目定義変換処理(strData, C_仕入)
 
         strData = Split(mXml画面定義.Xmlメーカー, ",")
-        Call sub各項目定義変換処理(strData, C_ﾒｰｶｰ)
+        Call sub各項目定義変換処理(strData, C_メーカー)
 
         strData = Split(mXml画面定義.Xmlクラス, ",")
         Call sub各項目定義変換処理(strData, C_クラス)

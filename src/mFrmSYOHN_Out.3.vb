@@ -379,7 +379,7 @@ Partial Public Class mFrmSYOHN_Out
                             ' show as "0001234"; larger counts print in full.
                             Dim msg As String = msg1 + vbCrLf + msg3 +
                             Format(gDBTable.Rows.Count, "0000000") +
-                            msg4 + vbCrLf + msg4 + vbCrLf + msg5
+                            msg4 + vbCrLf + msg2 + vbCrLf + msg5
 
                             ' Any answer but Yes resets the screen and returns the default False,
                             ' so the new result is never bound to the grid.

@@ -44,8 +44,8 @@ Partial Public Class mFrmSYOHN_Out
                                 If gbln有効(C_設定日) Then strFILED = "NVL(S.SETDATE,     0) AS SETDATE "
                             Case C_店コード
                                 If gbln有効(C_店コード) Then strFILED = "NVL(S.TENPO,     0) AS TENPO "
-                            Case C_大分類
-                                If gbln有効(C_大分類) Then strFILED = "NVL(S.DAI,         0) AS DAI "
+                            Case ModSYOHN_Out_Main.C_大分類
+                                If gbln有効(ModSYOHN_Out_Main.C_大分類) Then strFILED = "NVL(S.DAI,         0) AS DAI "
                             Case C_中分類
                                 If gbln有効(C_中分類) Then strFILED = "NVL(S.CHU,         0) AS CHU "
                             Case C_小分類

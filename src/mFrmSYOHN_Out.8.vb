@@ -537,9 +537,9 @@ Partial Public Class mFrmSYOHN_Out
             ' Message 16,16 is copied into mcntFPstrMsg only when FncGET_MSG returns True. It is
             ' shown through cntsubFP_Disp(5), and focus goes back to the To box.
             If clsDB.FncGET_MSG(16, 16) = True Then
-                mcntFPstrMsg = clsDB.mstrMsg_1
+                CntFP.mcntFPstrMsg = clsDB.mstrMsg_1
                 End If
-            Call cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(5)
             Me.txt01日付To.Focus()
             mblnERR_On = True
             mblnChk_Cancel = False
@@ -547,8 +547,8 @@ Partial Public Class mFrmSYOHN_Out
         Else
             ' A valid range clears the message and redisplays it, which removes any earlier range
             ' error.
-            mcntFPstrMsg = ""
-            Call cntsubFP_Disp(5)
+            CntFP.mcntFPstrMsg = ""
+            Call CntFP.cntsubFP_Disp(5)
             End If
         mblnChk_Cancel = False
     End Sub
@@ -611,16 +611,16 @@ Partial Public Class mFrmSYOHN_Out
         If txt02時間From.Text > txt02時間To.Text Then
             clsDB = gobjCommDB
             If clsDB.FncGET_MSG(16, 16) = True Then
-                mcntFPstrMsg = clsDB.mstrMsg_1
+                CntFP.mcntFPstrMsg = clsDB.mstrMsg_1
                 End If
-            Call cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(5)
             Me.txt02時間To.Focus()
             mblnERR_On = True
             mblnChk_Cancel = False
             Exit Sub
         Else
-            mcntFPstrMsg = ""
-            Call cntsubFP_Disp(5)
+            CntFP.mcntFPstrMsg = ""
+            Call CntFP.cntsubFP_Disp(5)
             End If
         mblnChk_Cancel = False
     End Sub

@@ -1,0 +1,247 @@
+' Stand-in for FrmMASTER_GET.FRM_MASGET (gFrmMs_Get), the master search dialog of a company
+' library that no package registry serves. Written from its callers in src/ (Load in
+' mFrmSYOHN_Out.2.vb, subHome_Key_Down in mFrmSYOHN_Out.5.vb).
+'
+' Master numbers (mintInMaster) this dialog lists, code CD and name NM of company mintInKaisya:
+'    4 = 店舗     TENPO
+'    5 = 仕入先   SIIRE
+'    6 = 部門     BUMON
+'    7 = クラス   CLASS
+'    9 = メーカー MAKER
+'   10 = 商品     SYOHN (not deleted; condition 1 is the store range on SYOHN.TENPO, one line a code)
+' Condition 1 (mblnInCond1_Flag, mlngInCond1_From..To) limits the code, or for products the
+' store; condition 2 always limits the code. Any other number lists nothing.
+' Each time the dialog is shown it lists anew with the first row selected and the grid focused.
+' Enter, a double click or the select button chooses the row (mblnOutFlag True, mlngOutCD,
+' mstrOutNM); Escape, the cancel button or closing the window leaves mblnOutFlag False.
+
+Imports Mono.Data.Sqlite
+
+Namespace FrmMASTER_GET
+
+    Public Class FRM_MASGET
+        Inherits Form
+
+        Public mcnnMate As SqliteConnection
+        ''' <summary>ログ出力に使う（ログ先は呼出し元が設定する）</summary>
+        Public mobjCmn As New clsCommDB.mclsCommDB
+
+        '検索条件
+        Public mintInMaster As Integer
+        Public mintInKaisya As Integer
+        Public mblnInCond1_Flag As Boolean
+        Public mstrInCond1_Name As String
+        Public mlngInCond1_From As Long
+        Public mlngInCond1_To As Long
+        Public mblnInCond2_Flag As Boolean
+        Public mstrInCond2_Name As String
+        Public mlngInCond2_From As Long
+        Public mlngInCond2_To As Long
+
+        '選択結果
+        Public mblnOutFlag As Boolean
+        Public mlngOutCD As Long
+        Public mstrOutNM As String
+
+        Private ReadOnly lblTitle As New Label
+        Private ReadOnly lblCond As New Label
+        Private WithEvents dgvList As New DataGridView
+        Private ReadOnly pnlButton As New Panel
+        Private WithEvents btnOK As New Button
+        Private WithEvents btnCancel As New Button
+
+        Public Sub New()
+
+            Text = "マスター検索"
+            StartPosition = FormStartPosition.CenterParent
+            MaximizeBox = False
+            MinimizeBox = False
+            ShowInTaskbar = False
+            Size = New Size(480, 450)
+
+            lblTitle.Dock = DockStyle.Top
+            lblTitle.Height = 32
+            lblTitle.TextAlign = ContentAlignment.MiddleCenter
+            lblTitle.Font = New Font(Font.FontFamily, 12, FontStyle.Bold)
+
+            lblCond.Dock = DockStyle.Top
+            lblCond.Height = 22
+            lblCond.Padding = New Padding(8, 0, 0, 0)
+            lblCond.TextAlign = ContentAlignment.MiddleLeft
+
+            With dgvList
+                .Dock = DockStyle.Fill
+                .AutoGenerateColumns = False
+                .ReadOnly = True
+                .AllowUserToAddRows = False
+                .AllowUserToDeleteRows = False
+                .AllowUserToResizeRows = False
+                .MultiSelect = False
+                .SelectionMode = DataGridViewSelectionMode.FullRowSelect
+                .RowHeadersVisible = False
+                .StandardTab = True
+                .Columns.Add(fncColumn("CD", "コード", 130, DataGridViewContentAlignment.MiddleRight))
+                .Columns.Add(fncColumn("NM", "名称", 300, DataGridViewContentAlignment.MiddleLeft))
+            End With
+
+            pnlButton.Dock = DockStyle.Bottom
+            pnlButton.Height = 44
+            btnOK.Text = "選択"
+            btnOK.Size = New Size(90, 28)
+            btnCancel.Text = "キャンセル"
+            btnCancel.Size = New Size(90, 28)
+            pnlButton.Controls.AddRange(New Control() {btnOK, btnCancel})
+            AddHandler pnlButton.Resize, Sub() psbButton_Place()
+
+            ' Docking lays out the last added first, so the grid (Fill) goes in first.
+            Controls.AddRange(New Control() {dgvList, lblCond, lblTitle, pnlButton})
+            CancelButton = btnCancel
+
+            psbButton_Place()
+
+        End Sub
+
+        Private Shared Function fncColumn(ByVal strName As String, ByVal strHeader As String, ByVal intWidth As Integer,
+                                          ByVal algAlign As DataGridViewContentAlignment) As DataGridViewTextBoxColumn
+            Dim col As New DataGridViewTextBoxColumn
+            col.Name = strName
+            col.DataPropertyName = strName
+            col.HeaderText = strHeader
+            col.Width = intWidth
+            col.SortMode = DataGridViewColumnSortMode.NotSortable
+            col.DefaultCellStyle.Alignment = algAlign
+            Return col
+        End Function
+
+        Private Sub psbButton_Place()
+            btnCancel.Location = New Point(pnlButton.ClientSize.Width - btnCancel.Width - 12, 8)
+            btnOK.Location = New Point(btnCancel.Left - btnOK.Width - 8, 8)
+        End Sub
+
+        ''' <summary>
+        ''' 表示のたびに条件から一覧を作り直す（ShowDialog ごと。Shown は最初の１回しか来ない）。
+        ''' </summary>
+        Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
+
+            If Visible Then
+                mblnOutFlag = False
+                mlngOutCD = 0
+                mstrOutNM = ""
+                Call psb一覧表示()
+                ActiveControl = dgvList
+            End If
+            MyBase.OnVisibleChanged(e)
+
+        End Sub
+
+        Private Sub psb一覧表示()
+
+            Dim strTable As String = Nothing
+            Dim strCond1Col As String = "CD"
+            Dim strCond1Name As String = "コード"
+
+            Select Case mintInMaster
+                Case 4
+                    strTable = "TENPO" : lblTitle.Text = "店舗検索" : strCond1Name = "店舗"
+                Case 5
+                    strTable = "SIIRE" : lblTitle.Text = "仕入先検索"
+                Case 6
+                    strTable = "BUMON" : lblTitle.Text = "部門検索"
+                Case 7
+                    strTable = "CLASS" : lblTitle.Text = "クラス検索"
+                Case 9
+                    strTable = "MAKER" : lblTitle.Text = "メーカー検索"
+                Case 10
+                    strTable = "SYOHN" : lblTitle.Text = "商品検索" : strCond1Col = "TENPO" : strCond1Name = "店舗"
+                Case Else
+                    lblTitle.Text = "マスター検索（" & mintInMaster & "）"
+            End Select
+            Text = lblTitle.Text
+
+            lblCond.Text = ""
+            If mblnInCond1_Flag Then
+                lblCond.Text = If(String.IsNullOrEmpty(mstrInCond1_Name), strCond1Name, mstrInCond1_Name) &
+                               "：" & mlngInCond1_From & " ～ " & mlngInCond1_To
+            End If
+            If mblnInCond2_Flag Then
+                lblCond.Text &= If(lblCond.Text = "", "", "　　") &
+                                If(String.IsNullOrEmpty(mstrInCond2_Name), "コード", mstrInCond2_Name) &
+                                "：" & mlngInCond2_From & " ～ " & mlngInCond2_To
+            End If
+            lblCond.Visible = (lblCond.Text <> "")
+
+            Dim dtb As New DataTable
+            dtb.Columns.Add("CD", GetType(Long))
+            dtb.Columns.Add("NM", GetType(String))
+
+            If strTable IsNot Nothing Then
+                Dim strSQL As String
+                If strTable = "SYOHN" Then
+                    strSQL = "SELECT CD, MIN(NM) AS NM FROM SYOHN WHERE KAISYA = @KAISYA AND DELDATE = 0"
+                Else
+                    strSQL = "SELECT CD, NM FROM " & strTable & " WHERE KAISYA = @KAISYA"
+                End If
+                If mblnInCond1_Flag Then strSQL &= " AND " & strCond1Col & " BETWEEN @FROM1 AND @TO1"
+                If mblnInCond2_Flag Then strSQL &= " AND CD BETWEEN @FROM2 AND @TO2"
+                If strTable = "SYOHN" Then strSQL &= " GROUP BY CD"
+                strSQL &= " ORDER BY CD"
+
+                Try
+                    clsCommDB.mclsCommDB.psbSQL_Fill(mcnnMate, strSQL, dtb,
+                                                    "@KAISYA", mintInKaisya,
+                                                    "@FROM1", mlngInCond1_From, "@TO1", mlngInCond1_To,
+                                                    "@FROM2", mlngInCond2_From, "@TO2", mlngInCond2_To)
+                Catch ex As Exception
+                    mobjCmn.psbログ出力("FRM_MASGET,SQLエラー," & ex.Message & "," & strSQL)
+                End Try
+            End If
+
+            dgvList.DataSource = dtb
+            If dgvList.Rows.Count > 0 Then
+                dgvList.CurrentCell = dgvList.Rows(0).Cells(0)
+                dgvList.Rows(0).Selected = True
+            End If
+
+        End Sub
+
+        ''' <summary>
+        ''' 現在行を選んで閉じる（行が無ければ何もしない）。
+        ''' </summary>
+        Private Sub psb選択()
+
+            If dgvList.CurrentRow Is Nothing Then Exit Sub
+
+            mlngOutCD = CLng(dgvList.CurrentRow.Cells("CD").Value)
+            mstrOutNM = dgvList.CurrentRow.Cells("NM").Value.ToString
+            mblnOutFlag = True
+            DialogResult = DialogResult.OK
+
+        End Sub
+
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+
+            ' Enter chooses the row instead of moving the grid down a line.
+            If keyData = Keys.Enter AndAlso Not btnCancel.Focused Then
+                Call psb選択()
+                Return True
+            End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
+
+        End Function
+
+        Private Sub dgvList_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvList.CellDoubleClick
+            If e.RowIndex >= 0 Then Call psb選択()
+        End Sub
+
+        Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
+            Call psb選択()
+        End Sub
+
+        Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
+            mblnOutFlag = False
+            DialogResult = DialogResult.Cancel
+        End Sub
+
+    End Class
+
+End Namespace

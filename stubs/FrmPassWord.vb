@@ -1,0 +1,69 @@
+' Stand-in for the password dialog of cls共通処理 (gobjPassWord), a company library that no
+' package registry serves. Written from its caller, FrmSYOHN_Out___.vb: ShowDialog, then
+' mintPassWord holds what was typed as a number (0 when it is not a number or the dialog was
+' cancelled).
+
+Namespace cls共通処理
+
+    Public Class FrmPassWord
+        Inherits Form
+
+        ''' <summary>入力されたパスワード（数字でない・キャンセルは 0）</summary>
+        Public mintPassWord As Integer
+
+        Private ReadOnly lblPassWord As New Label
+        Private ReadOnly txtPassWord As New TextBox
+        Private WithEvents btnOK As New Button
+        Private WithEvents btnCancel As New Button
+
+        Public Sub New()
+
+            Text = "パスワード入力"
+            FormBorderStyle = FormBorderStyle.FixedDialog
+            MaximizeBox = False
+            MinimizeBox = False
+            ShowInTaskbar = False
+            StartPosition = FormStartPosition.CenterParent
+            ClientSize = New Size(300, 120)
+
+            lblPassWord.Text = "パスワードを入力してください。"
+            lblPassWord.SetBounds(20, 15, 260, 20)
+
+            txtPassWord.PasswordChar = "*"c
+            txtPassWord.MaxLength = 9
+            txtPassWord.SetBounds(20, 40, 260, 24)
+
+            btnOK.Text = "ＯＫ"
+            btnOK.SetBounds(100, 80, 85, 28)
+            btnCancel.Text = "キャンセル"
+            btnCancel.SetBounds(195, 80, 85, 28)
+
+            Controls.AddRange(New Control() {lblPassWord, txtPassWord, btnOK, btnCancel})
+            AcceptButton = btnOK
+            CancelButton = btnCancel
+
+        End Sub
+
+        Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
+            ' Each ShowDialog starts empty.
+            If Visible Then
+                mintPassWord = 0
+                txtPassWord.Text = ""
+                ActiveControl = txtPassWord
+            End If
+            MyBase.OnVisibleChanged(e)
+        End Sub
+
+        Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
+            If Not Integer.TryParse(txtPassWord.Text.Trim, mintPassWord) Then mintPassWord = 0
+            DialogResult = DialogResult.OK
+        End Sub
+
+        Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
+            mintPassWord = 0
+            DialogResult = DialogResult.Cancel
+        End Sub
+
+    End Class
+
+End Namespace
