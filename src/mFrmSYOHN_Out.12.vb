@@ -168,9 +168,9 @@ Partial Public Class mFrmSYOHN_Out
                 mblnOutFlag = True             'フラグセット
 
             Case 17
-                '設定
+                '設定（無効で始まる画面なので ShowDialog はできない。パスワードが合えば有効になる）
                 Dim frm設定 As New FrmSYOHN_Out_設定
-                frm設定.ShowDialog()
+                frm設定.Show(Me)
 
         End Select
         e = 0

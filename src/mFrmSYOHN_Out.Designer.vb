@@ -2260,7 +2260,6 @@ Partial Class mFrmSYOHN_Out
         Me.dgvBody.RowTemplate.Height = 21
         Me.dgvBody.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgvBody.Size = New System.Drawing.Size(792, 290)
-        Me.dgvBody.Visible = False
         '
         'lblMemo1
         '

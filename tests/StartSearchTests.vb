@@ -39,7 +39,7 @@ Public Class StartSearchTests
         Ui.Run(Sub()
                    Prepare()
                    Dim frm = StartForm()
-                   Dim search = Function(box As String, value As String, Optional box2 As String = Nothing) As String
+                   Dim search = Function(box As String, value As String, box2 As String) As String
                                     SetText(frm, box, value)
                                     If box2 IsNot Nothing Then SetText(frm, box2, value)
                                     Ui.PressKey(frm, 11)
@@ -47,14 +47,14 @@ Public Class StartSearchTests
                                     Ui.PressKey(frm, 3)
                                     Return codes
                                 End Function
-                   Assert.Equal("4901,4902,4903,4904", search("txt03店舗To", "1"))
-                   Assert.Equal("4901,4904,4905", search("txt06部門To", "1"))
-                   Assert.Equal("4902,4903,4904", search("txt08メーカーFrom", "1002"))
-                   Assert.Equal("4901,4905", search("txt09クラスTo", "1"))
-                   Assert.Equal("4903,4904", search("txt01日付From", "2022/01/01"))
+                   Assert.Equal("4901,4902,4903,4904", search("txt03店舗To", "1", Nothing))
+                   Assert.Equal("4901,4904,4905", search("txt06部門To", "1", Nothing))
+                   Assert.Equal("4902,4903,4904", search("txt08メーカーFrom", "1002", Nothing))
+                   Assert.Equal("4901,4905", search("txt09クラスTo", "1", Nothing))
+                   Assert.Equal("4903,4904", search("txt01日付From", "2022/01/01", Nothing))
                    Assert.Equal("4902", search("txt16棚番号From", "200", "txt16棚番号To"))
                    '前方一致と部分一致
-                   Assert.Equal("4901,4902,4905", search("txt28ダミー1From", "りんご"))
+                   Assert.Equal("4901,4902,4905", search("txt28ダミー1From", "りんご", Nothing))
                    Ui.Ctl(Of RadioButton)(frm, "rbn2_1").Checked = True
                    SetText(frm, "txt28ダミー1From", "りんご")
                    Ui.PressKey(frm, 11)

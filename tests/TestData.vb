@@ -54,9 +54,9 @@ Public Module TestData
     End Sub
 
     Public Sub Exec(ByVal db As clsCommDB.mclsCommDB, ByVal ParamArray sqls As String())
-        For Each sql In sqls
+        For Each strSql In sqls
             Using cmd = db.mcnnMate.CreateCommand()
-                cmd.CommandText = sql
+                cmd.CommandText = strSql
                 cmd.ExecuteNonQuery()
             End Using
         Next

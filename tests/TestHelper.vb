@@ -75,7 +75,7 @@ Public Class DialogWatcher
     '開いたモーダル画面の型名
     Public ReadOnly Seen As New List(Of String)
 
-    Private ReadOnly mTimer As New Timer With {.Interval = 150}
+    Private ReadOnly mTimer As New System.Windows.Forms.Timer With {.Interval = 150}
     Private ReadOnly mDone As New HashSet(Of Form)
 
     Public Sub New()
