@@ -227,16 +227,24 @@ Namespace cntFkeyPanel86
             If frm Is mfrmOwner Then Exit Sub
             If mfrmOwner IsNot Nothing Then
                 RemoveHandler mfrmOwner.KeyDown, AddressOf subOwner_KeyDown
+                RemoveHandler mfrmOwner.KeyUp, AddressOf subOwner_KeyUp
             End If
             mfrmOwner = frm
             If mfrmOwner IsNot Nothing Then
                 AddHandler mfrmOwner.KeyDown, AddressOf subOwner_KeyDown
+                AddHandler mfrmOwner.KeyUp, AddressOf subOwner_KeyUp
             End If
         End Sub
 
         Private Sub subOwner_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
             If e.KeyCode = Keys.ShiftKey And mintShift = 0 Then
                 subKey_Draw(C_KEYS)
+            End If
+        End Sub
+
+        Private Sub subOwner_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs)
+            If e.KeyCode = Keys.ShiftKey And mintShift <> 0 Then
+                subKey_Draw(0)
             End If
         End Sub
 
