@@ -121,6 +121,18 @@ Namespace FrmMASTER_GET
         ''' <summary>
         ''' 表示のたびに条件から一覧を作り直す（ShowDialog ごと。Shown は最初の１回しか来ない）。
         ''' </summary>
+        ''' <summary>
+        ''' 閉じたら呼出し元の入力項目にフォーカスを戻す（Windows がモーダル画面を閉じたときと同じ。
+        ''' 呼出し元はその項目の LostFocus で選ばれたコードを受け取る）。
+        ''' </summary>
+        Public Shadows Function ShowDialog() As DialogResult
+            Dim frm呼出し元 As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot Me AndAlso f.ContainsFocus)
+            Dim ctl入力 As Control = If(frm呼出し元 Is Nothing, Nothing, frm呼出し元.ActiveControl)
+
+            ShowDialog = MyBase.ShowDialog()
+            If ctl入力 IsNot Nothing Then ctl入力.Focus()
+        End Function
+
         Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
 
             If Visible Then

@@ -96,6 +96,30 @@ Public Class StartSearchTests
     End Sub
 
     <Fact>
+    Public Sub Double_click_opens_the_master_search_and_puts_back_the_chosen_code_and_name()
+        Ui.Run(Sub()
+                   Prepare()
+                   Using w As New DialogWatcher
+                       w.OnForm = Function(f As Form)
+                                      If TypeOf f IsNot FrmMASTER_GET.FRM_MASGET Then Return False
+                                      Dim dgv = Ui.All(Of DataGridView)(f).First
+                                      dgv.CurrentCell = dgv.Rows(1).Cells(0)
+                                      Ui.All(Of Button)(f).First(Function(b) b.Text = "選択").PerformClick()
+                                      Return True
+                                  End Function
+                       Dim frm = StartForm()
+                       Dim box = Ui.Ctl(Of TextBox)(frm, "txt06部門From")
+                       box.Focus() : Ui.Pump()
+                       box.GetType.GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
+                       Ui.Pump()
+                       Assert.Equal("2", box.Text)
+                       Assert.Equal("飲料部門", Ui.Ctl(Of Label)(frm, "lbl06部門NmFrom").Text)
+                       frm.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Thousand_rows_ask_before_listing_and_No_resets_the_screen()
         Ui.Run(Sub()
                    Prepare()

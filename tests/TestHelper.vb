@@ -51,6 +51,16 @@ Public NotInheritable Class Ui
         Return CType(frm.Controls.Find(name, True)(0), T)
     End Function
 
+    ''' <summary>画面上のある型のコントロールを画面の順にすべて</summary>
+    Public Shared Function All(Of T As Control)(ByVal root As Control) As List(Of T)
+        Dim lst As New List(Of T)
+        For Each c As Control In root.Controls
+            If TypeOf c Is T Then lst.Add(CType(c, T))
+            lst.AddRange(All(Of T)(c))
+        Next
+        Return lst
+    End Function
+
     ''' <summary>ファンクションキーを押す（フォームの KeyDown と同じくパネルに渡す）</summary>
     Public Shared Sub PressKey(ByVal frm As Form, ByVal key As Integer)
         Ctl(Of cntFkeyPanel86.cntFkeyPanel86)(frm, "CntFP").cntFkey_Down_Chk(key)
