@@ -61,8 +61,7 @@ Public Class SettingsLookupTests
                        flags(i) = (i <> EXC_併売ｺｰﾄﾞ)
                    Next
                    Dim frm As New mFrmSYOHN_Out With {.CommDB = db, .mintInMode = 0, .mintInKaisya = 1, .mintInTenpo = 1, .mintInMaster = 10, .mblnIn有効 = flags}
-                   frm.Show()
-                   Ui.Pump(500)
+                   Show(frm)
                    Assert.Equal("商品マスタ検索（　一覧表示　）", Ui.Ctl(Of Label)(frm, "lblTITLE").Text)
                    Assert.Equal("4901,4902,4903,4904", GridCodes(frm))
                    Assert.True(FkeyEnabled(frm, 12))

@@ -63,12 +63,23 @@ Public Module TestData
     End Sub
 
     ''' <summary>標準で起動した画面（Load と Shown を済ませたもの）</summary>
-    Public Function StartForm(Optional ByVal watcher As DialogWatcher = Nothing) As mFrmSYOHN_Out
+    Public Function StartForm() As mFrmSYOHN_Out
         Dim frm As New mFrmSYOHN_Out
-        frm.Show()
-        Ui.Pump(500)
+        Show(frm)
         Return frm
     End Function
+
+    ''' <summary>画面を出し、Shown（最初の検索）が済むまで待つ</summary>
+    Public Sub Show(ByVal frm As Form)
+        Dim blnShown As Boolean = False
+        AddHandler frm.Shown, Sub() blnShown = True
+        frm.Show()
+        Dim sw = Diagnostics.Stopwatch.StartNew()
+        Do Until blnShown OrElse sw.ElapsedMilliseconds > 20000
+            Ui.Pump(50)
+        Loop
+        Ui.Pump()
+    End Sub
 
     ''' <summary>一覧のコード列</summary>
     Public Function GridCodes(ByVal frm As Form) As String

@@ -7,7 +7,6 @@ need=""
 command -v mono >/dev/null && [ -e /usr/lib/mono/4.5/Facades/netstandard.dll ] || need="$need mono-complete"
 command -v xvfb-run >/dev/null || need="$need xvfb xauth"
 fc-list 2>/dev/null | grep -qi ipagothic || need="$need fonts-ipafont-gothic"
-command -v pdfinfo >/dev/null || need="$need poppler-utils"
 if [ -n "$need" ]; then
   apt-get update -qq
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
