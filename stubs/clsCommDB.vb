@@ -63,14 +63,6 @@ Namespace clsCommDB
 
         Private Shared ReadOnly mencShift_JIS As Encoding = Encoding.GetEncoding("Shift_JIS")
 
-        ''' <summary>
-        ''' The save dialog of pfcCSV_Write_Main is shown through this one delegate, so a test can
-        ''' answer it (set dlg.FileName, return OK or Cancel). A file name without a folder is taken
-        ''' from dlg.InitialDirectory.
-        ''' </summary>
-        Public Shared mfncSaveDialog As Func(Of SaveFileDialog, DialogResult) =
-            Function(dlg As SaveFileDialog) dlg.ShowDialog()
-
         '接続（生成時は未接続）
         Public mcnnMate As New SqliteConnection
 
@@ -244,7 +236,7 @@ Namespace clsCommDB
                     dlg.FileName = mstrCSV_Write_Name
                     dlg.Filter = mstrCSV_Write_Filter
 
-                    If mfncSaveDialog(dlg) <> DialogResult.OK Then
+                    If dlg.ShowDialog() <> DialogResult.OK Then
                         mintCSV_Write_Status = 1
                         Return False
                     End If
