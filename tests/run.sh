@@ -18,4 +18,9 @@ runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)
 # under Mono) is the folder that holds INI/.
 cp -u "$runner"/* "$out"/
 cd "$out"
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe FrmSYOHN_Out.Tests.dll -noshadow -noappdomain -parallel none
+set +e
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe FrmSYOHN_Out.Tests.dll -noshadow -noappdomain -parallel none | tee xunit.log
+rc=${PIPESTATUS[0]}
+# The plain closing line: N passed, N failed
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/echo "xunit: $((\1 - \2 - \3 - \4)) passed, $((\2 + \3)) failed, \4 skipped"/p' xunit.log | bash
+exit $rc
