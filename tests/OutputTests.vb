@@ -67,8 +67,7 @@ Public Class OutputTests
     <Fact>
     Public Sub F5_shows_the_list_page_by_page()
         Ui.Run(Sub()
-                   Prepare()
-                   AddProducts(60)
+                   Prepare(extra:={AddProducts(60)})
                    Dim pages As List(Of String)() = Nothing
                    Using w As New DialogWatcher
                        w.OnForm = Function(f As Form)
@@ -98,8 +97,7 @@ Public Class OutputTests
     <Fact>
     Public Sub F6_prints_to_the_printer_and_F7_writes_a_PDF_of_the_same_pages()
         Ui.Run(Sub()
-                   Prepare()
-                   AddProducts(60)
+                   Prepare(extra:={AddProducts(60)})
                    Dim strPdf = Path.Combine(Dir, "PDF", "list.pdf")
                    File.Delete(strPdf)
                    Dim strPrinter = ActiveReports.ReportDocument.PrinterFolder("PRINTER1")
@@ -117,11 +115,8 @@ Public Class OutputTests
                End Sub)
     End Sub
 
-    ''' <summary>店舗 1 に商品を足す（コード 5001～）</summary>
-    Private Shared Sub AddProducts(ByVal intCount As Integer)
-        Dim db As New clsCommDB.mclsCommDB With {.mstrPATH = Dir.TrimEnd("/"c)}
-        db.pfc共通開始(Nothing) : db.pfcDBOpen()
-        Exec(db, "WITH RECURSIVE N(I) AS (SELECT 1 UNION ALL SELECT I + 1 FROM N WHERE I < " & intCount & ") INSERT INTO SYOHN (KAISYA, TENPO, CD, NM, BUMON, MAKER, CLASS, SETDATE, TANABAN, DELDATE) SELECT 1, 1, 5000 + I, '追加品', 1, 1001, 1, 20200101, 100, 0 FROM N")
-        db.mcnnMate.Close()
-    End Sub
+    ''' <summary>店舗 1 に商品を足す文（コード 5001～）</summary>
+    Private Shared Function AddProducts(ByVal intCount As Integer) As String
+        Return "WITH RECURSIVE N(I) AS (SELECT 1 UNION ALL SELECT I + 1 FROM N WHERE I < " & intCount & ") INSERT INTO SYOHN (KAISYA, TENPO, CD, NM, BUMON, MAKER, CLASS, SETDATE, TANABAN, DELDATE) SELECT 1, 1, 5000 + I, '追加品', 1, 1001, 1, 20200101, 100, 0 FROM N"
+    End Function
 End Class

@@ -54,8 +54,7 @@ Public Class SettingsLookupTests
     Public Sub Mode_0_hands_back_the_chosen_product_on_F12()
         Ui.Run(Sub()
                    Prepare()
-                   Dim db As New clsCommDB.mclsCommDB With {.mstrPATH = Dir.TrimEnd("/"c)}
-                   db.pfc共通開始(Nothing) : db.pfcDBOpen()
+                   Dim db = OpenDb()
                    Dim flags(gintMax画面項目) As Boolean
                    For i = 1 To gintMax画面項目
                        flags(i) = (i <> EXC_併売ｺｰﾄﾞ)

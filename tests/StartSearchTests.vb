@@ -122,14 +122,10 @@ Public Class StartSearchTests
     <Fact>
     Public Sub Thousand_rows_ask_before_listing_and_No_resets_the_screen()
         Ui.Run(Sub()
-                   Prepare()
-                   Dim db As New clsCommDB.mclsCommDB With {.mstrPATH = Dir.TrimEnd("/"c)}
-                   db.pfc共通開始(Nothing) : db.pfcDBOpen()
-                   Exec(db, "WITH RECURSIVE N(I) AS (SELECT 1 UNION ALL SELECT I + 1 FROM N WHERE I < 1000) INSERT INTO SYOHN (KAISYA, TENPO, CD, NM, BUMON, MAKER, CLASS, SETDATE, TANABAN, DELDATE) SELECT 1, 3, 10000 + I, '大量品', 1, 10, 1, 20200101, 100, 0 FROM N")
-                   db.mcnnMate.Close()
+                   Prepare(extra:={"WITH RECURSIVE N(I) AS (SELECT 1 UNION ALL SELECT I + 1 FROM N WHERE I < 1000) INSERT INTO SYOHN (KAISYA, TENPO, CD, NM, BUMON, MAKER, CLASS, SETDATE, TANABAN, DELDATE) SELECT 1, 3, 10000 + I, '大量品', 1, 10, 1, 20200101, 100, 0 FROM N"})
                    Using w As New DialogWatcher With {.MsgAnswer = DialogResult.No}
                        Dim frm = StartForm()
-                       db.pfcDBOpen()
+                       Dim db = OpenDb()
                        Dim m = Function(n As Integer) If(db.FncGET_MSG(n, 0), db.mstrMsg_1, "?")
                        Assert.Equal({m(18) & vbCrLf & m(45) & "0001005" & m(46) & vbCrLf & m(19) & vbCrLf & m(47)}, w.Messages)
                        db.mcnnMate.Close()
@@ -143,11 +139,7 @@ Public Class StartSearchTests
     <Fact>
     Public Sub Options_add_EOS_code_and_tax_free_columns()
         Ui.Run(Sub()
-                   Prepare(options:={{73, 1}, {319, 1}})
-                   Dim db As New clsCommDB.mclsCommDB With {.mstrPATH = Dir.TrimEnd("/"c)}
-                   db.pfc共通開始(Nothing) : db.pfcDBOpen()
-                   Exec(db, "INSERT INTO EOSCD (KAISYA, TENPO, SIIRE, JAN, EOSCD) VALUES (1, 1, 1, 4902, 777)")
-                   db.mcnnMate.Close()
+                   Prepare(options:={{73, 1}, {319, 1}}, extra:={"INSERT INTO EOSCD (KAISYA, TENPO, SIIRE, JAN, EOSCD) VALUES (1, 1, 1, 4902, 777)"})
                    Dim frm = StartForm()
                    Dim dgv = Ui.Ctl(Of DataGridView)(frm, "dgvBody")
                    Dim names = dgv.Columns.Cast(Of DataGridViewColumn).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name).ToList
@@ -162,11 +154,7 @@ Public Class StartSearchTests
     <Fact>
     Public Sub Store_lock_hides_the_store_row_and_lists_store_zero()
         Ui.Run(Sub()
-                   Prepare(options:={{40, 1}})
-                   Dim db As New clsCommDB.mclsCommDB With {.mstrPATH = Dir.TrimEnd("/"c)}
-                   db.pfc共通開始(Nothing) : db.pfcDBOpen()
-                   Exec(db, "UPDATE SYOHN SET TENPO = 0 WHERE CD = 4903")
-                   db.mcnnMate.Close()
+                   Prepare(options:={{40, 1}}, extra:={"UPDATE SYOHN SET TENPO = 0 WHERE CD = 4903"})
                    Dim frm = StartForm()
                    Assert.False(Ui.Ctl(Of Control)(frm, "txt03店舗From").Visible)
                    Ui.PressKey(frm, 11)

@@ -17,10 +17,10 @@ Public Module TestData
 
     ''' <summary>
     ''' 共通設定を書き、ＤＢを作り直してテストの商品を入れ、前のテストのグローバルを戻す。
-    ''' options は SNAME 999 の (sub, value)。
+    ''' options は SNAME 999 の (sub, value)、extra はそのあと流す文。
     ''' </summary>
     Public Sub Prepare(Optional ByVal int処理店舗 As Integer = 1, Optional ByVal int店舗 As Integer = 99999,
-                       Optional ByVal options As Integer(,) = Nothing)
+                       Optional ByVal options As Integer(,) = Nothing, Optional ByVal extra As String() = Nothing)
         Dim xml As New XmlDocument
         xml.Load(Path.Combine(Dir, "INI", "CommDB.xml"))
         xml.SelectSingleNode("/CommDB/Xml処理店舗").InnerText = int処理店舗.ToString
@@ -30,9 +30,7 @@ Public Module TestData
 
         If gobjCommDB IsNot Nothing Then gobjCommDB.mcnnMate.Close()
         File.Delete(Path.Combine(Dir, "SYOHN.db"))
-        Dim db As New clsCommDB.mclsCommDB With {.mstrPATH = Dir.TrimEnd("/"c)}
-        Assert.True(db.pfc共通開始(Nothing))
-        Assert.True(db.pfcDBOpen())
+        Dim db = OpenDb()
         Dim sqls As New List(Of String) From {"DELETE FROM SYOHN", "DELETE FROM EOSCD"}
         For Each p In Products
             sqls.Add("INSERT INTO SYOHN (KAISYA, TENPO, CD, NM, KIKAKU, BUMON, MAKER, CLASS, SETDATE, TANABAN, TEIKA, GENKA, DELDATE) VALUES (1, " & p & ")")
@@ -42,6 +40,7 @@ Public Module TestData
                 sqls.Add("UPDATE SNAME SET VALUE1 = " & options(i, 1) & " WHERE KAISYA = 1 AND MAIN = 999 AND SUB = " & options(i, 0))
             Next
         End If
+        If extra IsNot Nothing Then sqls.AddRange(extra)
         Exec(db, sqls.ToArray)
         db.mcnnMate.Close()
 
@@ -52,6 +51,14 @@ Public Module TestData
             tbl.Reset()
         Next
     End Sub
+
+    ''' <summary>共通設定どおりにＤＢを開いた共通クラス（無ければスクリプトから作る）</summary>
+    Public Function OpenDb() As clsCommDB.mclsCommDB
+        Dim db As New clsCommDB.mclsCommDB With {.mstrPATH = Dir.TrimEnd("/"c)}
+        Assert.True(db.pfc共通開始(Nothing))
+        Assert.True(db.pfcDBOpen())
+        Return db
+    End Function
 
     Public Sub Exec(ByVal db As clsCommDB.mclsCommDB, ByVal ParamArray sqls As String())
         For Each strSql In sqls
