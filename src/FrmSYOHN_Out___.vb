@@ -84,6 +84,8 @@ Public Class FrmSYOHN_Out_設定
         ' On a mismatch the form closes, ending the session.
         If gobjPassWord.mintPassWord <> gintIniSuperPassWord Then
             MsgBox("パスワードが違います。処理を終了します。")
+            ' Mono closes no disabled form, and this one is designed disabled.
+            Me.Enabled = True
             Me.Close()
         Else
             Me.Enabled = True

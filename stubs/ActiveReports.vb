@@ -28,7 +28,7 @@ Namespace ActiveReports
         Implements IDisposable
 
         Public ReadOnly Property Sections As New List(Of Section)
-        ''' <summary>A DataTable (or DataView); Nothing lays out one page with no rows.</summary>
+        ''' <summary>A DataTable; Nothing lays out one page with no rows.</summary>
         Public Property DataSource As Object
         Public Property PageWidth As Single = 210.0!      'A4
         Public Property PageHeight As Single = 297.0!
@@ -90,10 +90,6 @@ Namespace ActiveReports
                 For Each r As DataRow In DirectCast(DataSource, DataTable).Rows
                     If r.RowState <> DataRowState.Deleted Then rows.Add(r)
                 Next
-            ElseIf TypeOf DataSource Is DataView Then
-                For Each v As DataRowView In DirectCast(DataSource, DataView)
-                    rows.Add(v.Row)
-                Next
             End If
             Return rows
         End Function
@@ -112,9 +108,6 @@ Namespace ActiveReports
         Public Property Height As Single
         Public ReadOnly Property Controls As New List(Of ReportControl)
         Public Event Format As EventHandler
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal type As SectionType, ByVal height As Single)
             Me.Type = type

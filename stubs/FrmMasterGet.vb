@@ -8,9 +8,9 @@
 '    6 = 部門     BUMON
 '    7 = クラス   CLASS
 '    9 = メーカー MAKER
-'   10 = 商品     SYOHN (not deleted; condition 1 is the store range on SYOHN.TENPO, one line a code)
-' Condition 1 (mblnInCond1_Flag, mlngInCond1_From..To) limits the code, or for products the
-' store; condition 2 always limits the code. Any other number lists nothing.
+'   10 = 商品     SYOHN (not deleted, one line a code)
+' Any other number lists nothing. The conditions (mblnInCond1_Flag, mblnInCond2_Flag and their
+' names and ranges) are taken but limit nothing: the callers always leave both flags False.
 ' Each time the dialog is shown it lists anew with the first row selected and the grid focused.
 ' Enter, a double click or the select button chooses the row (mblnOutFlag True, mlngOutCD,
 ' mstrOutNM); Escape, the cancel button or closing the window leaves mblnOutFlag False.
@@ -44,7 +44,6 @@ Namespace FrmMASTER_GET
         Public mstrOutNM As String
 
         Private ReadOnly lblTitle As New Label
-        Private ReadOnly lblCond As New Label
         Private WithEvents dgvList As New DataGridView
         Private ReadOnly pnlButton As New Panel
         Private WithEvents btnOK As New Button
@@ -63,11 +62,6 @@ Namespace FrmMASTER_GET
             lblTitle.Height = 32
             lblTitle.TextAlign = ContentAlignment.MiddleCenter
             lblTitle.Font = New Font(Font.FontFamily, 12, FontStyle.Bold)
-
-            lblCond.Dock = DockStyle.Top
-            lblCond.Height = 22
-            lblCond.Padding = New Padding(8, 0, 0, 0)
-            lblCond.TextAlign = ContentAlignment.MiddleLeft
 
             With dgvList
                 .Dock = DockStyle.Fill
@@ -94,7 +88,7 @@ Namespace FrmMASTER_GET
             AddHandler pnlButton.Resize, Sub() psbButton_Place()
 
             ' Docking lays out the last added first, so the grid (Fill) goes in first.
-            Controls.AddRange(New Control() {dgvList, lblCond, lblTitle, pnlButton})
+            Controls.AddRange(New Control() {dgvList, lblTitle, pnlButton})
             CancelButton = btnCancel
 
             psbButton_Place()
@@ -149,12 +143,10 @@ Namespace FrmMASTER_GET
         Private Sub psb一覧表示()
 
             Dim strTable As String = Nothing
-            Dim strCond1Col As String = "CD"
-            Dim strCond1Name As String = "コード"
 
             Select Case mintInMaster
                 Case 4
-                    strTable = "TENPO" : lblTitle.Text = "店舗検索" : strCond1Name = "店舗"
+                    strTable = "TENPO" : lblTitle.Text = "店舗検索"
                 Case 5
                     strTable = "SIIRE" : lblTitle.Text = "仕入先検索"
                 Case 6
@@ -164,23 +156,11 @@ Namespace FrmMASTER_GET
                 Case 9
                     strTable = "MAKER" : lblTitle.Text = "メーカー検索"
                 Case 10
-                    strTable = "SYOHN" : lblTitle.Text = "商品検索" : strCond1Col = "TENPO" : strCond1Name = "店舗"
+                    strTable = "SYOHN" : lblTitle.Text = "商品検索"
                 Case Else
                     lblTitle.Text = "マスター検索（" & mintInMaster & "）"
             End Select
             Text = lblTitle.Text
-
-            lblCond.Text = ""
-            If mblnInCond1_Flag Then
-                lblCond.Text = If(String.IsNullOrEmpty(mstrInCond1_Name), strCond1Name, mstrInCond1_Name) &
-                               "：" & mlngInCond1_From & " ～ " & mlngInCond1_To
-            End If
-            If mblnInCond2_Flag Then
-                lblCond.Text &= If(lblCond.Text = "", "", "　　") &
-                                If(String.IsNullOrEmpty(mstrInCond2_Name), "コード", mstrInCond2_Name) &
-                                "：" & mlngInCond2_From & " ～ " & mlngInCond2_To
-            End If
-            lblCond.Visible = (lblCond.Text <> "")
 
             Dim dtb As New DataTable
             dtb.Columns.Add("CD", GetType(Long))
@@ -193,16 +173,11 @@ Namespace FrmMASTER_GET
                 Else
                     strSQL = "SELECT CD, NM FROM " & strTable & " WHERE KAISYA = @KAISYA"
                 End If
-                If mblnInCond1_Flag Then strSQL &= " AND " & strCond1Col & " BETWEEN @FROM1 AND @TO1"
-                If mblnInCond2_Flag Then strSQL &= " AND CD BETWEEN @FROM2 AND @TO2"
                 If strTable = "SYOHN" Then strSQL &= " GROUP BY CD"
                 strSQL &= " ORDER BY CD"
 
                 Try
-                    clsCommDB.mclsCommDB.psbSQL_Fill(mcnnMate, strSQL, dtb,
-                                                    "@KAISYA", mintInKaisya,
-                                                    "@FROM1", mlngInCond1_From, "@TO1", mlngInCond1_To,
-                                                    "@FROM2", mlngInCond2_From, "@TO2", mlngInCond2_To)
+                    clsCommDB.mclsCommDB.psbSQL_Fill(mcnnMate, strSQL, dtb, "@KAISYA", mintInKaisya)
                 Catch ex As Exception
                     mobjCmn.psbログ出力("FRM_MASGET,SQLエラー," & ex.Message & "," & strSQL)
                 End Try

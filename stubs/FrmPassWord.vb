@@ -1,14 +1,20 @@
 ' Stand-in for the password dialog of cls共通処理 (gobjPassWord), a company library that no
 ' package registry serves. Written from its caller, FrmSYOHN_Out___.vb: ShowDialog, then
-' mintPassWord holds what was typed as a number (0 when it is not a number or the dialog was
-' cancelled).
+' mintPassWord holds what was typed as a number (digits only, at most 9, so 0 to 999999999), or
+' C_入力なし when nothing of that kind was given or the dialog was cancelled or closed. No super
+' password equals C_入力なし (clsCommDB reads a missing or negative one as -1).
+
+Imports System.Globalization
 
 Namespace cls共通処理
 
     Public Class FrmPassWord
         Inherits Form
 
-        ''' <summary>入力されたパスワード（数字でない・キャンセルは 0）</summary>
+        ''' <summary>数字の入力が無いときの答え（どのパスワードとも合わない）</summary>
+        Public Const C_入力なし As Integer = Integer.MinValue
+
+        ''' <summary>入力されたパスワード（数字でない・空・キャンセル・閉じたときは C_入力なし）</summary>
         Public mintPassWord As Integer
 
         Private ReadOnly lblPassWord As New Label
@@ -47,7 +53,7 @@ Namespace cls共通処理
         Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
             ' Each ShowDialog starts empty.
             If Visible Then
-                mintPassWord = 0
+                mintPassWord = C_入力なし
                 txtPassWord.Text = ""
                 ActiveControl = txtPassWord
             End If
@@ -55,12 +61,14 @@ Namespace cls共通処理
         End Sub
 
         Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
-            If Not Integer.TryParse(txtPassWord.Text.Trim, mintPassWord) Then mintPassWord = 0
+            If Not Integer.TryParse(txtPassWord.Text.Trim, NumberStyles.None, CultureInfo.InvariantCulture, mintPassWord) Then
+                mintPassWord = C_入力なし
+            End If
             DialogResult = DialogResult.OK
         End Sub
 
         Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
-            mintPassWord = 0
+            mintPassWord = C_入力なし
             DialogResult = DialogResult.Cancel
         End Sub
 

@@ -1,5 +1,5 @@
-' Stand-in for the Oracle server the program's SQL was written for (see design.md, "Stand-ins in
-' stubs/"). The database is an SQLite file; two things make the program's Oracle SQL run there:
+' Stand-in for the Oracle server the program's SQL was written for (listed in the README,
+' "Layout"). The database is an SQLite file; two things make the program's Oracle SQL run there:
 ' - NVL(a, b), registered as an SQLite function (clsNVL below);
 ' - fncSQL_ToSqlite, run before each of the program's statements, which turns the old outer join
 '   "X.COL(+) = expr" into "LEFT JOIN <X's table> X ON X.COL = expr". Nothing else is changed.

@@ -1,6 +1,6 @@
 ' Stand-in for WelvolorTextBox.WelvolorTextBox, the input box of a company control library that
-' no package registry serves. Written from its callers in src/ (see design.md, "Stand-ins in
-' stubs/"). It is an ordinary TextBox that limits its text by the byte count in Shift_JIS:
+' no package registry serves. Written from its callers in src/ (listed in the README,
+' "Layout"). It is an ordinary TextBox that limits its text by the byte count in Shift_JIS:
 ' NnsMaxByte sets the limit, NnsErrValue tells whether the text breaks it.
 ' NnsTextBox.NnsTextBox derives from this class, so both names fit the same fields and arrays.
 

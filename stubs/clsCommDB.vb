@@ -1,5 +1,5 @@
 ' Stand-in for clsCommDB.mclsCommDB, the common database class of a company library that no
-' package registry serves. Written from its callers in src/ (see design.md, "Stand-ins in stubs/").
+' package registry serves. Written from its callers in src/ (listed in the README, "Layout").
 ' The Oracle server it talked to is stood in for by an SQLite file (Mono.Data.Sqlite); the part
 ' that makes the program's Oracle SQL run there is in OracleSqlite.vb.
 '
@@ -45,7 +45,8 @@ Namespace clsCommDB
         Public Xml担当Level As Integer
         Public XmlメンテMode As Integer
         Public Xml実行チェック As Boolean
-        Public XmlSuperPassWord As Integer
+        ''' <summary>スーパーパスワード。無い・負のときは -1（打てる数字のどれとも、パスワード画面の「入力なし」とも合わない）</summary>
+        Public XmlSuperPassWord As Integer = -1
         Public XmlPrintNo As Integer
         Public Xml検索 As Integer
         Public Xml処理店舗 As Integer
@@ -115,6 +116,7 @@ Namespace clsCommDB
                 Return False
             End Try
 
+            If Xml初期設定.XmlSuperPassWord < 0 Then Xml初期設定.XmlSuperPassWord = -1
             mstrLOG_Path = fncFullPath(Xml初期設定.XmlLOG_PATH)
             mstrMs_Log = Xml初期設定.XmlLOG
 

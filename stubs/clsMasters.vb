@@ -1,7 +1,7 @@
 ' Stand-in for the master classes of cls共通処理, a company library that no package registry
 ' serves: the objects behind gobjTenpo, gobjDbnri, gobjBunri, gobjBumon, gobjSiire, gobjMaker,
 ' gobjClass, gobjSyohn, gobjTanto, gobjRegmf, gobjKmf, gobjSname, gobjSystm and gobjEOSCD.
-' Written from their callers in src/ (see design.md, "Stand-ins in stubs/"). Everything they share
+' Written from their callers in src/ (listed in the README, "Layout"). Everything they share
 ' is in clsMasterBase; each master only names its table and adds its own lookup.
 ' The tables are those of stubs/schema.sql; every value goes into the SQL as a parameter.
 

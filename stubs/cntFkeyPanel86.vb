@@ -1,6 +1,6 @@
 ' Stand-in for cntFkeyPanel86.cntFkeyPanel86, the function-key panel of a company control library
-' that no package registry serves. Written from its callers in src/ (see design.md, "Stand-ins in
-' stubs/"). It sits at the foot of a form: a message line and a progress bar on top, twelve key
+' that no package registry serves. Written from its callers in src/ (listed in the README,
+' "Layout"). It sits at the foot of a form: a message line and a progress bar on top, twelve key
 ' buttons (F1 to F12, or F13 to F24 while Shift is held) below, grouped 4-4-4.
 ' The form fills the mcntFP* arrays (index 1 to 24 = F1 to F24) and calls cntsubFP_Disp to show
 ' them; a pressed key (cntFkey_Down_Chk) or a clicked button raises cntFkey_Down when enabled.
@@ -228,11 +228,13 @@ Namespace cntFkeyPanel86
             If mfrmOwner IsNot Nothing Then
                 RemoveHandler mfrmOwner.KeyDown, AddressOf subOwner_KeyDown
                 RemoveHandler mfrmOwner.KeyUp, AddressOf subOwner_KeyUp
+                RemoveHandler mfrmOwner.EnabledChanged, AddressOf subOwner_EnabledChanged
             End If
             mfrmOwner = frm
             If mfrmOwner IsNot Nothing Then
                 AddHandler mfrmOwner.KeyDown, AddressOf subOwner_KeyDown
                 AddHandler mfrmOwner.KeyUp, AddressOf subOwner_KeyUp
+                AddHandler mfrmOwner.EnabledChanged, AddressOf subOwner_EnabledChanged
             End If
         End Sub
 
@@ -246,6 +248,11 @@ Namespace cntFkeyPanel86
             If e.KeyCode = Keys.ShiftKey And mintShift <> 0 Then
                 subKey_Draw(0)
             End If
+        End Sub
+
+        '無効の間（パスワード入力中など）に離した Shift は届かないので、有効になったとき描き直す
+        Private Sub subOwner_EnabledChanged(ByVal sender As Object, ByVal e As EventArgs)
+            cntsubFP_Disp(1)
         End Sub
 
     End Class

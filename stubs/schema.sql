@@ -1,4 +1,4 @@
--- Database script of the stand-in for the Oracle server (see design.md, "Stand-ins in stubs/").
+-- Database script of the stand-in for the Oracle server (listed in the README, "Layout").
 -- Built into Stubs.dll; mclsCommDB.pfcDBOpen runs it when the database file is missing.
 -- Tables the program and the stand-ins read, and a few demo rows (company 1, stores 1 and 2).
 -- Column types follow the NVL defaults of the program's SQL: INTEGER for codes, flags and

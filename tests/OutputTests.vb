@@ -4,10 +4,11 @@ Imports System.Text
 Public Class OutputTests
     Private Shared ReadOnly Shift_JIS As Encoding = Encoding.GetEncoding("Shift_JIS")
 
-    ''' <summary>検索して F8 で書いた CSV を読み、見出しが一覧の列と、行が一覧の行と一致することを確かめる</summary>
-    Private Shared Sub CheckCsv(ByVal options As Integer(,), ByVal firstHeadings As String())
+    ''' <summary>検索して F8 で書いた CSV を読み、見出しが一覧の列と、行が一覧の行と一致することを確かめ、CSV の行を返す</summary>
+    Private Shared Function CheckCsv(ByVal options As Integer(,), ByVal firstHeadings As String(), Optional ByVal extra As String() = Nothing) As String()
+        Dim result As String() = Nothing
         Ui.Run(Sub()
-                   Prepare(options:=options)
+                   Prepare(options:=options, extra:=extra)
                    Dim strFile = Path.Combine(Dir, "CSV", "out.csv")
                    File.Delete(strFile)
                    Using w As New DialogWatcher With {.SaveFileName = strFile}
@@ -31,9 +32,11 @@ Public Class OutputTests
                        Next
                        Assert.Equal("ＣＳＶ書出し終了しました。", Ui.Ctl(Of cntFkeyPanel86.cntFkeyPanel86)(frm, "CntFP").mcntFPstrMsg)
                        frm.Close()
+                       result = lines
                    End Using
                End Sub)
-    End Sub
+        Return result
+    End Function
 
     <Fact>
     Public Sub F8_writes_the_listed_rows_under_their_headings()
@@ -42,7 +45,10 @@ Public Class OutputTests
 
     <Fact>
     Public Sub F8_in_EOS_code_mode_writes_the_EOS_code_after_the_sub_code()
-        CheckCsv({{73, 1}}, {"コード", "併売コード", "EOSCD", "商品名"})
+        '店舗 1・仕入先 0 の 4902 にだけＥＯＳコードがある
+        Dim lines = CheckCsv({{73, 1}}, {"コード", "併売コード", "EOSCD", "商品名"}, {"INSERT INTO EOSCD VALUES (1, 1, 0, 4902, 777)"})
+        Assert.Equal("777", lines.Single(Function(l) l.StartsWith("4902,")).Split(","c)(2))
+        Assert.Equal("0", lines.Single(Function(l) l.StartsWith("4901,")).Split(","c)(2))
     End Sub
 
     <Fact>
@@ -53,10 +59,17 @@ Public Class OutputTests
                    Directory.CreateDirectory(Path.Combine(Dir, "PDF"))
                    Dim before = Directory.GetFiles(Path.Combine(Dir, "CSV")).Length + Directory.GetFiles(Path.Combine(Dir, "PDF")).Length
                    Using w As New DialogWatcher
+                       w.OnForm = Function(f As Form)
+                                      If f.Name <> "mFrmRptPrint" Then Return False
+                                      f.Close()
+                                      Return True
+                                  End Function
                        Dim frm = StartForm()
                        Ui.PressKey(frm, 8)
                        Assert.Equal({"ＣＳＶ書込み　キャンセル　されました。 "}, w.Messages)
                        Ui.PressKey(frm, 7)
+                       '印刷画面を開けば、ファイル名が空なのでＰＤＦの失敗を告げる
+                       Assert.Equal({"ＣＳＶ書込み　キャンセル　されました。 "}, w.Messages)
                        Assert.DoesNotContain("mFrmRptPrint", w.Seen)
                        Assert.Equal(before, Directory.GetFiles(Path.Combine(Dir, "CSV")).Length + Directory.GetFiles(Path.Combine(Dir, "PDF")).Length)
                        frm.Close()

@@ -1,13 +1,14 @@
 ''' <summary>F17 設定（パスワード）、モード 0 の商品検索（F12 選択）</summary>
 Public Class SettingsLookupTests
 
-    Private Shared Function OpenSettings(ByVal strPassWord As String, ByRef blnEnabled As Boolean) As DialogWatcher
+    ''' <summary>F17 でパスワード（Nothing はキャンセル）を答え、設定画面が開けば F1 で閉じる</summary>
+    Private Shared Function OpenSettings(ByVal strPassWord As String, ByRef blnEnabled As Boolean, ByRef blnClosed As Boolean) As DialogWatcher
         Dim w As New DialogWatcher
         Dim enabled As Boolean
         w.OnForm = Function(f As Form)
                        If TypeOf f Is cls共通処理.FrmPassWord Then
                            f.Controls.OfType(Of TextBox).First.Text = strPassWord
-                           CType(f.AcceptButton, Button).PerformClick()
+                           CType(If(strPassWord Is Nothing, f.CancelButton, f.AcceptButton), Button).PerformClick()
                            Return True
                        End If
                        Return False
@@ -15,11 +16,16 @@ Public Class SettingsLookupTests
         Dim frm = StartForm()
         Ui.PressKey(frm, 17)
         '設定画面はモードレス：閉じるまで待つ
+        blnClosed = False
         For i = 1 To 50
             Dim frm設定 = Application.OpenForms.OfType(Of FrmSYOHN_Out_設定).FirstOrDefault
-            If frm設定 Is Nothing Then Exit For
+            If frm設定 Is Nothing Then blnClosed = True : Exit For
             If frm設定.Enabled Then enabled = True : Ui.PressKey(frm設定, 1)
             Ui.Pump(100)
+        Next
+        For Each frm設定 In Application.OpenForms.OfType(Of FrmSYOHN_Out_設定).ToList
+            frm設定.Enabled = True
+            frm設定.Close()
         Next
         frm.Close()
         w.Dispose()
@@ -31,10 +37,33 @@ Public Class SettingsLookupTests
     Public Sub F17_with_a_wrong_password_ends_the_settings_screen()
         Ui.Run(Sub()
                    Prepare()
-                   Dim blnEnabled As Boolean
-                   Dim w = OpenSettings("1", blnEnabled)
+                   Dim blnEnabled, blnClosed As Boolean
+                   Dim w = OpenSettings("1", blnEnabled, blnClosed)
                    Assert.Equal({"パスワードが違います。処理を終了します。"}, w.Messages)
                    Assert.False(blnEnabled)
+                   Assert.True(blnClosed)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F17_cancelled_is_refused_even_with_no_super_password_in_the_settings()
+        Ui.Run(Sub()
+                   Prepare()
+                   Dim strIni = Path.Combine(Dir, "INI", "CommDB.xml")
+                   Dim bytSaved = File.ReadAllBytes(strIni)
+                   Dim xml As New Xml.XmlDocument
+                   xml.Load(strIni)
+                   Dim node = xml.SelectSingleNode("/CommDB/XmlSuperPassWord")
+                   node.ParentNode.RemoveChild(node)
+                   xml.Save(strIni)
+                   Try
+                       Dim blnEnabled, blnClosed As Boolean
+                       Dim w = OpenSettings(Nothing, blnEnabled, blnClosed)
+                       Assert.Equal({"パスワードが違います。処理を終了します。"}, w.Messages)
+                       Assert.False(blnEnabled)
+                   Finally
+                       File.WriteAllBytes(strIni, bytSaved)
+                   End Try
                End Sub)
     End Sub
 
@@ -42,11 +71,11 @@ Public Class SettingsLookupTests
     Public Sub F17_with_the_super_password_opens_the_settings_screen_until_F1()
         Ui.Run(Sub()
                    Prepare()
-                   Dim blnEnabled As Boolean
-                   Dim w = OpenSettings("1234", blnEnabled)
+                   Dim blnEnabled, blnClosed As Boolean
+                   Dim w = OpenSettings("1234", blnEnabled, blnClosed)
                    Assert.Empty(w.Messages)
                    Assert.True(blnEnabled)
-                   Assert.Empty(Application.OpenForms.OfType(Of FrmSYOHN_Out_設定))
+                   Assert.True(blnClosed)
                End Sub)
     End Sub
 
