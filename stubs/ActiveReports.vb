@@ -202,11 +202,6 @@ Namespace ActiveReports
             Me.Height = height
         End Sub
 
-        ''' <summary>The texts on the page, top to bottom and left to right as they were laid out.</summary>
-        Public Function Texts() As List(Of String)
-            Return Items.OfType(Of PageText)().Select(Function(t) t.Text).ToList()
-        End Function
-
         ''' <summary>Draws the page on g from its origin at g's resolution (DpiX, DpiY). It draws
         ''' in pixels: under Mono, libgdiplus puts text in the wrong place under a millimetre
         ''' page unit and sizes fonts given in points at 96 dpi whatever the bitmap's resolution.</summary>

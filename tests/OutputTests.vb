@@ -86,7 +86,7 @@ Public Class OutputTests
                        w.OnForm = Function(f As Form)
                                       If f.Name <> "mFrmRptPrint" Then Return False
                                       Dim doc = Ui.Ctl(Of ActiveReports.Controls.ReportViewer)(f, "arvMain").Document
-                                      pages = doc.Pages.Select(Function(p) p.Texts()).ToArray
+                                      pages = doc.Pages.Select(Function(p) p.Items.OfType(Of ActiveReports.PageText).Select(Function(t) t.Text).ToList).ToArray
                                       f.Close()
                                       Return True
                                   End Function
