@@ -29,7 +29,7 @@ Partial Public Class mFrmSYOHN_Out
         Else
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt10商品From.NnsErrValue Then
-            ElseIf txt10商品From.Text Is Nothing Then
+            ElseIf txt10商品From.Text = Nothing Then
                 ' An empty field gets the configured initial From value. Focus stays here and
                 ' mblnERR_On marks the field so the form returns to it.
                 txt10商品From.Text = CStr(gudt項目Data(C_商品).mlngInitFrom)
@@ -134,7 +134,7 @@ Partial Public Class mFrmSYOHN_Out
         Else
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt10商品To.NnsErrValue Then
-            ElseIf txt10商品To.Text Is Nothing Then
+            ElseIf txt10商品To.Text = Nothing Then
                 ' An empty To field gets the configured initial To value and keeps focus.
                 txt10商品To.Text = CStr(gudt項目Data(C_商品).mlngInitTo)
                 txt10商品To.Focus()
@@ -204,10 +204,9 @@ Partial Public Class mFrmSYOHN_Out
         End If
 
         '2007/08/25 商品項目の＞の判定方法変更
-        If txt10商品From.Text > txt10商品To.Text Then
+        If Val(txt10商品From.Text) > Val(txt10商品To.Text) Then
             ' The range check runs even when a cancel request or NnsErrValue skipped the steps
-            ' above. The codes are compared as text, so the order matches numeric order only when
-            ' both codes have the same number of digits, e.g. "0100" > "0099".
+            ' above. The codes are compared as numbers.
             With gobjCommDB
                 ' If the message cannot be fetched, mcntFPstrMsg keeps its previous text and that
                 ' text is shown.
@@ -253,7 +252,7 @@ Partial Public Class mFrmSYOHN_Out
         Else
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt11担当From.NnsErrValue Then
-            ElseIf txt11担当From.Text Is Nothing Then
+            ElseIf txt11担当From.Text = Nothing Then
                 txt11担当From.Text = CStr(gudt項目Data(11).mlngInitFrom)
                 txt11担当From.Focus()
                 mblnERR_On = True
@@ -302,7 +301,7 @@ Partial Public Class mFrmSYOHN_Out
         Else
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt11担当To.NnsErrValue Then
-            ElseIf txt11担当To.Text Is Nothing Then
+            ElseIf txt11担当To.Text = Nothing Then
                 txt11担当To.Text = CStr(gudt項目Data(11).mlngInitTo)
                 txt11担当To.Focus()
                 mblnERR_On = True
@@ -327,9 +326,8 @@ Partial Public Class mFrmSYOHN_Out
         End If
 
         'ＴＯ項目チェック
-        If txt11担当From.Text > txt11担当To.Text Then
-            ' Same text comparison as for products, so equal-length codes are needed for numeric
-            ' order.
+        If Val(txt11担当From.Text) > Val(txt11担当To.Text) Then
+            ' Compared as numbers, as for products.
             With gobjCommDB
                 If .FncGET_MSG(16, 16) Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
@@ -367,7 +365,7 @@ Partial Public Class mFrmSYOHN_Out
         Else
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt12顧客From.NnsErrValue Then
-            ElseIf txt12顧客From.Text Is Nothing Then
+            ElseIf txt12顧客From.Text = Nothing Then
                 txt12顧客From.Text = CStr(gudt項目Data(12).mlngInitFrom)
                 txt12顧客From.Focus()
                 mblnERR_On = True
@@ -423,7 +421,7 @@ Partial Public Class mFrmSYOHN_Out
         Else
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt12顧客To.NnsErrValue Then
-            ElseIf txt12顧客To.Text Is Nothing Then
+            ElseIf txt12顧客To.Text = Nothing Then
                 txt12顧客To.Text = CStr(gudt項目Data(12).mlngInitTo)
                 txt12顧客To.Focus()
                 mblnERR_On = True
@@ -456,7 +454,7 @@ Partial Public Class mFrmSYOHN_Out
         End If
 
         ' The range check runs even when the name step was skipped.
-        If txt12顧客From.Text > txt12顧客To.Text Then
+        If Val(txt12顧客From.Text) > Val(txt12顧客To.Text) Then
             With gobjCommDB
                 If .FncGET_MSG(16, 16) Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
@@ -490,7 +488,7 @@ Partial Public Class mFrmSYOHN_Out
 
         '入力のかんんちぇこく
         If mblnChk_Cancel Or txt13客層From.NnsErrValue Then
-        ElseIf txt13客層From.Text Is Nothing Then
+        ElseIf txt13客層From.Text = Nothing Then
             txt13客層From.Text = CStr(gudt項目Data(13).mlngInitFrom)
             txt13客層From.Focus()
             mblnERR_On = True
@@ -516,7 +514,7 @@ Partial Public Class mFrmSYOHN_Out
         If mblnChk_Cancel Or txt13客層To.NnsErrValue Then
         Else
             '入力のかんんちぇこく
-            If txt13客層To.Text Is Nothing Then
+            If txt13客層To.Text = Nothing Then
                 txt13客層To.Text = CStr(gudt項目Data(13).mlngInitTo)
                 txt13客層To.Focus()
                 mblnERR_On = True
@@ -525,7 +523,7 @@ Partial Public Class mFrmSYOHN_Out
 
             ' The check runs right after an empty To field was filled, so the new default is
             ' compared at once and may send focus back again.
-            If txt13客層From.Text > txt13客層To.Text Then
+            If Val(txt13客層From.Text) > Val(txt13客層To.Text) Then
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
@@ -560,7 +558,7 @@ Partial Public Class mFrmSYOHN_Out
 
         '入力のかんんちぇこく
         If mblnChk_Cancel Or txt14酒級From.NnsErrValue Then
-        ElseIf txt14酒級From.Text Is Nothing Then
+        ElseIf txt14酒級From.Text = Nothing Then
             txt14酒級From.Text = CStr(gudt項目Data(C_酒級).mlngInitFrom)
             txt14酒級From.Focus()
             mblnERR_On = True
@@ -584,14 +582,14 @@ Partial Public Class mFrmSYOHN_Out
         If mblnChk_Cancel Or txt14酒級To.NnsErrValue Then
         Else
             '入力のかんんちぇこく
-            If txt14酒級To.Text Is Nothing Then
+            If txt14酒級To.Text = Nothing Then
                 txt14酒級To.Text = CStr(gudt項目Data(C_酒級).mlngInitTo)
                 txt14酒級To.Focus()
                 mblnERR_On = True
             End If
 
-            ' Text comparison, as for the other range checks.
-            If txt14酒級From.Text > txt14酒級To.Text Then
+            ' Compared as numbers, as for the other code range checks.
+            If Val(txt14酒級From.Text) > Val(txt14酒級To.Text) Then
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
@@ -636,7 +634,7 @@ Partial Public Class mFrmSYOHN_Out
         Else
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt15レジ番号From.NnsErrValue Then
-            ElseIf txt15レジ番号From.Text Is Nothing Then
+            ElseIf txt15レジ番号From.Text = Nothing Then
                 txt15レジ番号From.Text = CStr(gudt項目Data(C_レジ番号).mlngInitFrom)
                 txt15レジ番号From.Focus()
                 mblnERR_On = True
@@ -717,7 +715,7 @@ Partial Public Class mFrmSYOHN_Out
         Else
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt15レジ番号To.NnsErrValue Then
-            ElseIf txt15レジ番号To.Text Is Nothing Then
+            ElseIf txt15レジ番号To.Text = Nothing Then
                 txt15レジ番号To.Text = CStr(gudt項目Data(C_レジ番号).mlngInitTo)
                 txt15レジ番号To.Focus()
                 mblnERR_On = True
@@ -771,9 +769,8 @@ Partial Public Class mFrmSYOHN_Out
             End If
         End If
 
-        ' Runs even when the name step was skipped. The text comparison needs equal-length codes,
-        ' e.g. "0100" against "0099".
-        If txt15レジ番号From.Text > txt15レジ番号To.Text Then
+        ' Runs even when the name step was skipped. The codes are compared as numbers.
+        If Val(txt15レジ番号From.Text) > Val(txt15レジ番号To.Text) Then
             With gobjCommDB
                 If .FncGET_MSG(16, 16) Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
@@ -806,7 +803,7 @@ Partial Public Class mFrmSYOHN_Out
 
         '入力のかんんちぇこく
         If mblnChk_Cancel Or txt16棚番号From.NnsErrValue Then
-        ElseIf txt16棚番号From.Text Is Nothing Then
+        ElseIf txt16棚番号From.Text = Nothing Then
             txt16棚番号From.Text = CStr(gudt項目Data(16).mlngInitFrom)
             txt16棚番号From.Focus()
             mblnERR_On = True

@@ -19,16 +19,15 @@ Partial Public Class mFrmSYOHN_Out
         If mblnChk_Cancel Or txt16棚番号To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt16棚番号To.Text Is Nothing Then
+        If txt16棚番号To.Text = Nothing Then
             ' The stored default is written into the field, and focus stays here so the user sees
             ' the filled value.
             txt16棚番号To.Text = gudt項目Data(16).mlngInitTo
             txt16棚番号To.Focus()
             mblnERR_On = True
         End If
-        ' Compares Text values as strings, so the order is by character, not by number: "9" > "10"
-        ' is True. Values of equal width with leading zeros compare the same either way.
-        If txt16棚番号From.Text > txt16棚番号To.Text Then
+        ' Compares the values as numbers, so 9 to 10 is a valid range.
+        If Val(txt16棚番号From.Text) > Val(txt16棚番号To.Text) Then
             ' The message text is replaced only when the lookup returns True. Otherwise the text
             ' already held in mcntFPstrMsg is shown.
             If gobjCommDB.FncGET_MSG(16, 16) Then CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
@@ -54,7 +53,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt17端末番号From.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt17端末番号From.Text Is Nothing Then
+        If txt17端末番号From.Text = Nothing Then
             txt17端末番号From.Text = gudt項目Data(17).mlngInitFrom
             txt17端末番号From.Focus()
             mblnERR_On = True
@@ -69,12 +68,12 @@ EventExitSub:
         If mblnChk_Cancel Or txt17端末番号To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt17端末番号To.Text Is Nothing Then
+        If txt17端末番号To.Text = Nothing Then
             txt17端末番号To.Text = gudt項目Data(17).mlngInitTo
             txt17端末番号To.Focus()
             mblnERR_On = True
         End If
-        If txt17端末番号From.Text > txt17端末番号To.Text Then
+        If Val(txt17端末番号From.Text) > Val(txt17端末番号To.Text) Then
             If gobjCommDB.FncGET_MSG(16, 16) Then CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             Call CntFP.cntsubFP_Disp(5)
             txt17端末番号To.Focus()
@@ -93,7 +92,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt18区分From.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt18区分From.Text Is Nothing Then
+        If txt18区分From.Text = Nothing Then
             txt18区分From.Text = gudt項目Data(C_区分).mlngInitFrom
             txt18区分From.Focus()
             mblnERR_On = True
@@ -108,12 +107,12 @@ EventExitSub:
         If mblnChk_Cancel Or txt18区分To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt18区分To.Text Is Nothing Then
+        If txt18区分To.Text = Nothing Then
             txt18区分To.Text = gudt項目Data(C_区分).mlngInitTo
             txt18区分To.Focus()
             mblnERR_On = True
         End If
-        If txt18区分From.Text > txt18区分To.Text Then
+        If Val(txt18区分From.Text) > Val(txt18区分To.Text) Then
             If gobjCommDB.FncGET_MSG(16, 16) Then CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             Call CntFP.cntsubFP_Disp(5)
             txt18区分To.Focus()
@@ -132,7 +131,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt19振替区分From.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt19振替区分From.Text Is Nothing Then
+        If txt19振替区分From.Text = Nothing Then
             txt19振替区分From.Text = gudt項目Data(C_振替区分).mlngInitFrom
             txt19振替区分From.Focus()
             mblnERR_On = True
@@ -147,12 +146,12 @@ EventExitSub:
         If mblnChk_Cancel Or txt19振替区分To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt19振替区分To.Text Is Nothing Then
+        If txt19振替区分To.Text = Nothing Then
             txt19振替区分To.Text = gudt項目Data(C_振替区分).mlngInitTo
             txt19振替区分To.Focus()
             mblnERR_On = True
         End If
-        If txt19振替区分From.Text > txt19振替区分To.Text Then
+        If Val(txt19振替区分From.Text) > Val(txt19振替区分To.Text) Then
             If gobjCommDB.FncGET_MSG(16, 16) Then CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             Call CntFP.cntsubFP_Disp(5)
             txt19振替区分To.Focus()
@@ -171,7 +170,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt20伝票番号From.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt20伝票番号From.Text Is Nothing Then
+        If txt20伝票番号From.Text = Nothing Then
             txt20伝票番号From.Text = gudt項目Data(C_伝票番号).mlngInitFrom
             txt20伝票番号From.Focus()
             mblnERR_On = True
@@ -186,12 +185,12 @@ EventExitSub:
         If mblnChk_Cancel Or txt20伝票番号To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt20伝票番号To.Text Is Nothing Then
+        If txt20伝票番号To.Text = Nothing Then
             txt20伝票番号To.Text = gudt項目Data(C_伝票番号).mlngInitTo
             txt20伝票番号To.Focus()
             mblnERR_On = True
         End If
-        If txt20伝票番号From.Text > txt20伝票番号To.Text Then
+        If Val(txt20伝票番号From.Text) > Val(txt20伝票番号To.Text) Then
             If gobjCommDB.FncGET_MSG(16, 16) Then CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             Call CntFP.cntsubFP_Disp(5)
             txt20伝票番号To.Focus()
@@ -210,7 +209,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt21特売From.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt21特売From.Text Is Nothing Then
+        If txt21特売From.Text = Nothing Then
             txt21特売From.Text = gudt項目Data(C_特売).mlngInitFrom
             txt21特売From.Focus()
             mblnERR_On = True
@@ -225,12 +224,12 @@ EventExitSub:
         If mblnChk_Cancel Or txt21特売To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt21特売To.Text Is Nothing Then
+        If txt21特売To.Text = Nothing Then
             txt21特売To.Text = gudt項目Data(C_特売).mlngInitTo
             txt21特売To.Focus()
             mblnERR_On = True
         End If
-        If txt21特売From.Text > txt21特売To.Text Then
+        If Val(txt21特売From.Text) > Val(txt21特売To.Text) Then
             If gobjCommDB.FncGET_MSG(16, 16) Then CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             Call CntFP.cntsubFP_Disp(5)
             txt21特売To.Focus()
@@ -249,7 +248,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt22委託From.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt22委託From.Text Is Nothing Then
+        If txt22委託From.Text = Nothing Then
             txt22委託From.Text = gudt項目Data(22).mlngInitFrom
             txt22委託From.Focus()
             mblnERR_On = True
@@ -264,12 +263,12 @@ EventExitSub:
         If mblnChk_Cancel Or txt22委託To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt22委託To.Text Is Nothing Then
+        If txt22委託To.Text = Nothing Then
             txt22委託To.Text = gudt項目Data(22).mlngInitTo
             txt22委託To.Focus()
             mblnERR_On = True
         End If
-        If txt22委託From.Text > txt22委託To.Text Then
+        If Val(txt22委託From.Text) > Val(txt22委託To.Text) Then
             If gobjCommDB.FncGET_MSG(16, 16) Then CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             Call CntFP.cntsubFP_Disp(5)
             txt22委託To.Focus()
@@ -307,7 +306,7 @@ EventExitSub:
             If mblnChk_Cancel Or txt23移動先店舗From.NnsErrValue Then
                 GoTo EventExitSub
             End If
-            If txt23移動先店舗From.Text Is Nothing Then
+            If txt23移動先店舗From.Text = Nothing Then
                 txt23移動先店舗From.Text = gudt項目Data(C_移動先店舗).mlngInitFrom
                 txt23移動先店舗From.Focus()
                 mblnERR_On = True
@@ -359,7 +358,7 @@ EventExitSub:
             If mblnChk_Cancel Or txt23移動先店舗To.NnsErrValue Then
                 GoTo EventExitSub
             End If
-            If txt23移動先店舗To.Text Is Nothing Then
+            If txt23移動先店舗To.Text = Nothing Then
                 txt23移動先店舗To.Text = gudt項目Data(C_移動先店舗).mlngInitTo
                 txt23移動先店舗To.Focus()
                 mblnERR_On = True
@@ -383,7 +382,7 @@ EventExitSub:
 EventExitSub:
         ' Runs on every path, including a cancel, a control error or the mintHomeFlag path. In the
         ' other To handlers the range check is skipped on those paths.
-        If txt23移動先店舗From.Text > txt23移動先店舗To.Text Then
+        If Val(txt23移動先店舗From.Text) > Val(txt23移動先店舗To.Text) Then
             If gobjCommDB.FncGET_MSG(16, 16) Then CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             Call CntFP.cntsubFP_Disp(5)
             txt23移動先店舗To.Focus()
@@ -402,7 +401,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt24年月From.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt24年月From.Text Is Nothing Then
+        If txt24年月From.Text = Nothing Then
             ' The default is the first six characters of gintSTART_Date, read as year and month:
             ' 12345678 gives 123456, shown as "1234/56".
             txt24年月From.Text = Format(CInt(Mid(gintSTART_Date, 1, 6)), "0000/00")
@@ -419,7 +418,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt24年月To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt24年月To.Text Is Nothing Then
+        If txt24年月To.Text = Nothing Then
             ' Same default as From, so a pair filled only with defaults passes the range check.
             txt24年月To.Text = Format(CInt(Mid(gintSTART_Date, 1, 6)), "0000/00")
             txt24年月To.Focus()
@@ -446,7 +445,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt25伝票日付From.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt25伝票日付From.Text Is Nothing Then
+        If txt25伝票日付From.Text = Nothing Then
             ' gintSTART_Date is formatted with slashes: 12345678 becomes "1234/56/78".
             txt25伝票日付From.Text = Format(gintSTART_Date, "0000/00/00")
             txt25伝票日付From.Focus()
@@ -462,7 +461,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt25伝票日付To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt25伝票日付To.Text Is Nothing Then
+        If txt25伝票日付To.Text = Nothing Then
             txt25伝票日付To.Text = Format(gintSTART_Date, "0000/00/00")
             txt25伝票日付To.Focus()
             mblnERR_On = True
@@ -487,7 +486,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt26入荷日付From.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt26入荷日付From.Text Is Nothing Then
+        If txt26入荷日付From.Text = Nothing Then
             txt26入荷日付From.Text = Format(gintSTART_Date, "0000/00/00")
             txt26入荷日付From.Focus()
             mblnERR_On = True
@@ -502,7 +501,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt26入荷日付To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt26入荷日付To.Text Is Nothing Then
+        If txt26入荷日付To.Text = Nothing Then
             txt26入荷日付To.Text = Format(gintSTART_Date, "0000/00/00")
             txt26入荷日付To.Focus()
             mblnERR_On = True
@@ -526,7 +525,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt27発注日付From.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt27発注日付From.Text Is Nothing Then
+        If txt27発注日付From.Text = Nothing Then
             txt27発注日付From.Text = Format(gintSTART_Date, "0000/00/00")
             txt27発注日付From.Focus()
             mblnERR_On = True
@@ -541,7 +540,7 @@ EventExitSub:
         If mblnChk_Cancel Or txt27発注日付To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt27発注日付To.Text Is Nothing Then
+        If txt27発注日付To.Text = Nothing Then
             txt27発注日付To.Text = Format(gintSTART_Date, "0000/00/00")
             txt27発注日付To.Focus()
             mblnERR_On = True
@@ -602,7 +601,7 @@ EventExitSub:
             GoTo EventExitSub
         End If
         ' Unlike dummy 1, dummy 2 gets defaults from gudt項目Data like the other fields.
-        If txt29ダミー2From.Text Is Nothing Then
+        If txt29ダミー2From.Text = Nothing Then
             txt29ダミー2From.Text = gudt項目Data(C_ダミー2).mlngInitFrom
             txt29ダミー2From.Focus()
             mblnERR_On = True
@@ -617,12 +616,12 @@ EventExitSub:
         If mblnChk_Cancel Or txt29ダミー2To.NnsErrValue Then
             GoTo EventExitSub
         End If
-        If txt29ダミー2To.Text Is Nothing Then
+        If txt29ダミー2To.Text = Nothing Then
             txt29ダミー2To.Text = gudt項目Data(C_ダミー2).mlngInitTo
             txt29ダミー2To.Focus()
             mblnERR_On = True
         End If
-        If txt29ダミー2From.Text > txt29ダミー2To.Text Then
+        If Val(txt29ダミー2From.Text) > Val(txt29ダミー2To.Text) Then
             If gobjCommDB.FncGET_MSG(16, 16) Then CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             Call CntFP.cntsubFP_Disp(5)
             txt29ダミー2To.Focus()

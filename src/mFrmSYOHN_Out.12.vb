@@ -12,7 +12,7 @@ Partial Public Class mFrmSYOHN_Out
         ' The empty branch skips all checks when a cancel was requested or the box already reports
         ' an error.
         If mblnChk_Cancel Or txt30ダミー3From.NnsErrValue = True Then
-        ElseIf txt30ダミー3From.Text Is Nothing Then
+        ElseIf txt30ダミー3From.Text = Nothing Then
             txt30ダミー3From.Text = gudt項目Data(C_ダミー3).mlngInitFrom
             txt30ダミー3From.Focus()
             mblnERR_On = True
@@ -28,7 +28,7 @@ Partial Public Class mFrmSYOHN_Out
         If mblnChk_Cancel Or txt30ダミー3To.NnsErrValue = True Then
         Else
 
-            If txt30ダミー3To.Text Is Nothing Then
+            If txt30ダミー3To.Text = Nothing Then
                 txt30ダミー3To.Text = gudt項目Data(C_ダミー3).mlngInitTo
                 txt30ダミー3To.Focus()
                 mblnERR_On = True
@@ -36,7 +36,7 @@ Partial Public Class mFrmSYOHN_Out
 
             ' From must not be greater than To. Otherwise message 16 is shown and focus returns to
             ' To.
-            If txt30ダミー3From.Text > txt30ダミー3To.Text Then
+            If Val(txt30ダミー3From.Text) > Val(txt30ダミー3To.Text) Then
 
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
@@ -136,13 +136,13 @@ Partial Public Class mFrmSYOHN_Out
             Case 5
                 gintPrintType = 1
                 frmPrint.ShowDialog()
-
+                frmPrint.Dispose()
                 frmPrint = Nothing
 
             Case 6
                 gintPrintType = 2
                 frmPrint.ShowDialog()
-
+                frmPrint.Dispose()
                 frmPrint = Nothing
 
             Case 7
@@ -152,7 +152,7 @@ Partial Public Class mFrmSYOHN_Out
                 If intPDFFileOut_status = 0 Then
                     gintPrintType = 3
                     frmPrint.ShowDialog()
-
+                    frmPrint.Dispose()
                     frmPrint = Nothing
                 End If
 

@@ -15,7 +15,7 @@ Partial Public Class mFrmSYOHN_Out
         txt01日付From.Text = Format(gudt項目Data(C_日付).mlngInitFrom, "0000/00/00")
 
         '===>時間
-        txt02時間From.Text = Format(CType(Mid(gintSTART_Time, 1, 4), Integer), "00:00")
+        txt02時間From.Text = Format(CType(Mid(Format(gintSTART_Time, "000000"), 1, 4), Integer), "00:00")
 
         '===>店舗
         If mintInTenpo = 0 Then
@@ -43,6 +43,7 @@ Partial Public Class mFrmSYOHN_Out
         Else
             ' A store passed into the screen takes priority over the ini setting.
             txt03店舗From.Text = Format(mintInTenpo, "#0")
+            gintTenpo = mintInTenpo
             drTenpo = gdtbTenpo.Rows.Find(mintInTenpo)
             If drTenpo Is Nothing Then
                 lbl03店舗NmFrom.Text = Nothing
@@ -128,7 +129,7 @@ Partial Public Class mFrmSYOHN_Out
         txt01日付To.Text = Format(gudt項目Data(C_日付).mlngInitTo, "0000/00/00")
 
         '===>時間
-        txt02時間To.Text = Format(CType(Mid(gintSTART_Time, 1, 4), Integer), "00:00")
+        txt02時間To.Text = Format(CType(Mid(Format(gintSTART_Time, "000000"), 1, 4), Integer), "00:00")
 
         '===>店舗
         If gintIni店舗 = 99999 Then

@@ -203,8 +203,8 @@ Partial Public Class mFrmSYOHN_Out
                         'テキストフォーマット
                         txt02時間From.NnsMaxByte = gudt項目Data(intCnt1).mintNnsMaxByte
                         txt02時間To.NnsMaxByte = gudt項目Data(intCnt1).mintNnsMaxByte
-                        txt02時間From.NnsMaxByte = gudt項目Data(intCnt1).mintNnsMaxByte
-                        txt02時間To.NnsMaxByte = gudt項目Data(intCnt1).mintNnsMaxByte
+                        txt02時間From.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
+                        txt02時間To.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
                         txt02時間From.Tag = 2
@@ -387,7 +387,7 @@ Partial Public Class mFrmSYOHN_Out
                         txt04大分類To.Top = gudt項目Data(intCnt1).mintPosY
                         cbo04大分類_T.Top = gudt項目Data(intCnt1).mintPosY
                         lbl04大分類NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        ' Here only the note label's Top is set; its Left stays as it was before.
+                        lbl04大分類Note.Left = gudt項目Data(intCnt1).mintPosX + C_Left_FrTx
                         lbl04大分類Note.Top = gudt項目Data(intCnt1).mintPosY + 22
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
@@ -2941,7 +2941,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         'テキストにcmbとtxtのindexをセット
                         txt30ダミー3From.Tag = C_ダミー3
-                        txt30ダミー3From.Tag = C_ダミー3
+                        txt30ダミー3To.Tag = C_ダミー3
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt30ダミー3From.Top Then

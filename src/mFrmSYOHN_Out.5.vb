@@ -62,15 +62,15 @@ Partial Public Class mFrmSYOHN_Out
                 Case 4      '店舗検索
                     If gudt項目Data(3).mintFlag = 1 Then
                         If gudt項目Data(3).mintToTxtFlag = 1 Then
-                            If txt15レジ番号From.Text = txt15レジ番号To.Text Then
-                                .mlngInCond1_From = CLng(txt03店舗From.Text)
-                                .mlngInCond1_To = CLng(txt03店舗To.Text)
+                            If txt03店舗From.Text = txt03店舗To.Text Then
+                                .mlngInCond1_From = Val(txt03店舗From.Text)
+                                .mlngInCond1_To = Val(txt03店舗To.Text)
                             End If
                         Else
                             ' With no To field, the From value is used for both ends, giving a
-                            ' single-value range. CLng throws if the text is empty or not numeric.
-                            .mlngInCond1_From = CLng(txt03店舗From.Text)
-                            .mlngInCond1_To = CLng(txt03店舗From.Text)
+                            ' single-value range. Val reads an empty box as 0.
+                            .mlngInCond1_From = Val(txt03店舗From.Text)
+                            .mlngInCond1_To = Val(txt03店舗From.Text)
                         End If
 
                     End If
@@ -78,12 +78,12 @@ Partial Public Class mFrmSYOHN_Out
                     If gudt項目Data(3).mintFlag = 1 Then
                         If gudt項目Data(3).mintToTxtFlag = 1 Then
                             If txt10商品From.Text = txt10商品To.Text Then
-                                .mlngInCond1_From = CLng(txt03店舗From.Text)
-                                .mlngInCond1_To = CLng(txt03店舗To.Text)
+                                .mlngInCond1_From = Val(txt03店舗From.Text)
+                                .mlngInCond1_To = Val(txt03店舗To.Text)
                             End If
                         Else
-                            .mlngInCond1_From = CLng(txt03店舗From.Text)
-                            .mlngInCond1_To = CLng(txt03店舗From.Text)
+                            .mlngInCond1_From = Val(txt03店舗From.Text)
+                            .mlngInCond1_To = Val(txt03店舗From.Text)
                         End If
                     End If
 
@@ -378,7 +378,10 @@ Partial Public Class mFrmSYOHN_Out
                     strLine &= Format(FncEOSCD_Get(gintTenpo, CLng(Myrow(0))), "#0") & ","
                 End If
                 If fnc有効Flag判定2(intCol) = True Then
-                    strLine &= Myrow(intCol).ToString & ","
+                    ' A value holding a comma or a double quote is quoted, its quotes doubled.
+                    Dim strField As String = Myrow(intCol).ToString
+                    If strField.IndexOfAny(New Char() {","c, """"c}) >= 0 Then strField = """" & strField.Replace("""", """""") & """"
+                    strLine &= strField & ","
                 End If
             Next
 

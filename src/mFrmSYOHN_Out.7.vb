@@ -245,14 +245,15 @@ Partial Public Class mFrmSYOHN_Out
                     mstrSQL_Main &= "      ,SIIRE S3, EOSCD E3" & vbCrLf
                 End If
 
-                ' WHERE is always written. The conditions after it come from the supplier joins,
-                ' the DELDATE filter and mstrSQL_Where.
-                mstrSQL_Main &= "  WHERE " & vbCrLf
+                ' WHERE is always written, with 1 = 1 so that every condition after it can start
+                ' with AND. The conditions come from the supplier joins, the DELDATE filter and
+                ' mstrSQL_Where.
+                mstrSQL_Main &= "  WHERE 1 = 1" & vbCrLf
 
                 If gbln有効(EXC_仕入先1) Then
                     ' The Oracle (+) marks an outer join. A product with no matching supplier or
                     ' EOS code row is still listed, with NULL values that NVL turns into ' ' or 0.
-                    mstrSQL_Main &= "       S1.KAISYA(+) = " & "S.KAISYA" & vbCrLf
+                    mstrSQL_Main &= "   AND S1.KAISYA(+) = " & "S.KAISYA" & vbCrLf
                     mstrSQL_Main &= "   AND S1.CD(+) = " & "S.SIIRE" & vbCrLf
 
                     mstrSQL_Main &= "   AND E1.KAISYA(+) = " & "S.KAISYA" & vbCrLf
@@ -448,15 +449,15 @@ Partial Public Class mFrmSYOHN_Out
 
     Private Sub txt03店舗From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt03店舗From.KeyDown
         ' A store start of 0 is not copied, so the end field keeps its value. AndAlso stops before
-        ' CInt when an earlier test fails.
-        If gudt項目Data(3).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt03店舗From.Text IsNot Nothing AndAlso CInt(txt03店舗From.Text) <> 0 Then
+        ' CInt when an earlier test fails, so an empty start is not converted.
+        If gudt項目Data(3).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt03店舗From.Text <> "" AndAlso CInt(txt03店舗From.Text) <> 0 Then
             txt03店舗To.Text = txt03店舗From.Text
         End If
     End Sub
 
     Private Sub txt04大分類From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt04大分類From.KeyDown
         ' A category start of 0 is not copied, in the same way as the store.
-        If gudt項目Data(4).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt04大分類From.Text IsNot Nothing AndAlso CInt(txt04大分類From.Text) <> 0 Then
+        If gudt項目Data(4).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt04大分類From.Text <> "" AndAlso CInt(txt04大分類From.Text) <> 0 Then
             txt04大分類To.Text = txt04大分類From.Text
         End If
     End Sub

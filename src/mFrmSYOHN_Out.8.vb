@@ -571,9 +571,9 @@ Partial Public Class mFrmSYOHN_Out
             End If
 
         If txt02時間From.Text = Nothing Then
-            ' The first four digits of gintSTART_Time become hours and minutes. For example,
-            ' 123456 gives "1234", which is formatted as "12:34".
-            txt02時間From.Text = Format(CInt(Mid(CStr(gintSTART_Time), 1, 4)), "00:00")
+            ' The hours and minutes of gintSTART_Time (HHmmss). For example, 123456 gives "12:34"
+            ' and 93015 gives "09:30".
+            txt02時間From.Text = Format(CInt(Mid(Format(gintSTART_Time, "000000"), 1, 4)), "00:00")
             Me.txt02時間From.Focus()
             mblnERR_On = True
             mblnChk_Cancel = False
@@ -601,7 +601,7 @@ Partial Public Class mFrmSYOHN_Out
         If txt02時間To.Text = Nothing Then
             ' This uses the same default as the From box, but processing continues afterwards, so
             ' the range check still runs.
-            txt02時間To.Text = Format(CInt(Mid(CStr(gintSTART_Time), 1, 4)), "00:00")
+            txt02時間To.Text = Format(CInt(Mid(Format(gintSTART_Time, "000000"), 1, 4)), "00:00")
             Me.txt02時間To.Focus()
             mblnERR_On = True
             End If

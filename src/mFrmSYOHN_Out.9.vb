@@ -62,7 +62,7 @@ Partial Public Class mFrmSYOHN_Out
 
             ' An empty box gets the default To value for item 3. Focus goes back to the box, and
             ' mblnERR_On is set for this exit.
-            If Me.txt03店舗To.Text Is Nothing Then
+            If Me.txt03店舗To.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt03店舗To.Text = gudt項目Data(3).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt03店舗To.Focus()
@@ -93,13 +93,12 @@ Partial Public Class mFrmSYOHN_Out
         End If
 
 ' Every path reaches this label, including the home-key restore and the cancel skip, so the range
-' check always runs when the To box loses focus. The check compares the two texts as strings, not
-' as numbers. Text order matches numeric order only when both codes have the same width: 00100 and
-' 00250 compare as expected.
+' check always runs when the To box loses focus. The check compares the two codes as numbers, so
+' 5 to 10 is a valid range.
 LostFocus_Out:
 
         '項目の大小チェック
-        If Me.txt03店舗From.Text > Me.txt03店舗To.Text Then
+        If Val(Me.txt03店舗From.Text) > Val(Me.txt03店舗To.Text) Then
             With gobjCommDB
                 ' The panel text is replaced only when FncGET_MSG returns True. Otherwise the
                 ' panel shows the message it already held.
@@ -149,7 +148,7 @@ LostFocus_Out:
 
             ' An empty box gets item 4's default From value from gudt項目Data. The index follows the
             ' item numbers listed at the top of the class.
-            If Me.txt04大分類From.Text Is Nothing Then
+            If Me.txt04大分類From.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt04大分類From.Text = gudt項目Data(4).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt04大分類From.Focus()
@@ -204,7 +203,7 @@ LostFocus_Out:
             'NnsErrValue：エラー（True:エラー 未指定:エラーでない）
             If mblnChk_Cancel = True Or Me.txt04大分類To.NnsErrValue = True Then GoTo LostFocus_Out
 
-            If Me.txt04大分類To.Text Is Nothing Then
+            If Me.txt04大分類To.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt04大分類To.Text = gudt項目Data(4).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt04大分類To.Focus()
@@ -231,7 +230,7 @@ LostFocus_Out:
 LostFocus_Out:
 
         '項目の大小チェック
-        If Me.txt04大分類From.Text > Me.txt04大分類To.Text Then
+        If Val(Me.txt04大分類From.Text) > Val(Me.txt04大分類To.Text) Then
             With gobjCommDB
                 ' Message 16 is shared by every range pair on this screen.
                 If .FncGET_MSG(16, 16) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
@@ -273,7 +272,7 @@ LostFocus_Out:
             'NnsErrValue：エラー（True:エラー 未指定:エラーでない）
             If mblnChk_Cancel = True Or Me.txt05分類From.NnsErrValue = True Then GoTo LostFocus_Out
 
-            If Me.txt05分類From.Text Is Nothing Then
+            If Me.txt05分類From.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt05分類From.Text = gudt項目Data(5).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt05分類From.Focus()
@@ -326,7 +325,7 @@ LostFocus_Out:
             'NnsErrValue：エラー（True:エラー 未指定:エラーでない）
             If mblnChk_Cancel = True Or Me.txt05分類To.NnsErrValue = True Then GoTo LostFocus_Out
 
-            If Me.txt05分類To.Text Is Nothing Then
+            If Me.txt05分類To.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt05分類To.Text = gudt項目Data(5).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt05分類To.Focus()
@@ -349,11 +348,10 @@ LostFocus_Out:
             End If
         End If
 
-' The texts are compared as strings. Section codes of equal width order the same way as their
-' numbers.
+' The codes are compared as numbers.
 LostFocus_Out:
         '項目の大小チェック
-        If Me.txt05分類From.Text > Me.txt05分類To.Text Then
+        If Val(Me.txt05分類From.Text) > Val(Me.txt05分類To.Text) Then
             With gobjCommDB
                 If .FncGET_MSG(16, 16) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
 
@@ -394,7 +392,7 @@ LostFocus_Out:
             'NnsErrValue：エラー（True:エラー 未指定:エラーでない）
             If mblnChk_Cancel = True Or Me.txt06部門From.NnsErrValue = True Then GoTo LostFocus_Out
 
-            If Me.txt06部門From.Text Is Nothing Then
+            If Me.txt06部門From.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt06部門From.Text = gudt項目Data(6).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt06部門From.Focus()
@@ -447,7 +445,7 @@ LostFocus_Out:
             'NnsErrValue：エラー（True:エラー 未指定:エラーでない）
             If mblnChk_Cancel = True Or Me.txt06部門To.NnsErrValue = True Then GoTo LostFocus_Out
 
-            If Me.txt06部門To.Text Is Nothing Then
+            If Me.txt06部門To.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt06部門To.Text = gudt項目Data(6).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt06部門To.Focus()
@@ -473,7 +471,7 @@ LostFocus_Out:
 ' The range check runs here for departments, on every path through this handler.
 LostFocus_Out:
         '項目の大小チェック
-        If Me.txt06部門From.Text > Me.txt06部門To.Text Then
+        If Val(Me.txt06部門From.Text) > Val(Me.txt06部門To.Text) Then
             With gobjCommDB
                 If .FncGET_MSG(16, 16) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
 
@@ -513,7 +511,7 @@ LostFocus_Out:
             'NnsErrValue：エラー（True:エラー 未指定:エラーでない）
             If mblnChk_Cancel = True Or Me.txt07仕入From.NnsErrValue = True Then GoTo LostFocus_Out
 
-            If Me.txt07仕入From.Text Is Nothing Then
+            If Me.txt07仕入From.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt07仕入From.Text = gudt項目Data(7).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt07仕入From.Focus()
@@ -567,7 +565,7 @@ LostFocus_Out:
             'NnsErrValue：エラー（True:エラー 未指定:エラーでない）
             If mblnChk_Cancel = True Or Me.txt07仕入To.NnsErrValue = True Then GoTo LostFocus_Out
 
-            If Me.txt07仕入To.Text Is Nothing Then
+            If Me.txt07仕入To.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt07仕入To.Text = gudt項目Data(7).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt07仕入To.Focus()
@@ -591,12 +589,11 @@ LostFocus_Out:
             End If
         End If
 
-' The texts are compared as strings. Supplier codes of equal width, such as 000100 and 000250,
-' order the same way as their numbers.
+' The codes are compared as numbers.
 LostFocus_Out:
 
         '項目の大小チェック
-        If Me.txt07仕入From.Text > Me.txt07仕入To.Text Then
+        If Val(Me.txt07仕入From.Text) > Val(Me.txt07仕入To.Text) Then
             With gobjCommDB
                 If .FncGET_MSG(16, 16) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
 
@@ -635,7 +632,7 @@ LostFocus_Out:
             'NnsErrValue：エラー（True:エラー 未指定:エラーでない）
             If mblnChk_Cancel = True Or Me.txt08メーカーFrom.NnsErrValue = True Then GoTo LostFocus_Out
 
-            If Me.txt08メーカーFrom.Text Is Nothing Then
+            If Me.txt08メーカーFrom.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt08メーカーFrom.Text = gudt項目Data(8).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt08メーカーFrom.Focus()
@@ -689,7 +686,7 @@ LostFocus_Out:
             'NnsErrValue：エラー（True:エラー 未指定:エラーでない）
             If mblnChk_Cancel = True Or Me.txt08メーカーTo.NnsErrValue = True Then GoTo LostFocus_Out
 
-            If Me.txt08メーカーTo.Text Is Nothing Then
+            If Me.txt08メーカーTo.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt08メーカーTo.Text = gudt項目Data(8).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt08メーカーTo.Focus()
@@ -714,11 +711,10 @@ LostFocus_Out:
             End If
         End If
 
-' The range check runs here for makers. It compares text, so both codes need the same width to
-' order the same way as their numbers.
+' The range check runs here for makers. It compares the codes as numbers.
 LostFocus_Out:
         '項目の大小チェック
-        If Me.txt08メーカーFrom.Text > Me.txt08メーカーTo.Text Then
+        If Val(Me.txt08メーカーFrom.Text) > Val(Me.txt08メーカーTo.Text) Then
             With gobjCommDB
                 If .FncGET_MSG(16, 16) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
 
@@ -758,7 +754,7 @@ LostFocus_Out:
             'NnsErrValue：エラー（True:エラー 未指定:エラーでない）
             If mblnChk_Cancel = True Or Me.txt09クラスFrom.NnsErrValue = True Then GoTo LostFocus_Out
 
-            If Me.txt09クラスFrom.Text Is Nothing Then
+            If Me.txt09クラスFrom.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt09クラスFrom.Text = gudt項目Data(9).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt09クラスFrom.Focus()
@@ -811,7 +807,7 @@ LostFocus_Out:
             'NnsErrValue：エラー（True:エラー 未指定:エラーでない）
             If mblnChk_Cancel = True Or Me.txt09クラスTo.NnsErrValue = True Then GoTo LostFocus_Out
 
-            If Me.txt09クラスTo.Text Is Nothing Then
+            If Me.txt09クラスTo.Text = Nothing Then
                 'データが入力されていない時
                 Me.txt09クラスTo.Text = gudt項目Data(9).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt09クラスTo.Focus()
@@ -838,7 +834,7 @@ LostFocus_Out:
 ' The range check runs here for classes, after the home restore, the cancel skip or the lookup.
 LostFocus_Out:
         '項目の大小チェック
-        If Me.txt09クラスFrom.Text > Me.txt09クラスTo.Text Then
+        If Val(Me.txt09クラスFrom.Text) > Val(Me.txt09クラスTo.Text) Then
 
             With gobjCommDB
                 If .FncGET_MSG(16, 16) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1

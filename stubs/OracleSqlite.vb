@@ -195,8 +195,6 @@ Namespace clsCommDB
                                       ByVal lstCond As List(Of String), ByVal lstOuter As List(Of Boolean))
 
             Dim strCond As String = strSQL.Substring(posFrom, posTo - posFrom).Trim
-            ' "WHERE AND ..." leaves an empty first piece.
-            If strCond = "" Then Exit Sub
             lstCond.Add(strCond)
             lstOuter.Add(fncOuterMark(strSQL, intLevel, posFrom, posTo))
 

@@ -80,6 +80,31 @@ Public Class SettingsLookupTests
     End Sub
 
     <Fact>
+    Public Sub Mode_0_without_supplier_1_lists_and_writes_the_EOS_code_of_the_passed_store()
+        Ui.Run(Sub()
+                   Prepare(options:={{73, 1}}, extra:={"INSERT INTO EOSCD VALUES (1, 1, 0, 4902, 777)"})
+                   gintTenpo = 0
+                   Dim db = OpenDb()
+                   Dim flags(gintMax画面項目) As Boolean
+                   For i = 1 To gintMax画面項目
+                       flags(i) = (i <> EXC_仕入先1)
+                   Next
+                   Dim strFile = Path.Combine(Dir, "CSV", "lookup.csv")
+                   File.Delete(strFile)
+                   Using w As New DialogWatcher With {.SaveFileName = strFile}
+                       Dim frm As New mFrmSYOHN_Out With {.CommDB = db, .mintInMode = 0, .mintInKaisya = 1, .mintInTenpo = 1, .mintInMaster = 10, .mblnIn有効 = flags}
+                       Show(frm)
+                       Assert.Equal("4901,4902,4903,4904", GridCodes(frm))
+                       Ui.PressKey(frm, 8)
+                       Dim lines = File.ReadAllLines(strFile, Text.Encoding.GetEncoding("Shift_JIS"))
+                       Assert.Equal("777", lines.Single(Function(l) l.StartsWith("4902,")).Split(","c)(2))
+                       frm.Close()
+                   End Using
+                   db.mcnnMate.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Mode_0_hands_back_the_chosen_product_on_F12()
         Ui.Run(Sub()
                    Prepare()

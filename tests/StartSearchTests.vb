@@ -35,6 +35,32 @@ Public Class StartSearchTests
     End Sub
 
     <Fact>
+    Public Sub An_empty_store_box_takes_Enter_and_Home()
+        Ui.Run(Sub()
+                   Prepare(int処理店舗:=99999, int店舗:=0)
+                   Using w As New DialogWatcher
+                       w.OnForm = Function(f As Form)
+                                      If TypeOf f IsNot FrmMASTER_GET.FRM_MASGET Then Return False
+                                      f.Close()
+                                      Return True
+                                  End Function
+                       Dim frm = StartForm()
+                       Dim box = Ui.Ctl(Of TextBox)(frm, "txt03店舗From")
+                       Dim onKeyDown = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                       Dim toBox = Ui.Ctl(Of TextBox)(frm, "txt03店舗To")
+                       Dim strTo = toBox.Text
+                       box.Text = ""
+                       onKeyDown.Invoke(box, {New KeyEventArgs(Keys.Return)})
+                       Assert.Equal(strTo, toBox.Text)
+                       onKeyDown.Invoke(frm, {New KeyEventArgs(Keys.Home)})
+                       Ui.Pump()
+                       Assert.Contains("FRM_MASGET", w.Seen)
+                       frm.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Each_condition_narrows_the_rows()
         Ui.Run(Sub()
                    Prepare()
@@ -91,6 +117,14 @@ Public Class StartSearchTests
                    Dim fp = Ui.Ctl(Of cntFkeyPanel86.cntFkeyPanel86)(frm, "CntFP")
                    Assert.Equal("範囲の開始が終了より大きくなっています。", fp.mcntFPstrMsg)
                    Assert.Same(toBox, frm.ActiveControl)
+                   '桁の少ない開始も数で比べる
+                   toBox.Text = "10" : fromBox.Focus() : Ui.Pump()
+                   Assert.Equal("", fp.mcntFPstrMsg)
+                   Assert.Same(fromBox, frm.ActiveControl)
+                   '空けて離れると初期値に戻る
+                   fromBox.Text = "" : toBox.Focus() : Ui.Pump()
+                   Assert.Equal("0", fromBox.Text)
+                   Assert.Same(fromBox, frm.ActiveControl)
                    frm.Close()
                End Sub)
     End Sub
@@ -169,8 +203,11 @@ Public Class StartSearchTests
                    Prepare()
                    Dim frm = StartForm()
                    SetText(frm, "txt06部門To", "1")
+                   '9 時 30 分 15 秒に起動していた
+                   gintSTART_Time = 93015
                    Ui.PressKey(frm, 3)
                    Assert.Equal("9999", Ui.Ctl(Of TextBox)(frm, "txt06部門To").Text)
+                   Assert.Equal("09:30", Ui.Ctl(Of TextBox)(frm, "txt02時間From").Text)
                    Assert.Equal("", GridCodes(frm))
                    Assert.False(FkeyEnabled(frm, 5))
                    Ui.PressKey(frm, 1)
