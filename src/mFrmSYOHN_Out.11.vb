@@ -380,8 +380,8 @@ EventExitSub:
         End If
 
 EventExitSub:
-        ' Runs on every path, including a cancel, a control error or the mintHomeFlag path. In the
-        ' other To handlers the range check is skipped on those paths.
+        ' Runs on every path, including a cancel, a control error or the mintHomeFlag path, as in
+        ' the store To handler.
         If Val(txt23移動先店舗From.Text) > Val(txt23移動先店舗To.Text) Then
             If gobjCommDB.FncGET_MSG(16, 16) Then CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             Call CntFP.cntsubFP_Disp(5)
