@@ -79,21 +79,27 @@ Public Class SettingsLookupTests
                End Sub)
     End Sub
 
+    ''' <summary>モード 0（会社 1・店舗 1 の商品検索）を intOff の列だけ外して開く</summary>
+    Private Shared Function ShowLookup(ByVal db As clsCommDB.mclsCommDB, ByVal intOff As Integer) As mFrmSYOHN_Out
+        Dim flags(gintMax画面項目) As Boolean
+        For i = 1 To gintMax画面項目
+            flags(i) = (i <> intOff)
+        Next
+        Dim frm As New mFrmSYOHN_Out With {.CommDB = db, .mintInMode = 0, .mintInKaisya = 1, .mintInTenpo = 1, .mintInMaster = 10, .mblnIn有効 = flags}
+        Show(frm)
+        Return frm
+    End Function
+
     <Fact>
     Public Sub Mode_0_without_supplier_1_lists_and_writes_the_EOS_code_of_the_passed_store()
         Ui.Run(Sub()
                    Prepare(options:={{73, 1}}, extra:={"INSERT INTO EOSCD VALUES (1, 1, 0, 4902, 777)"})
                    gintTenpo = 0
                    Dim db = OpenDb()
-                   Dim flags(gintMax画面項目) As Boolean
-                   For i = 1 To gintMax画面項目
-                       flags(i) = (i <> EXC_仕入先1)
-                   Next
                    Dim strFile = Path.Combine(Dir, "CSV", "lookup.csv")
                    File.Delete(strFile)
                    Using w As New DialogWatcher With {.SaveFileName = strFile}
-                       Dim frm As New mFrmSYOHN_Out With {.CommDB = db, .mintInMode = 0, .mintInKaisya = 1, .mintInTenpo = 1, .mintInMaster = 10, .mblnIn有効 = flags}
-                       Show(frm)
+                       Dim frm = ShowLookup(db, EXC_仕入先1)
                        Assert.Equal("4901,4902,4903,4904", GridCodes(frm))
                        Ui.PressKey(frm, 8)
                        Dim lines = File.ReadAllLines(strFile, Text.Encoding.GetEncoding("Shift_JIS"))
@@ -109,12 +115,7 @@ Public Class SettingsLookupTests
         Ui.Run(Sub()
                    Prepare()
                    Dim db = OpenDb()
-                   Dim flags(gintMax画面項目) As Boolean
-                   For i = 1 To gintMax画面項目
-                       flags(i) = (i <> EXC_併売ｺｰﾄﾞ)
-                   Next
-                   Dim frm As New mFrmSYOHN_Out With {.CommDB = db, .mintInMode = 0, .mintInKaisya = 1, .mintInTenpo = 1, .mintInMaster = 10, .mblnIn有効 = flags}
-                   Show(frm)
+                   Dim frm = ShowLookup(db, EXC_併売ｺｰﾄﾞ)
                    Assert.Equal("商品マスタ検索（　一覧表示　）", Ui.Ctl(Of Label)(frm, "lblTITLE").Text)
                    Assert.Equal("4901,4902,4903,4904", GridCodes(frm))
                    Assert.True(FkeyEnabled(frm, 12))
