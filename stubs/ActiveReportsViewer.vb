@@ -1,5 +1,5 @@
 ' Plain stand-in for ActiveReports, a commercial report engine that no package registry serves:
-' the viewer control. Written from its caller, src/mFrmRptPrint.vb (src/mFrmSYOHN_Out.13.vb only
+' the viewer control. Written from its caller, src/mFrmRptPrint.vb (src/mFrmSYOHN_Out.Grid.vb only
 ' imports this namespace). It shows the pages of a ReportDocument one at a time, scaled to the
 ' control's width, with buttons (and PageUp / PageDown) for the previous and next page.
 

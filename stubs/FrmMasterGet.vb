@@ -1,6 +1,6 @@
 ' Stand-in for FrmMASTER_GET.FRM_MASGET (gFrmMs_Get), the master search dialog of a company
 ' library that no package registry serves. Written from its callers in src/ (Load in
-' mFrmSYOHN_Out.2.vb, subHome_Key_Down in mFrmSYOHN_Out.5.vb).
+' mFrmSYOHN_Out.Load.vb, subHome_Key_Down in mFrmSYOHN_Out.HomeKeyCsv.vb).
 '
 ' Master numbers (mintInMaster) this dialog lists, code CD and name NM of company mintInKaisya:
 '    4 = 店舗     TENPO

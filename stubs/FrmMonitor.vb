@@ -1,5 +1,5 @@
 ' Stand-in for the monitor form of cls共通処理 (gFrmモニター明細), a company library that no
-' package registry serves. Its one caller, Load in mFrmSYOHN_Out.2.vb, only hands it the
+' package registry serves. Its one caller, Load in mFrmSYOHN_Out.Load.vb, only hands it the
 ' connection; the program never shows it.
 
 Imports Mono.Data.Sqlite

@@ -1,5 +1,5 @@
 ' Stand-in for the password dialog of cls共通処理 (gobjPassWord), a company library that no
-' package registry serves. Written from its caller, FrmSYOHN_Out___.vb: ShowDialog, then
+' package registry serves. Written from its caller, FrmSYOHN_Out_設定.vb: ShowDialog, then
 ' mintPassWord holds what was typed as a number (digits only, at most 9, so 0 to 999999999), or
 ' C_入力なし when nothing of that kind was given or the dialog was cancelled or closed. No super
 ' password equals C_入力なし (clsCommDB reads a missing or negative one as -1).
