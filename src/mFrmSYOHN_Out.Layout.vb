@@ -9,7 +9,7 @@ Partial Public Class mFrmSYOHN_Out
         gHeaderTitle = RTrim(gudt項目Data(0).mstrMemo1)
 
         'Y座標設定用変数初期化
-        intStartLine = CInt(780) '画面最下部
+        intStartLine = 780 '画面最下部
         ' intStartLine starts at 780 and intEndLine at 0, so the first counted control replaces
         ' both. Each later control can only lower the top mark or raise the bottom mark.
         intEndLine = 0
@@ -19,7 +19,7 @@ Partial Public Class mFrmSYOHN_Out
         For intCnt1 = 1 To C_ダミー3
             'どの項目を使用するか否か
             Select Case intCnt1
-                Case 1
+                Case C_日付
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -42,7 +42,7 @@ Partial Public Class mFrmSYOHN_Out
                         lbl01日付NmTo.Top = gudt項目Data(intCnt1).mintPosY
                         ' The note label shares the From box's Left and sits 22 below the row, in
                         ' space that the header range does not include.
-                        lbl01日付Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl01日付Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         ' A row at tab index 1 always claims mTxtBox, whatever gintIni店舗 holds. A
                         ' later row at index 3 can still replace it when gintIni店舗 is neither 0
@@ -60,8 +60,6 @@ Partial Public Class mFrmSYOHN_Out
 
                         'タブインデックス
                         txt01日付From.TabIndex = gudt項目Data(intCnt1).mintIndex
-                        ' CBool turns 0 into False and any other value into True, so any nonzero
-                        ' mintTabStop makes both boxes tab stops.
                         txt01日付From.TabStop = CBool(gudt項目Data(intCnt1).mintTabStop)
                         ' The To box takes its tab index even when mintToTxtFlag leaves it hidden.
                         ' A hidden box is skipped when tabbing, so the gap in the order is
@@ -105,14 +103,12 @@ Partial Public Class mFrmSYOHN_Out
                         'テキストフォーマット
                         txt01日付From.NnsMaxByte = gudt項目Data(intCnt1).mintNnsMaxByte
                         txt01日付To.NnsMaxByte = gudt項目Data(intCnt1).mintNnsMaxByte
-                        ' MaxLength receives the same number as NnsMaxByte, so the character limit
-                        ' never exceeds that value.
                         txt01日付From.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
                         txt01日付To.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt01日付From.Tag = 1
-                        txt01日付To.Tag = 1
+                        txt01日付From.Tag = C_日付
+                        txt01日付To.Tag = C_日付
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt01日付From.Top Then
@@ -128,7 +124,7 @@ Partial Public Class mFrmSYOHN_Out
 
                 ' The time row is laid out like the date row. It has no combos, and its name is
                 ' not trimmed.
-                Case 2
+                Case C_時間
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -147,10 +143,8 @@ Partial Public Class mFrmSYOHN_Out
                         lbl02時間から.Top = gudt項目Data(intCnt1).mintPosY
                         txt02時間To.Top = gudt項目Data(intCnt1).mintPosY
                         lbl02時間NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl02時間Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl02時間Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
-                        ' The condition is written as 99999 Or 0 here and as 0 Or 99999 in the
-                        ' date row. Both read the same way.
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt02時間From
                         ElseIf gudt項目Data(intCnt1).mintIndex = 3 Then
@@ -207,8 +201,8 @@ Partial Public Class mFrmSYOHN_Out
                         txt02時間To.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt02時間From.Tag = 2
-                        txt02時間To.Tag = 2
+                        txt02時間From.Tag = C_時間
+                        txt02時間To.Tag = C_時間
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt02時間From.Top Then
@@ -222,7 +216,7 @@ Partial Public Class mFrmSYOHN_Out
 
                 ' The store row is the only row whose initial value and enabled state depend on
                 ' the startup store variables.
-                Case 3
+                Case C_店舗
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -248,7 +242,7 @@ Partial Public Class mFrmSYOHN_Out
                         cbo03店舗_T.Top = gudt項目Data(intCnt1).mintPosY
                         txt03店舗To.Top = gudt項目Data(intCnt1).mintPosY
                         lbl03店舗NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl03店舗Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl03店舗Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         ' The store row claims mTxtBox only when gintIni店舗 is 0 or 99999 and its
                         ' own tab index is 1. Otherwise its boxes are disabled below, and another
@@ -283,8 +277,6 @@ Partial Public Class mFrmSYOHN_Out
                         lbl03店舗NmFrom.Enabled = True
                         'ToTextフラグ
                         If gudt項目Data(intCnt1).mintToTxtFlag = 1 Then
-                            ' The To side of the store row includes its combo, which follows the
-                            ' ToText flag like the text box.
                             lbl03店舗から.Visible = True
                             cbo03店舗_T.Visible = True
                             txt03店舗To.Visible = True
@@ -312,9 +304,8 @@ Partial Public Class mFrmSYOHN_Out
                             lbl03店舗Note.Text = gudt項目Data(intCnt1).mstrNoteContents
                         End If
 
-                        ' This must stay after the ToText and Note blocks. Those blocks set
-                        ' Enabled = True on the same text boxes and combos, and running this
-                        ' earlier would let them re-enable the store inputs.
+                        ' This must stay after the blocks above, which set Enabled = True on these text
+                        ' boxes and combos.
                         If (gintIni店舗 = 99999 Or gintIni店舗 = 0) = False Then
                             txt03店舗From.Enabled = False
                             txt03店舗To.Enabled = False
@@ -324,8 +315,6 @@ Partial Public Class mFrmSYOHN_Out
 
                         '***Add 2012/01/10 起動時処理対象店舗コードを初期値とする
                         If gintIni処理店舗 = 99999 Then
-                            ' CStr of a numeric init value never gives an empty string, so an init
-                            ' value of 0 shows as "0" in the box.
                             txt03店舗From.Text = CStr(gudt項目Data(intCnt1).mlngInitFrom)
                             txt03店舗To.Text = CStr(gudt項目Data(intCnt1).mlngInitTo)
                             cbo03店舗_F.Text = CStr(gudt項目Data(intCnt1).mlngInitFrom)
@@ -342,14 +331,12 @@ Partial Public Class mFrmSYOHN_Out
                         txt03店舗To.NnsMaxByte = gudt項目Data(intCnt1).mintNnsMaxByte
                         txt03店舗From.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
                         txt03店舗To.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
-                        ' The combos take the same length limit as the text boxes, so typing into
-                        ' either gives the same cap.
                         cbo03店舗_F.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
                         cbo03店舗_T.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt03店舗From.Tag = 3
-                        txt03店舗To.Tag = 3
+                        txt03店舗From.Tag = C_店舗
+                        txt03店舗To.Tag = C_店舗
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt03店舗From.Top Then
@@ -363,9 +350,8 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Rows 4 to 9 pair each text box with a combo on both sides and write the initial
-                ' range into both.
-                Case 4
+                ' Rows 4 to 9 pair each text box with a combo on both sides.
+                Case C_大分類
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -388,7 +374,7 @@ Partial Public Class mFrmSYOHN_Out
                         cbo04大分類_T.Top = gudt項目Data(intCnt1).mintPosY
                         lbl04大分類NmTo.Top = gudt項目Data(intCnt1).mintPosY
                         lbl04大分類Note.Left = gudt項目Data(intCnt1).mintPosX + C_Left_FrTx
-                        lbl04大分類Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl04大分類Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt04大分類From
@@ -430,7 +416,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         'Noteフラグ
                         If gudt項目Data(intCnt1).mintNoteFlag = 1 Then
-                            ' With a note, this row hides every input, leaving only the item label
+                            ' With a note, this row hides every input, leaving the item label, から
                             ' and the note.
                             lbl04大分類Note.Visible = True
                             lbl04大分類Note.Enabled = True
@@ -465,8 +451,8 @@ Partial Public Class mFrmSYOHN_Out
                         cbo04大分類_T.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt04大分類From.Tag = 4
-                        txt04大分類To.Tag = 4
+                        txt04大分類From.Tag = C_大分類
+                        txt04大分類To.Tag = C_大分類
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt04大分類From.Top Then
@@ -478,8 +464,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 4, with its own Tag 5.
-                Case 5
+                Case C_分類
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -502,7 +487,7 @@ Partial Public Class mFrmSYOHN_Out
                         txt05分類To.Top = gudt項目Data(intCnt1).mintPosY
                         cbo05分類_T.Top = gudt項目Data(intCnt1).mintPosY
                         lbl05分類NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl05分類Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl05分類Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt05分類From
@@ -575,8 +560,8 @@ Partial Public Class mFrmSYOHN_Out
                         cbo05分類_T.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt05分類From.Tag = 5
-                        txt05分類To.Tag = 5
+                        txt05分類From.Tag = C_分類
+                        txt05分類To.Tag = C_分類
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt05分類From.Top Then
@@ -588,8 +573,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 4, with Tag 6.
-                Case 6
+                Case C_部門
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -612,7 +596,7 @@ Partial Public Class mFrmSYOHN_Out
                         txt06部門To.Top = gudt項目Data(intCnt1).mintPosY
                         cbo06部門_T.Top = gudt項目Data(intCnt1).mintPosY
                         lbl06部門NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl06部門Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl06部門Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt06部門From
@@ -686,8 +670,8 @@ Partial Public Class mFrmSYOHN_Out
                         cbo06部門_T.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt06部門From.Tag = 6
-                        txt06部門To.Tag = 6
+                        txt06部門From.Tag = C_部門
+                        txt06部門To.Tag = C_部門
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt06部門From.Top Then
@@ -700,7 +684,7 @@ Partial Public Class mFrmSYOHN_Out
                     End If
 
                 ' Same layout as row 4, but only the text boxes receive initial values.
-                Case 7
+                Case C_仕入
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -723,7 +707,7 @@ Partial Public Class mFrmSYOHN_Out
                         txt07仕入To.Top = gudt項目Data(intCnt1).mintPosY
                         cbo07仕入_T.Top = gudt項目Data(intCnt1).mintPosY
                         lbl07仕入NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl07仕入Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl07仕入Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt07仕入From
@@ -791,8 +775,8 @@ Partial Public Class mFrmSYOHN_Out
                         cbo07仕入_T.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt07仕入From.Tag = 7
-                        txt07仕入To.Tag = 7
+                        txt07仕入From.Tag = C_仕入
+                        txt07仕入To.Tag = C_仕入
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt07仕入From.Top Then
@@ -804,8 +788,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 4, with Tag 8.
-                Case 8
+                Case C_メーカー
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -828,7 +811,7 @@ Partial Public Class mFrmSYOHN_Out
                         txt08メーカーTo.Top = gudt項目Data(intCnt1).mintPosY
                         cbo08メーカー_T.Top = gudt項目Data(intCnt1).mintPosY
                         lbl08メーカーNmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl08メーカーNote.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl08メーカーNote.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt08メーカーFrom
@@ -898,8 +881,8 @@ Partial Public Class mFrmSYOHN_Out
                         cbo08メーカー_T.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt08メーカーFrom.Tag = 8
-                        txt08メーカーTo.Tag = 8
+                        txt08メーカーFrom.Tag = C_メーカー
+                        txt08メーカーTo.Tag = C_メーカー
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt08メーカーFrom.Top Then
@@ -911,8 +894,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 4, with Tag 9.
-                Case 9
+                Case C_クラス
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -935,7 +917,7 @@ Partial Public Class mFrmSYOHN_Out
                         txt09クラスTo.Top = gudt項目Data(intCnt1).mintPosY
                         cbo09クラス_T.Top = gudt項目Data(intCnt1).mintPosY
                         lbl09クラスNmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl09クラスNote.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl09クラスNote.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt09クラスFrom
@@ -1006,8 +988,8 @@ Partial Public Class mFrmSYOHN_Out
                         cbo09クラス_T.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt09クラスFrom.Tag = 9
-                        txt09クラスTo.Tag = 9
+                        txt09クラスFrom.Tag = C_クラス
+                        txt09クラスTo.Tag = C_クラス
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt09クラスFrom.Top Then
@@ -1021,7 +1003,7 @@ Partial Public Class mFrmSYOHN_Out
 
                 ' From row 10 on, rows have no combos: only the label, text boxes, name labels, から
                 ' label and note.
-                Case 10
+                Case C_商品
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -1040,7 +1022,7 @@ Partial Public Class mFrmSYOHN_Out
                         lbl10商品から.Top = gudt項目Data(intCnt1).mintPosY
                         txt10商品To.Top = gudt項目Data(intCnt1).mintPosY
                         lbl10商品NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl10商品Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl10商品Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt10商品From
@@ -1087,16 +1069,12 @@ Partial Public Class mFrmSYOHN_Out
                             lbl10商品NmTo.Enabled = False
                         End If
 
-                        ' CStr writes a zero init value as "0", so an unset range shows as 0 to 0
-                        ' rather than blank.
                         txt10商品From.Text = CStr(gudt項目Data(intCnt1).mlngInitFrom)
                         txt10商品To.Text = CStr(gudt項目Data(intCnt1).mlngInitTo)
 
                         'テキストフォーマット
                         txt10商品From.NnsMaxByte = gudt項目Data(intCnt1).mintNnsMaxByte
                         txt10商品To.NnsMaxByte = gudt項目Data(intCnt1).mintNnsMaxByte
-                        ' The To box gets the same limit as the From box, so both ends of the
-                        ' range accept the same length.
                         txt10商品From.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
                         txt10商品To.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
@@ -1114,9 +1092,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' From this row on, the name and note labels are positioned after the text boxes.
-                ' The order does not matter, since each control is set on its own.
-                Case 11
+                Case C_担当
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -1139,9 +1115,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl11担当NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl11担当NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        ' The note label again sits 22 below the row and shares the From box's
-                        ' Left.
-                        lbl11担当Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl11担当Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt11担当From
@@ -1200,8 +1174,8 @@ Partial Public Class mFrmSYOHN_Out
                         txt11担当To.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt11担当From.Tag = 11
-                        txt11担当To.Tag = 11
+                        txt11担当From.Tag = C_担当
+                        txt11担当To.Tag = C_担当
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt11担当From.Top Then
@@ -1213,8 +1187,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag 12.
-                Case 12
+                Case C_顧客
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -1235,7 +1208,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl12顧客NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl12顧客NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl12顧客Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl12顧客Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt12顧客From
@@ -1292,8 +1265,8 @@ Partial Public Class mFrmSYOHN_Out
                         txt12顧客To.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt12顧客From.Tag = 12
-                        txt12顧客To.Tag = 12
+                        txt12顧客From.Tag = C_顧客
+                        txt12顧客To.Tag = C_顧客
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt12顧客From.Top Then
@@ -1305,8 +1278,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag 13.
-                Case 13
+                Case C_客層
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -1327,7 +1299,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl13客層NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl13客層NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl13客層Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl13客層Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt13客層From
@@ -1384,8 +1356,8 @@ Partial Public Class mFrmSYOHN_Out
                         txt13客層To.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt13客層From.Tag = 13
-                        txt13客層To.Tag = 13
+                        txt13客層From.Tag = C_客層
+                        txt13客層To.Tag = C_客層
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt13客層From.Top Then
@@ -1397,8 +1369,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag C_酒級.
-                Case 14
+                Case C_酒級
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -1419,7 +1390,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl14酒級NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl14酒級NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl14酒級Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl14酒級Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt14酒級From
@@ -1489,8 +1460,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag C_レジ番号.
-                Case 15
+                Case C_レジ番号
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -1511,7 +1481,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl15レジ番号NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl15レジ番号NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl15レジ番号Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl15レジ番号Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt15レジ番号From
@@ -1583,8 +1553,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 10, with Tag 16.
-                Case 16
+                Case C_棚番号
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -1603,7 +1572,7 @@ Partial Public Class mFrmSYOHN_Out
                         lbl16棚番号から.Top = gudt項目Data(intCnt1).mintPosY
                         txt16棚番号To.Top = gudt項目Data(intCnt1).mintPosY
                         lbl16棚番号NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl16棚番号Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl16棚番号Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt16棚番号From
@@ -1660,8 +1629,8 @@ Partial Public Class mFrmSYOHN_Out
                         txt16棚番号To.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt16棚番号From.Tag = 16
-                        txt16棚番号To.Tag = 16
+                        txt16棚番号From.Tag = C_棚番号
+                        txt16棚番号To.Tag = C_棚番号
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt16棚番号From.Top Then
@@ -1673,8 +1642,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag 17.
-                Case 17
+                Case C_端末番号
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -1695,7 +1663,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl17端末番号NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl17端末番号NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl17端末番号Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl17端末番号Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt17端末番号From
@@ -1752,8 +1720,8 @@ Partial Public Class mFrmSYOHN_Out
                         txt17端末番号To.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt17端末番号From.Tag = 17
-                        txt17端末番号To.Tag = 17
+                        txt17端末番号From.Tag = C_端末番号
+                        txt17端末番号To.Tag = C_端末番号
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt17端末番号From.Top Then
@@ -1765,8 +1733,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag C_区分.
-                Case 18
+                Case C_区分
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -1787,7 +1754,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl18区分NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl18区分NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl18区分Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl18区分Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt18区分From
@@ -1857,8 +1824,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag C_振替区分.
-                Case 19
+                Case C_振替区分
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -1879,7 +1845,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl19振替区分NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl19振替区分NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl19振替区分Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl19振替区分Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt19振替区分From
@@ -1949,8 +1915,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag C_伝票番号.
-                Case 20
+                Case C_伝票番号
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -1971,7 +1936,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl20伝票番号NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl20伝票番号NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl20伝票番号Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl20伝票番号Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt20伝票番号From
@@ -2041,8 +2006,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag C_特売.
-                Case 21
+                Case C_特売
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -2063,7 +2027,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl21特売NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl21特売NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl21特売Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl21特売Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt21特売From
@@ -2133,8 +2097,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag 22.
-                Case 22
+                Case C_委託
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -2155,7 +2118,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl22委託NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl22委託NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl22委託Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl22委託Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt22委託From
@@ -2213,8 +2176,8 @@ Partial Public Class mFrmSYOHN_Out
                         txt22委託To.MaxLength = gudt項目Data(intCnt1).mintNnsMaxByte
 
                         'テキストにcmbとtxtのindexをセット
-                        txt22委託From.Tag = 22
-                        txt22委託To.Tag = 22
+                        txt22委託From.Tag = C_委託
+                        txt22委託To.Tag = C_委託
 
                         'Y座標制限用（一番上のYと一番下のY）
                         If intStartLine > txt22委託From.Top Then
@@ -2228,7 +2191,7 @@ Partial Public Class mFrmSYOHN_Out
 
                 ' Same layout as row 11, with Tag C_移動先店舗. It does not share the gintIni店舗
                 ' handling of row 3.
-                Case 23
+                Case C_移動先店舗
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -2249,7 +2212,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl23移動先店舗NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl23移動先店舗NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl23移動先店舗Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl23移動先店舗Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt23移動先店舗From
@@ -2319,8 +2282,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag C_年月.
-                Case 24
+                Case C_年月
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -2341,7 +2303,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl24年月NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl24年月NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl24年月Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl24年月Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt24年月From
@@ -2411,8 +2373,7 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                ' Same layout as row 11, with Tag C_伝票日付.
-                Case 25
+                Case C_伝票日付
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -2433,7 +2394,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl25伝票日付NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl25伝票日付NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl25伝票日付Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl25伝票日付Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt25伝票日付From
@@ -2505,7 +2466,7 @@ Partial Public Class mFrmSYOHN_Out
                     End If
 
                 ' This row writes no initial text, so its boxes keep what they held before.
-                Case 26
+                Case C_入荷日付
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -2526,7 +2487,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl26入荷日付NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl26入荷日付NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl26入荷日付Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl26入荷日付Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt26入荷日付From
@@ -2594,7 +2555,7 @@ Partial Public Class mFrmSYOHN_Out
                     End If
 
                 ' This row writes no initial text either, so its boxes keep what they held before.
-                Case 27
+                Case C_発注日付
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -2615,7 +2576,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl27発注日付NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl27発注日付NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl27発注日付Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl27発注日付Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt27発注日付From
@@ -2683,7 +2644,7 @@ Partial Public Class mFrmSYOHN_Out
                     End If
 
                 ' Row 28 differs from the others by widening its From box below.
-                Case 28
+                Case C_ダミー1
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
                         '位置をセット
@@ -2696,8 +2657,6 @@ Partial Public Class mFrmSYOHN_Out
                         lbl28ダミー1NmTo.Left = gudt項目Data(intCnt1).mintPosX + C_Left_ToNm
                         lbl28ダミー1Note.Left = gudt項目Data(intCnt1).mintPosX + C_Left_FrTx
 
-                        ' The From box width is 305 plus the から label width. Example: with the
-                        ' label 20 wide, the box becomes 325 wide.
                         txt28ダミー1From.Width = 305 + lbl28ダミー1から.Width
 
                         lbl28ダミー1.Top = gudt項目Data(intCnt1).mintPosY
@@ -2706,7 +2665,7 @@ Partial Public Class mFrmSYOHN_Out
                         lbl28ダミー1から.Top = gudt項目Data(intCnt1).mintPosY
                         txt28ダミー1To.Top = gudt項目Data(intCnt1).mintPosY
                         lbl28ダミー1NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl28ダミー1Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl28ダミー1Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt28ダミー1From
@@ -2717,8 +2676,6 @@ Partial Public Class mFrmSYOHN_Out
                         End If
                         'タブインデックス
                         txt28ダミー1From.TabIndex = gudt項目Data(intCnt1).mintIndex
-                        ' Row 28 takes its tab order from mintIndex like the other rows, even with
-                        ' its widened From box.
                         txt28ダミー1From.TabStop = CBool(gudt項目Data(intCnt1).mintTabStop)
                         txt28ダミー1To.TabIndex = gudt項目Data(intCnt1).mintIndex + 1
                         txt28ダミー1To.TabStop = CBool(gudt項目Data(intCnt1).mintTabStop)
@@ -2776,7 +2733,7 @@ Partial Public Class mFrmSYOHN_Out
                     End If
 
                 ' Same layout as row 11, with Tag C_ダミー2 and no initial text.
-                Case 29
+                Case C_ダミー2
                     '項目
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
@@ -2797,7 +2754,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl29ダミー2NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl29ダミー2NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl29ダミー2Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl29ダミー2Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt29ダミー2From
@@ -2865,7 +2822,7 @@ Partial Public Class mFrmSYOHN_Out
                     End If
 
                 ' Same layout as row 11, with no initial text.
-                Case 30
+                Case C_ダミー3
                     If gudt項目Data(intCnt1).mintFlag = 1 Then
 
                         '位置をセット
@@ -2885,7 +2842,7 @@ Partial Public Class mFrmSYOHN_Out
 
                         lbl30ダミー3NmFrom.Top = gudt項目Data(intCnt1).mintPosY
                         lbl30ダミー3NmTo.Top = gudt項目Data(intCnt1).mintPosY
-                        lbl30ダミー3Note.Top = gudt項目Data(intCnt1).mintPosY + 22
+                        lbl30ダミー3Note.Top = gudt項目Data(intCnt1).mintPosY + C_Top_Note
 
                         If gudt項目Data(intCnt1).mintIndex = 1 Then
                             mTxtBox = txt30ダミー3From
@@ -2947,7 +2904,6 @@ Partial Public Class mFrmSYOHN_Out
                         If intStartLine > txt30ダミー3From.Top Then
                             intStartLine = txt30ダミー3From.Top
                         End If
-                        ' Row 30 counts in the header range like any other flagged row.
                         If intEndLine < txt30ダミー3From.Top + txt30ダミー3From.Height Then
                             intEndLine = txt30ダミー3From.Top + txt30ダミー3From.Height
                         End If
@@ -2965,7 +2921,7 @@ Partial Public Class mFrmSYOHN_Out
 
             Select Case intCnt3
 
-                Case 1
+                Case C_ラジオボタン1
 
                     '項目
                     If gudtラジオボタン項目Data(intCnt3).mintFlag = 1 Then
@@ -2987,8 +2943,6 @@ Partial Public Class mFrmSYOHN_Out
                         End If
                         'ラジオ②
                         If gudtラジオボタン項目Data(intCnt3).mintRbnFlag2 = 1 Then
-                            ' The second button of group 1 is named rbn2_1; the trailing digit is
-                            ' the group and the leading digit is the button.
                             rbn2_1.Text = gudtラジオボタン項目Data(intCnt3).mstrRbnNm2
                             rbn2_1.Enabled = True
                             rbn2_1.Visible = True
@@ -2999,15 +2953,13 @@ Partial Public Class mFrmSYOHN_Out
                             rbn3_1.Enabled = True
                             rbn3_1.Visible = True
                         End If
-                        ' The fourth button follows the same flag rule as the first three.
                         If gudtラジオボタン項目Data(intCnt3).mintRbnFlag4 = 1 Then
                             rbn4_1.Text = gudtラジオボタン項目Data(intCnt3).mstrRbnNm4
                             rbn4_1.Enabled = True
                             rbn4_1.Visible = True
                         End If
 
-                        ' SetBounds replaces the location and size in one call. It must come
-                        ' before the range check below, which reads Top and Height.
+                        ' SetBounds must come before the range check below, which reads Top and Height.
                         gbxMain1.SetBounds(gudtラジオボタン項目Data(intCnt3).mintLocationX, gudtラジオボタン項目Data(intCnt3).mintLocationY, gudtラジオボタン項目Data(intCnt3).mintSizeWidth, gudtラジオボタン項目Data(intCnt3).mintSizeHeight)
 
                         'Y座標制限用（一番上のYと一番下のY）
@@ -3020,13 +2972,11 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
 
-                Case 2
+                Case C_ラジオボタン2
 
                     '項目
                     If gudtラジオボタン項目Data(intCnt3).mintFlag = 1 Then
 
-                        ' Group 2 sets its caption before making the box visible; group 1 does it
-                        ' the other way round. Both end in the same state.
                         gbxMain2.Text = gudtラジオボタン項目Data(intCnt3).mstrGbxNm
                         gbxMain2.Visible = True
                         gbxMain2.Enabled = True
@@ -3041,7 +2991,6 @@ Partial Public Class mFrmSYOHN_Out
                         End If
                         'ラジオ②
                         If gudtラジオボタン項目Data(intCnt3).mintRbnFlag2 = 1 Then
-                            ' The buttons of group 2 mirror group 1, with names ending in _2.
                             rbn2_2.Text = gudtラジオボタン項目Data(intCnt3).mstrRbnNm2
                             rbn2_2.Enabled = True
                             rbn2_2.Visible = True
@@ -3053,7 +3002,6 @@ Partial Public Class mFrmSYOHN_Out
                             rbn3_2.Visible = True
                         End If
 
-                        ' The fourth button of group 2 shows only when mintRbnFlag4 is 1.
                         If gudtラジオボタン項目Data(intCnt3).mintRbnFlag4 = 1 Then
                             rbn4_2.Text = gudtラジオボタン項目Data(intCnt3).mstrRbnNm4
                             rbn4_2.Enabled = True
