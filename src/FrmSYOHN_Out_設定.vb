@@ -25,11 +25,10 @@ Public Class FrmSYOHN_Out_設定
 
         'ファンクションキー適用条件設定
         CntFP.mcntFPintF_FUNC(F終了) = True
-        ' Index 1 here has the same value as F終了.
-        CntFP.mcntFPstrL_NAME(1) = "F" & F終了
+        CntFP.mcntFPstrL_NAME(F終了) = "F" & F終了
         CntFP.mcntFPstrB_NAME(F終了) = "終了"
-        CntFP.mcntFPcolBColor(1) = Color.LightCoral
-        CntFP.mcntFPcolFColor(1) = Color.Black
+        CntFP.mcntFPcolBColor(F終了) = Color.LightCoral
+        CntFP.mcntFPcolFColor(F終了) = Color.Black
 
         CntFP.mcntFPintF_FUNC(F中止) = True
         CntFP.mcntFPstrL_NAME(F中止) = "F" & F中止
@@ -66,12 +65,12 @@ Public Class FrmSYOHN_Out_設定
 
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
         Select Case e
-            Case 1
+            Case F終了
                 '終了
                 Me.Close()
-            Case 3
+            Case F中止
                 '中止
-            Case 12
+            Case F実行
                 '実行
         End Select
     End Sub

@@ -4,7 +4,7 @@ Option Explicit On
 ''' <summary>
 ''' 印刷フォーム（F5 表示・F6 即印字・F7 ＰＤＦ）。帳票 rptSYOHN_Out に gDBTable を流し、
 ''' gintPrintType で出力先を選ぶ：1 プレビュー（閉じるまで表示）、2 gstriniプリンターへ印刷して閉じる、
-''' 3 gobjCommDB.mstrCSV_Write_File_Name（subPDFFile_Out で選ばれたファイル）へＰＤＦを書いて閉じる。
+''' 3 gobjCommDB.mstrCSV_Write_File_Name（fncPDFFile_Out で選ばれたファイル）へＰＤＦを書いて閉じる。
 ''' </summary>
 Public Class mFrmRptPrint
 

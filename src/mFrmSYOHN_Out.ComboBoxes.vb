@@ -24,7 +24,7 @@ Partial Public Class mFrmSYOHN_Out
             ' the list at 220, 30 wide, the list becomes 100 to 250, 150 wide.
             .SetBounds(txt08メーカーFrom.Left, .Top, intSaveMakerLeft - txt08メーカーFrom.Left + .Size.Width, .Height)
             ' At most ten rows show before the list scrolls.
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -70,7 +70,7 @@ Partial Public Class mFrmSYOHN_Out
             intSaveMakerLeft = .Left
             intSaveMakerSize = .Width
             .SetBounds(txt08メーカーTo.Left, .Top, intSaveMakerLeft - txt08メーカーTo.Left + .Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -120,7 +120,7 @@ Partial Public Class mFrmSYOHN_Out
             ' Same widening as the maker list: from the supplier code box to the list's own right
             ' edge.
             .SetBounds(txt07仕入From.Left, .Top, intSaveSiireLeft - txt07仕入From.Left + .Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -159,7 +159,7 @@ Partial Public Class mFrmSYOHN_Out
             intSaveSiireLeft = .Left
             intSaveSiireSize = .Width
             .SetBounds(txt07仕入To.Left, .Top, intSaveSiireLeft - txt07仕入To.Left + .Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -209,7 +209,7 @@ Partial Public Class mFrmSYOHN_Out
             intSaveBunriLeft = .Left
             intSaveBunriSize = .Width
             .SetBounds(txt05分類From.Left, .Top, intSaveBunriLeft - txt05分類From.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -246,7 +246,7 @@ Partial Public Class mFrmSYOHN_Out
             intSaveBunriLeft = .Left
             intSaveBunriSize = .Width
             .SetBounds(txt05分類To.Left, .Top, intSaveBunriLeft - txt05分類To.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -293,7 +293,7 @@ Partial Public Class mFrmSYOHN_Out
             intSaveDbnriLeft = .Left
             intsaveDbnriSize = .Width
             .SetBounds(txt04大分類From.Left, .Top, intSaveDbnriLeft - txt04大分類From.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -330,7 +330,7 @@ Partial Public Class mFrmSYOHN_Out
             intSaveDbnriLeft = .Left
             intsaveDbnriSize = .Width
             .SetBounds(txt04大分類To.Left, .Top, intSaveDbnriLeft - txt04大分類To.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -380,7 +380,7 @@ Partial Public Class mFrmSYOHN_Out
             intSaveTenpoLeft = .Left
             intSaveTenpoSize = .Width
             .SetBounds(txt03店舗From.Left, .Top, intSaveTenpoLeft - txt03店舗From.Left + .Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -419,7 +419,7 @@ Partial Public Class mFrmSYOHN_Out
             intSaveTenpoLeft = .Left
             intSaveTenpoSize = .Width
             .SetBounds(txt03店舗To.Left, .Top, intSaveTenpoLeft - txt03店舗To.Left + .Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 

@@ -5,8 +5,7 @@ Partial Public Class mFrmSYOHN_Out
     Private Function fnc有効Flag判定2(ByVal intCol As Integer) As Boolean
 
         ' The column is chosen by its position in gDBTable. intCol must be a valid index of
-        ' gDBTable.Columns, or the indexer throws. The flag used is the constant's value, not its
-        ' name, so C_ダミー3 (30) governs TEIKA.
+        ' gDBTable.Columns, or the indexer throws.
         Select Case gDBTable.Columns(intCol).ColumnName
 
             Case "CD"
@@ -31,7 +30,7 @@ Partial Public Class mFrmSYOHN_Out
 
             Case "CLASS"
                 'クラス
-                If gbln有効(C_商品) Then Return True
+                If gbln有効(10) Then Return True
 
             Case "BUMON"
                 '部門コード
@@ -43,7 +42,7 @@ Partial Public Class mFrmSYOHN_Out
 
             Case "TEIKA"
                 '定価
-                If gbln有効(C_ダミー3) Then Return True
+                If gbln有効(30) Then Return True
 
             Case "IDKIN"
                 '基準原価
@@ -51,7 +50,7 @@ Partial Public Class mFrmSYOHN_Out
 
             Case "URITAX"
                 '売上率
-                If gbln有効(C_レジ番号) Then Return True
+                If gbln有効(15) Then Return True
 
             Case "SIRTAX"
                 '仕入率
@@ -63,38 +62,38 @@ Partial Public Class mFrmSYOHN_Out
 
             Case "SETKUB"
                 '単品区分
-                If gbln有効(C_区分) Then Return True
+                If gbln有効(18) Then Return True
 
             Case "MIX"
                 If gbln有効(22) Then Return True
 
             Case "TANABAN"
                 '棚番
-                If gbln有効(C_移動先店舗) Then Return True
+                If gbln有効(23) Then Return True
 
             Case "SYUKYU"
                 '出荷日数
-                If gbln有効(C_伝票日付) Then Return True
+                If gbln有効(25) Then Return True
 
             Case "DOSUU"
                 '入荷日数
-                If gbln有効(C_入荷日付) Then Return True
+                If gbln有効(26) Then Return True
 
             Case "YOURYOU"
                 '容量
-                If gbln有効(C_発注日付) Then Return True
+                If gbln有効(27) Then Return True
 
             Case "IRISUU"
                 '入数
-                If gbln有効(C_ダミー1) Then Return True
+                If gbln有効(28) Then Return True
 
             Case "TANI"
                 '単位
-                If gbln有効(C_ダミー2) Then Return True
+                If gbln有効(29) Then Return True
 
             Case "TANTO"
                 '担当者番号
-                If gbln有効(C_年月) Then Return True
+                If gbln有効(24) Then Return True
 
             Case "REPOT"
                 'レポート対象
@@ -216,7 +215,7 @@ Partial Public Class mFrmSYOHN_Out
 
             Case "SSIZE"
                 'サイズ(管理)
-                If gbln有効(C_酒級) Then Return True
+                If gbln有効(14) Then Return True
 
             Case "COLONO"
                 '色番
@@ -240,14 +239,14 @@ Partial Public Class mFrmSYOHN_Out
 
             Case "NKUBN1"
                 '発注区分１
-                If gbln有効(C_振替区分) Then Return True
+                If gbln有効(19) Then Return True
 
             Case "NKUBN2"
                 '発注区分２
-                If gbln有効(C_伝票番号) Then Return True
+                If gbln有効(20) Then Return True
 
             Case "PBAISU"
-                If gbln有効(C_特売) Then Return True
+                If gbln有効(21) Then Return True
 
             Case "KIKAKCD1"
                 '企画コード1
@@ -326,77 +325,75 @@ Partial Public Class mFrmSYOHN_Out
     End Function
 
     Private Sub txt03店舗From_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt03店舗From.DoubleClick
-        ' The tag equals the two-digit prefix of the field name, for example txt03 gives 3 and
-        ' txt23 gives 23. Keep the two in step when adding a field.
-        intTag = 3
+        intTag = C_店舗
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt03店舗To_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt03店舗To.DoubleClick
-        intTag = 3
+        intTag = C_店舗
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt04大分類From_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt04大分類From.DoubleClick
-        intTag = 4
+        intTag = C_大分類
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt04大分類To_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt04大分類To.DoubleClick
-        intTag = 4
+        intTag = C_大分類
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt05分類From_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt05分類From.DoubleClick
-        intTag = 5
+        intTag = C_分類
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt05分類To_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt05分類To.DoubleClick
-        intTag = 5
+        intTag = C_分類
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt06部門From_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt06部門From.DoubleClick
-        intTag = 6
+        intTag = C_部門
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt06部門To_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt06部門To.DoubleClick
-        intTag = 6
+        intTag = C_部門
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt07仕入From_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt07仕入From.DoubleClick
-        intTag = 7
+        intTag = C_仕入
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt07仕入To_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt07仕入To.DoubleClick
 
 
-        intTag = 7
+        intTag = C_仕入
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt08メーカーFrom_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt08メーカーFrom.DoubleClick
-        intTag = 8
+        intTag = C_メーカー
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt08メーカーTo_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt08メーカーTo.DoubleClick
-        intTag = 8
+        intTag = C_メーカー
         subHome_Key_Down(intTag)
     End Sub
 
 
     Private Sub txt09クラスFrom_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt09クラスFrom.DoubleClick
-        intTag = 9
+        intTag = C_クラス
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt09クラスTo_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt09クラスTo.DoubleClick
-        intTag = 9
+        intTag = C_クラス
         subHome_Key_Down(intTag)
     End Sub
 
@@ -411,22 +408,22 @@ Partial Public Class mFrmSYOHN_Out
     End Sub
 
     Private Sub txt11担当From_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt11担当From.DoubleClick
-        intTag = 11
+        intTag = C_担当
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt11担当To_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt11担当To.DoubleClick
-        intTag = 11
+        intTag = C_担当
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt12顧客From_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt12顧客From.DoubleClick
-        intTag = 12
+        intTag = C_顧客
         subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt12顧客To_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt12顧客To.DoubleClick
-        intTag = 12
+        intTag = C_顧客
         subHome_Key_Down(intTag)
     End Sub
 

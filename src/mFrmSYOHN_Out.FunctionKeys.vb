@@ -62,12 +62,10 @@ Partial Public Class mFrmSYOHN_Out
     End Sub
 
     ''' <summary>
-    ''' Returns the write status, where 0 means the file was written. Each status shows its own
-    ''' message: 0 uses 29, 1 uses 21, 2 uses 22, and any other value uses 20. The C_ constants
-    ''' serve here only as those message numbers.
+    ''' Returns the save dialog's status, where 0 means a file name was chosen. Each status shows
+    ''' its own message: 0 uses 29, 1 uses 21, 2 uses 22, and any other value uses 20.
     ''' </summary>
-    Private Function subPDFFile_Out() As Integer
-        Dim strPDFfile_name As String
+    Private Function fncPDFFile_Out() As Integer
 
         With gobjCommDB
             'ファイル出力
@@ -80,18 +78,17 @@ Partial Public Class mFrmSYOHN_Out
             .mstrCSV_Write_Filter = "PDFファイル(*.pdf)|*.PDF"
             .mstrCSV_Write_Filter_Chk = ".PDF"
             .pfcCSV_Write_Main()
-            strPDFfile_name = .mstrCSV_Write_File_Name
-            subPDFFile_Out = .mintCSV_Write_Status
+            fncPDFFile_Out = .mintCSV_Write_Status
 
             Select Case .mintCSV_Write_Status
                 Case 0 '完了
 
-                    If .FncGET_MSG(C_ダミー2, C_ダミー2) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+                    If .FncGET_MSG(29, 29) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
                     CntFP.cntsubFP_Disp(5) 'ファンクションSET
 
                 Case 1 'キャンセル
 
-                    If .FncGET_MSG(C_特売, C_特売) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+                    If .FncGET_MSG(21, 21) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
                     CntFP.cntsubFP_Disp(5) 'ファンクションSET
 
                 Case 2 'ファイル名空白
@@ -101,7 +98,7 @@ Partial Public Class mFrmSYOHN_Out
 
                 Case Else
 
-                    If .FncGET_MSG(C_伝票番号, C_伝票番号) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
+                    If .FncGET_MSG(20, 20) = True Then CntFP.mcntFPstrMsg = .mstrMsg_1
                     CntFP.cntsubFP_Disp(5)    'ファンクションSET
 
             End Select
@@ -114,7 +111,6 @@ Partial Public Class mFrmSYOHN_Out
         ' One print form serves F5, F6 and F7, and gintPrintType tells it which output to make: 1,
         ' 2 or 3.
         Dim frmPrint As New mFrmRptPrint
-        Dim intPDFFileOut_status As Integer
 
         gcntFP = CntFP
 
@@ -122,7 +118,7 @@ Partial Public Class mFrmSYOHN_Out
         gcntFP.cntsubFP_Disp(6)
 
         Select Case e
-            Case 1
+            Case F終了
                 ' The connection is closed only if it was opened, and it is closed before the
                 ' form.
                 If gblnDBOpen Then
@@ -130,44 +126,42 @@ Partial Public Class mFrmSYOHN_Out
                 End If
                 Me.Close()
 
-            Case 3
+            Case F中止
                 sub画面初期化()
 
-            Case 5
+            Case F印刷
                 gintPrintType = 1
                 frmPrint.ShowDialog()
                 frmPrint.Dispose()
                 frmPrint = Nothing
 
-            Case 6
+            Case F即印刷
                 gintPrintType = 2
                 frmPrint.ShowDialog()
                 frmPrint.Dispose()
                 frmPrint = Nothing
 
-            Case 7
-                ' The PDF output runs only when the file write returned 0. A cancel, a blank name
-                ' or a failure skips it.
-                intPDFFileOut_status = subPDFFile_Out()
-                If intPDFFileOut_status = 0 Then
+            Case FＰＤＦ
+                ' The PDF output runs only when a file name was chosen. A cancel, a name that is
+                ' not a PDF or a failure skips it.
+                If fncPDFFile_Out() = 0 Then
                     gintPrintType = 3
                     frmPrint.ShowDialog()
                     frmPrint.Dispose()
                     frmPrint = Nothing
                 End If
 
-            Case 8
+            Case FＣＳＶ
                 subＣＳＶ書出処理()
 
-            Case 11
+            Case F検索
                 sub検索処理()
 
-            Case 12
+            Case F選択
                 subOutData_Set()
-                ' Set only by F12, and only after subOutData_Set has returned.
                 mblnOutFlag = True             'フラグセット
 
-            Case 17
+            Case F設定
                 '設定（無効で始まる画面なので ShowDialog はできない。パスワードが合えば有効になる）
                 Dim frm設定 As New FrmSYOHN_Out_設定
                 frm設定.Show(Me)
@@ -203,8 +197,7 @@ Partial Public Class mFrmSYOHN_Out
             ' fixed. With the text box Left 100, combo Left 160 and Width 40, the bounds become
             ' Left 100 and Width 100, so the right edge stays at 200.
             .SetBounds(txt09クラスFrom.Left, .Top, intSaveClassLeft - txt09クラスFrom.Left + .Size.Width, .Height)
-            ' C_商品 (10) is used here only as the number of visible list rows.
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -249,7 +242,7 @@ Partial Public Class mFrmSYOHN_Out
             intSaveClassLeft = .Left
             intSaveClassSize = .Width
             .SetBounds(txt09クラスTo.Left, .Top, intSaveClassLeft - txt09クラスTo.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -286,7 +279,7 @@ Partial Public Class mFrmSYOHN_Out
     Public Sub subコンボボックスデータ設定()
 
         '店舗
-        If gudt項目Data(3).mintFlag = 1 Then
+        If gudt項目Data(C_店舗).mintFlag = 1 Then
             With cbo03店舗_F
                 .DataSource = gdtbTenpo
                 .DisplayMember = "NM"
@@ -299,7 +292,7 @@ Partial Public Class mFrmSYOHN_Out
         End If
 
         '大分類
-        If gudt項目Data(4).mintFlag = 1 Then
+        If gudt項目Data(C_大分類).mintFlag = 1 Then
             With cbo04大分類_F
                 .DataSource = gdtbDbnri
                 .DisplayMember = "NM"
@@ -312,7 +305,7 @@ Partial Public Class mFrmSYOHN_Out
         End If
 
         '分類
-        If gudt項目Data(5).mintFlag = 1 Then
+        If gudt項目Data(C_分類).mintFlag = 1 Then
             With cbo05分類_F
                 .DataSource = gdtbBunri
                 .DisplayMember = "NM"
@@ -325,7 +318,7 @@ Partial Public Class mFrmSYOHN_Out
         End If
 
         '部門
-        If gudt項目Data(6).mintFlag = 1 Then
+        If gudt項目Data(C_部門).mintFlag = 1 Then
             With cbo06部門_F
                 .DataSource = gdtbBumon
                 .DisplayMember = "NM"
@@ -338,7 +331,7 @@ Partial Public Class mFrmSYOHN_Out
         End If
 
         '仕入
-        If gudt項目Data(7).mintFlag = 1 Then
+        If gudt項目Data(C_仕入).mintFlag = 1 Then
             With cbo07仕入_F
                 .DataSource = gdtbSiire
                 .DisplayMember = "NM"
@@ -351,7 +344,7 @@ Partial Public Class mFrmSYOHN_Out
         End If
 
         'メーカー
-        If gudt項目Data(8).mintFlag = 1 Then
+        If gudt項目Data(C_メーカー).mintFlag = 1 Then
             With cbo08メーカー_F
                 .DataSource = gdtbMaker
                 .DisplayMember = "NM"
@@ -364,7 +357,7 @@ Partial Public Class mFrmSYOHN_Out
         End If
 
         'クラス
-        If gudt項目Data(9).mintFlag = 1 Then
+        If gudt項目Data(C_クラス).mintFlag = 1 Then
             With cbo09クラス_F
                 .DataSource = gdtbClass
                 .DisplayMember = "NM"

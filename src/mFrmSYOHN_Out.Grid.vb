@@ -163,10 +163,10 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DefaultCellStyle.Alignment = MiddleLeft 'ボディの位置調整
                     End If
                 Case "CLASS"
-                    ' The same constant can be a flag index in one branch and a heading index in
-                    ' another. C_商品 is CLASS's flag and IDKIN's heading, so the two arrays are not
+                    ' The same number can be a flag index in one branch and a heading index in
+                    ' another. 10 is CLASS's flag and IDKIN's heading, so the two arrays are not
                     ' aligned entry for entry.
-                    If gbln有効(C_商品) = True Then
+                    If gbln有効(10) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "CLASS"
@@ -205,7 +205,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DefaultCellStyle.Alignment = MiddleCenter 'ボディの位置調整
                     End If
                 Case "TEIKA"
-                    If gbln有効(C_ダミー3) = True Then
+                    If gbln有効(30) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "TEIKA"
@@ -230,12 +230,12 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
                         colDGVCol.DefaultCellStyle.Format = "\\#,##0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_商品)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(10)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
                 Case "URITAX"
-                    If gbln有効(C_レジ番号) = True Then
+                    If gbln有効(15) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "URITAX"
@@ -275,7 +275,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DefaultCellStyle.Alignment = MiddleCenter 'ボディの位置調整
                     End If
                 Case "SETKUB"
-                    If gbln有効(C_区分) = True Then
+                    If gbln有効(18) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "SETKUB"
@@ -283,7 +283,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 50
                         colDGVCol.DefaultCellStyle.Format = "0"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_酒級)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(14)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleCenter 'ボディの位置調整
                     End If
@@ -298,12 +298,12 @@ Partial Public Class mFrmSYOHN_Out
                         ' "000" pads to three digits: 7 shows as "007". A longer value is not cut,
                         ' so 1234 shows as "1234".
                         colDGVCol.DefaultCellStyle.Format = "000"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_レジ番号)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(15)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleCenter 'ボディの位置調整
                     End If
                 Case "TANABAN"
-                    If gbln有効(C_移動先店舗) = True Then
+                    If gbln有効(23) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "TANABAN"
@@ -317,7 +317,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DefaultCellStyle.Alignment = MiddleCenter 'ボディの位置調整
                     End If
                 Case "SYUKYU"
-                    If gbln有効(C_伝票日付) = True Then
+                    If gbln有効(25) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "SYUKYU"
@@ -330,7 +330,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DefaultCellStyle.Alignment = MiddleCenter 'ボディの位置調整
                     End If
                 Case "DOSUU"
-                    If gbln有効(C_入荷日付) = True Then
+                    If gbln有効(26) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "DOSUU"
@@ -339,12 +339,12 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.Width = 40
                         ' Always two decimals: 5 shows as "5.00" and 12.3 as "12.30".
                         colDGVCol.DefaultCellStyle.Format = "#0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_区分)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(18)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
                 Case "YOURYOU"
-                    If gbln有効(C_発注日付) = True Then
+                    If gbln有効(27) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "YOURYOU"
@@ -353,12 +353,12 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.Width = 60
                         ' Thousands separator with two decimals: 1500 shows as "1,500.00".
                         colDGVCol.DefaultCellStyle.Format = "#,##0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_振替区分)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(19)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
                 Case "IRISUU"
-                    If gbln有効(C_ダミー1) = True Then
+                    If gbln有効(28) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "IRISUU"
@@ -366,12 +366,12 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 60
                         colDGVCol.DefaultCellStyle.Format = "#,##0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_伝票番号)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(20)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
                 Case "TANI"
-                    If gbln有効(C_ダミー2) = True Then
+                    If gbln有効(29) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "TANI"
@@ -379,12 +379,12 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 60
                         colDGVCol.DefaultCellStyle.Format = "#0"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_特売)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(21)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
                 Case "TANTO"
-                    If gbln有効(C_年月) = True Then
+                    If gbln有効(24) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "TANTO"
@@ -405,7 +405,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 60
                         colDGVCol.DefaultCellStyle.Format = "0000"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_移動先店舗)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(23)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleCenter 'ボディの位置調整
                     End If
@@ -423,7 +423,7 @@ Partial Public Class mFrmSYOHN_Out
                         ' Six-digit pad: 42 shows as "000042". A value with more than six digits
                         ' prints in full.
                         colDGVCol.DefaultCellStyle.Format = "000000"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_年月)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(24)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleCenter 'ボディの位置調整
                     End If
@@ -435,7 +435,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "SIIRENM1"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 120
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_伝票日付)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(25)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleLeft 'ボディの位置調整
                     End If
@@ -449,7 +449,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.Width = 100
                         ' Fourteen-digit pad: 123 shows as "00000000000123".
                         colDGVCol.DefaultCellStyle.Format = "00000000000000"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_入荷日付)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(26)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleCenter 'ボディの位置調整
                     End If
@@ -462,7 +462,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
                         colDGVCol.DefaultCellStyle.Format = "\\#,##0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_発注日付)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(27)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
@@ -475,7 +475,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
                         colDGVCol.DefaultCellStyle.Format = "\\#,##0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_ダミー1)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(28)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
@@ -488,7 +488,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
                         colDGVCol.DefaultCellStyle.Format = "\\#,##0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_ダミー2)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(29)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
@@ -501,7 +501,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
                         colDGVCol.DefaultCellStyle.Format = "\\#,##0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_ダミー3)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(30)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
@@ -540,7 +540,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
                         colDGVCol.DefaultCellStyle.Format = "\\#,##0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_発注_T)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(33)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
@@ -553,7 +553,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
                         colDGVCol.DefaultCellStyle.Format = "\\#,##0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_売上_T)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(34)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
@@ -578,7 +578,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "SIIRENM2"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 120
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_仕入_T)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(36)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleLeft 'ボディの位置調整
                     End If
@@ -604,7 +604,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
                         colDGVCol.DefaultCellStyle.Format = "\\#,##0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_移動_T)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(38)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
@@ -617,7 +617,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
                         colDGVCol.DefaultCellStyle.Format = "\\#,##0.00"
-                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(C_棚卸_T)
+                        colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(39)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
@@ -764,7 +764,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DefaultCellStyle.Alignment = MiddleCenter 'ボディの位置調整
                     End If
                 Case "SSIZE"
-                    If gbln有効(C_酒級) = True Then
+                    If gbln有効(14) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "SSIZE"
@@ -842,7 +842,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
                 Case "NKUBN1"
-                    If gbln有効(C_振替区分) = True Then
+                    If gbln有効(19) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "NKUBN1"
@@ -855,7 +855,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
                 Case "NKUBN2"
-                    If gbln有効(C_伝票番号) = True Then
+                    If gbln有効(20) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "NKUBN2"
@@ -868,7 +868,7 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DefaultCellStyle.Alignment = MiddleRight 'ボディの位置調整
                     End If
                 Case "PBAISU"
-                    If gbln有効(C_特売) = True Then
+                    If gbln有効(21) = True Then
                         colDGVCol = New DataGridViewTextBoxColumn
                         'ボディへのカラム設定
                         colDGVCol.Name = "PBAISU"

@@ -23,25 +23,25 @@ Partial Public Class mFrmSYOHN_Out
 
     Private Sub subChangeState(ByVal mode As Integer)
 
-        ' Fkey(3) follows the mode: False for 0, True for anything else.
+        ' Fkey(F中止) follows the mode: False for 0, True for anything else.
         If mode = 0 Then
-            Fkey(3) = False
+            Fkey(F中止) = False
         Else
-            Fkey(3) = True
+            Fkey(F中止) = True
         End If
 
 
         ' Keys 5–8 take the opposite value of gbln有効(0).
         If gbln有効(0) = False Then
-            Fkey(5) = True
-            Fkey(6) = True
-            Fkey(7) = True
-            Fkey(8) = True
+            Fkey(F印刷) = True
+            Fkey(F即印刷) = True
+            Fkey(FＰＤＦ) = True
+            Fkey(FＣＳＶ) = True
         Else
-            Fkey(5) = False
-            Fkey(6) = False
-            Fkey(7) = False
-            Fkey(8) = False
+            Fkey(F印刷) = False
+            Fkey(F即印刷) = False
+            Fkey(FＰＤＦ) = False
+            Fkey(FＣＳＶ) = False
         End If
 
         ' Called only after all flags are set.
@@ -60,8 +60,8 @@ Partial Public Class mFrmSYOHN_Out
         With gFrmMs_Get
             Select Case Key
                 Case 4      '店舗検索
-                    If gudt項目Data(3).mintFlag = 1 Then
-                        If gudt項目Data(3).mintToTxtFlag = 1 Then
+                    If gudt項目Data(C_店舗).mintFlag = 1 Then
+                        If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                             If txt03店舗From.Text = txt03店舗To.Text Then
                                 .mlngInCond1_From = Val(txt03店舗From.Text)
                                 .mlngInCond1_To = Val(txt03店舗To.Text)
@@ -75,8 +75,8 @@ Partial Public Class mFrmSYOHN_Out
 
                     End If
                 Case 10     '商品検索
-                    If gudt項目Data(3).mintFlag = 1 Then
-                        If gudt項目Data(3).mintToTxtFlag = 1 Then
+                    If gudt項目Data(C_店舗).mintFlag = 1 Then
+                        If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                             If txt10商品From.Text = txt10商品To.Text Then
                                 .mlngInCond1_From = Val(txt03店舗From.Text)
                                 .mlngInCond1_To = Val(txt03店舗To.Text)
@@ -420,39 +420,39 @@ Partial Public Class mFrmSYOHN_Out
             Case 5
                 If gbln有効(7) = True Then Return True
             Case 6
-                If gbln有効(C_商品) = True Then Return True
+                If gbln有効(10) = True Then Return True
             Case 7
                 If gbln有効(8) = True Then Return True
             Case 8
                 If gbln有効(9) = True Then Return True
             Case 9
-                If gbln有効(C_ダミー3) = True Then Return True
+                If gbln有効(30) = True Then Return True
             Case 10
                 If gbln有効(31) = True Then Return True
             Case 11
-                If gbln有効(C_レジ番号) = True Then Return True
+                If gbln有効(15) = True Then Return True
             Case 12
                 If gbln有効(16) = True Then Return True
             Case 13
                 If gbln有効(17) = True Then Return True
             Case 14
-                If gbln有効(C_区分) = True Then Return True
+                If gbln有効(18) = True Then Return True
             Case 15
                 If gbln有効(22) = True Then Return True
             Case 16
-                If gbln有効(C_移動先店舗) = True Then Return True
+                If gbln有効(23) = True Then Return True
             Case 17
-                If gbln有効(C_伝票日付) = True Then Return True
+                If gbln有効(25) = True Then Return True
             Case 18
-                If gbln有効(C_入荷日付) = True Then Return True
+                If gbln有効(26) = True Then Return True
             Case 19
-                If gbln有効(C_発注日付) = True Then Return True
+                If gbln有効(27) = True Then Return True
             Case 20
-                If gbln有効(C_ダミー1) = True Then Return True
+                If gbln有効(28) = True Then Return True
             Case 21
-                If gbln有効(C_ダミー2) = True Then Return True
+                If gbln有効(29) = True Then Return True
             Case 22
-                If gbln有効(C_年月) = True Then Return True
+                If gbln有効(24) = True Then Return True
             Case 23
                 If gbln有効(11) = True Then Return True
             Case 24 To 26
@@ -498,7 +498,7 @@ Partial Public Class mFrmSYOHN_Out
             Case 50
                 If gbln有効(13) = True Then Return True
             Case 51
-                If gbln有効(C_酒級) = True Then Return True
+                If gbln有効(14) = True Then Return True
             Case 52
                 If gbln有効(57) = True Then Return True
             Case 53
@@ -510,11 +510,11 @@ Partial Public Class mFrmSYOHN_Out
             Case 56
                 If gbln有効(61) = True Then Return True
             Case 57
-                If gbln有効(C_振替区分) = True Then Return True
+                If gbln有効(19) = True Then Return True
             Case 58
-                If gbln有効(C_伝票番号) = True Then Return True
+                If gbln有効(20) = True Then Return True
             Case 59
-                If gbln有効(C_特売) = True Then Return True
+                If gbln有効(21) = True Then Return True
             Case 60
                 If gbln有効(62) = True Then Return True
             Case 61

@@ -14,7 +14,7 @@ Partial Public Class mFrmSYOHN_Out
         ' When this item's copy flag is 1, pressing Enter or Tab in a From box copies its value
         ' into the matching To box, so the range covers a single value. Every From handler below
         ' follows this pattern, and its gudt項目Data index is the item number in the control name.
-        If (gudt項目Data(5).mintCopyFlag = 1) Then
+        If (gudt項目Data(C_分類).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 ' An empty box is skipped before conversion because CInt of an empty string raises
                 ' an exception. Any other text must parse as a whole number.
@@ -30,7 +30,7 @@ Partial Public Class mFrmSYOHN_Out
 
     End Sub
     Private Sub txt06部門From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt06部門From.KeyDown
-        If (gudt項目Data(6).mintCopyFlag = 1) Then
+        If (gudt項目Data(C_部門).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 If (txt06部門From.Text <> "") Then
                     If CInt(txt06部門From.Text) <> 0 Then
@@ -42,7 +42,7 @@ Partial Public Class mFrmSYOHN_Out
 
     End Sub
     Private Sub txt07仕入From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt07仕入From.KeyDown
-        If (gudt項目Data(7).mintCopyFlag = 1) Then
+        If (gudt項目Data(C_仕入).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 If (txt07仕入From.Text <> "") Then
                     If CInt(txt07仕入From.Text) <> 0 Then
@@ -54,7 +54,7 @@ Partial Public Class mFrmSYOHN_Out
 
     End Sub
     Private Sub txt08メーカーFrom_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt08メーカーFrom.KeyDown
-        If (gudt項目Data(8).mintCopyFlag = 1) Then
+        If (gudt項目Data(C_メーカー).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 If (txt08メーカーFrom.Text <> "") Then
                     If CInt(txt08メーカーFrom.Text) <> 0 Then
@@ -66,7 +66,7 @@ Partial Public Class mFrmSYOHN_Out
 
     End Sub
     Private Sub txt09クラスFrom_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt09クラスFrom.KeyDown
-        If (gudt項目Data(9).mintCopyFlag = 1) Then
+        If (gudt項目Data(C_クラス).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 If (txt09クラスFrom.Text <> "") Then
                     If CInt(txt09クラスFrom.Text) <> 0 Then
@@ -92,7 +92,7 @@ Partial Public Class mFrmSYOHN_Out
 
     End Sub
     Private Sub txt11担当From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt11担当From.KeyDown
-        If (gudt項目Data(11).mintCopyFlag = 1) Then
+        If (gudt項目Data(C_担当).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 If (txt11担当From.Text <> "") Then
                     If CLng(txt11担当From.Text) <> 0 Then
@@ -104,7 +104,7 @@ Partial Public Class mFrmSYOHN_Out
 
     End Sub
     Private Sub txt12顧客From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt12顧客From.KeyDown
-        If (gudt項目Data(12).mintCopyFlag = 1) Then
+        If (gudt項目Data(C_顧客).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 If (txt12顧客From.Text <> "") Then
                     If CLng(txt12顧客From.Text) <> 0 Then
@@ -116,7 +116,7 @@ Partial Public Class mFrmSYOHN_Out
 
     End Sub
     Private Sub txt13客層From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt13客層From.KeyDown
-        If (gudt項目Data(13).mintCopyFlag = 1) Then
+        If (gudt項目Data(C_客層).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 If (txt13客層From.Text <> "") Then
                     If CLng(txt13客層From.Text) <> 0 Then
@@ -152,7 +152,7 @@ Partial Public Class mFrmSYOHN_Out
 
     End Sub
     Private Sub txt16棚番号From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt16棚番号From.KeyDown
-        If (gudt項目Data(16).mintCopyFlag = 1) Then
+        If (gudt項目Data(C_棚番号).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 If (txt16棚番号From.Text <> "") Then
                     If CInt(txt16棚番号From.Text) <> 0 Then
@@ -164,7 +164,7 @@ Partial Public Class mFrmSYOHN_Out
 
     End Sub
     Private Sub txt17端末番号From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt17端末番号From.KeyDown
-        If (gudt項目Data(17).mintCopyFlag = 1) Then
+        If (gudt項目Data(C_端末番号).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 If (txt17端末番号From.Text <> "") Then
                     If CInt(txt17端末番号From.Text) <> 0 Then
@@ -224,7 +224,7 @@ Partial Public Class mFrmSYOHN_Out
 
     End Sub
     Private Sub txt22委託From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt22委託From.KeyDown
-        If (gudt項目Data(22).mintCopyFlag = 1) Then
+        If (gudt項目Data(C_委託).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 If (txt22委託From.Text <> "") Then
                     If CInt(txt22委託From.Text) <> 0 Then
@@ -346,7 +346,7 @@ Partial Public Class mFrmSYOHN_Out
     ''' control is what tells which box of the pair is meant.
     ''' </summary>
     Private Sub lbl03店舗_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl03店舗.Click
-        intTag = 3
+        intTag = C_店舗
         Me.ActiveControl = txt03店舗From
         subHome_Key_Down(intTag)
     End Sub
@@ -354,72 +354,71 @@ Partial Public Class mFrmSYOHN_Out
     ''' The から label sets the same item number but makes the To box active.
     ''' </summary>
     Private Sub lbl03店舗から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl03店舗から.Click
-        intTag = 3
+        intTag = C_店舗
         Me.ActiveControl = txt03店舗To
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl04大分類_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl04大分類.Click
-        intTag = 4
+        intTag = C_大分類
         Me.ActiveControl = txt04大分類From
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl04大分類から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl04大分類から.Click
-        intTag = 4
+        intTag = C_大分類
         Me.ActiveControl = txt04大分類To
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl05分類_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl05分類.Click
-        intTag = 5
+        intTag = C_分類
         Me.ActiveControl = txt05分類From
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl05分類から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl05分類から.Click
-        intTag = 5
+        intTag = C_分類
         Me.ActiveControl = txt05分類To
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl06部門_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl06部門.Click
-        intTag = 6
+        intTag = C_部門
         Me.ActiveControl = txt06部門From
         subHome_Key_Down(intTag)
     End Sub
-    Private Sub txt06部門から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl06部門から.Click
-        intTag = 6
+    Private Sub lbl06部門から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl06部門から.Click
+        intTag = C_部門
         Me.ActiveControl = txt06部門To
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl07仕入_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl07仕入.Click
-        intTag = 7
+        intTag = C_仕入
         Me.ActiveControl = txt07仕入From
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl07仕入から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl07仕入から.Click
-        intTag = 7
+        intTag = C_仕入
         Me.ActiveControl = txt07仕入To
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl08メーカー_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl08メーカー.Click
-        intTag = 8
+        intTag = C_メーカー
         Me.ActiveControl = txt08メーカーFrom
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl08メーカーから_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl08メーカーから.Click
-        intTag = 8
+        intTag = C_メーカー
         Me.ActiveControl = txt08メーカーTo
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl09クラス_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl09クラス.Click
-        intTag = 9
+        intTag = C_クラス
         Me.ActiveControl = txt09クラスFrom
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl09クラスから_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl09クラスから.Click
-        intTag = 9
+        intTag = C_クラス
         Me.ActiveControl = txt09クラスTo
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl10商品_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl10商品.Click
-        ' The product item uses C_商品 here, the same index its KeyDown handler uses for gudt項目Data.
         intTag = C_商品
         Me.ActiveControl = txt10商品From
         subHome_Key_Down(intTag)
@@ -430,23 +429,23 @@ Partial Public Class mFrmSYOHN_Out
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl11担当_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl11担当.Click
-        intTag = 11
+        intTag = C_担当
         Me.ActiveControl = txt11担当From
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl11担当から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl11担当から.Click
-        intTag = 11
+        intTag = C_担当
         Me.ActiveControl = txt11担当To
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl12顧客_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl12顧客.Click
 
-        intTag = 12
+        intTag = C_顧客
         Me.ActiveControl = txt12顧客From
         subHome_Key_Down(intTag)
     End Sub
     Private Sub lbl12顧客から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl12顧客から.Click
-        intTag = 12
+        intTag = C_顧客
         Me.ActiveControl = txt12顧客To
         subHome_Key_Down(intTag)
     End Sub
@@ -655,7 +654,7 @@ Partial Public Class mFrmSYOHN_Out
         If txt03店舗From.Text = Nothing Then
             ' An empty store box is refilled with the item's initial From value and focus is
             ' returned to it.
-            txt03店舗From.Text = gudt項目Data(3).mlngInitFrom
+            txt03店舗From.Text = gudt項目Data(C_店舗).mlngInitFrom
 
             Me.txt03店舗From.Focus()
             mblnERR_On = True

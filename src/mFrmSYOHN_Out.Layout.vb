@@ -6,7 +6,7 @@ Partial Public Class mFrmSYOHN_Out
     ''' </summary>
     Private Sub sub画面項目セット処理()
         'ヘッダー部文言セット
-        gHeaderTitle = RTrim(gudt項目Data(0).mstrMemo1)
+        gHeaderTitle = RTrim(gudt項目Data(C_タイトル).mstrMemo1)
 
         'Y座標設定用変数初期化
         intStartLine = 780 '画面最下部

@@ -64,7 +64,7 @@ Partial Public Class mFrmSYOHN_Out
             ' mblnERR_On is set for this exit.
             If Me.txt03店舗To.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt03店舗To.Text = gudt項目Data(3).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt03店舗To.Text = gudt項目Data(C_店舗).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt03店舗To.Focus()
                 mblnERR_On = True
 
@@ -150,7 +150,7 @@ LostFocus_Out:
             ' item numbers listed at the top of the class.
             If Me.txt04大分類From.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt04大分類From.Text = gudt項目Data(4).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt04大分類From.Text = gudt項目Data(C_大分類).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt04大分類From.Focus()
                 mblnERR_On = True
 
@@ -205,7 +205,7 @@ LostFocus_Out:
 
             If Me.txt04大分類To.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt04大分類To.Text = gudt項目Data(4).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt04大分類To.Text = gudt項目Data(C_大分類).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt04大分類To.Focus()
                 mblnERR_On = True
 
@@ -274,7 +274,7 @@ LostFocus_Out:
 
             If Me.txt05分類From.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt05分類From.Text = gudt項目Data(5).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt05分類From.Text = gudt項目Data(C_分類).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt05分類From.Focus()
                 mblnERR_On = True
 
@@ -327,7 +327,7 @@ LostFocus_Out:
 
             If Me.txt05分類To.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt05分類To.Text = gudt項目Data(5).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt05分類To.Text = gudt項目Data(C_分類).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt05分類To.Focus()
                 mblnERR_On = True
 
@@ -394,7 +394,7 @@ LostFocus_Out:
 
             If Me.txt06部門From.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt06部門From.Text = gudt項目Data(6).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt06部門From.Text = gudt項目Data(C_部門).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt06部門From.Focus()
                 mblnERR_On = True
 
@@ -447,7 +447,7 @@ LostFocus_Out:
 
             If Me.txt06部門To.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt06部門To.Text = gudt項目Data(6).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt06部門To.Text = gudt項目Data(C_部門).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt06部門To.Focus()
                 mblnERR_On = True
 
@@ -513,7 +513,7 @@ LostFocus_Out:
 
             If Me.txt07仕入From.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt07仕入From.Text = gudt項目Data(7).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt07仕入From.Text = gudt項目Data(C_仕入).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt07仕入From.Focus()
                 mblnERR_On = True
 
@@ -567,7 +567,7 @@ LostFocus_Out:
 
             If Me.txt07仕入To.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt07仕入To.Text = gudt項目Data(7).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt07仕入To.Text = gudt項目Data(C_仕入).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt07仕入To.Focus()
                 mblnERR_On = True
 
@@ -634,7 +634,7 @@ LostFocus_Out:
 
             If Me.txt08メーカーFrom.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt08メーカーFrom.Text = gudt項目Data(8).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt08メーカーFrom.Text = gudt項目Data(C_メーカー).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt08メーカーFrom.Focus()
                 mblnERR_On = True
 
@@ -688,7 +688,7 @@ LostFocus_Out:
 
             If Me.txt08メーカーTo.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt08メーカーTo.Text = gudt項目Data(8).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt08メーカーTo.Text = gudt項目Data(C_メーカー).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt08メーカーTo.Focus()
                 mblnERR_On = True
 
@@ -756,7 +756,7 @@ LostFocus_Out:
 
             If Me.txt09クラスFrom.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt09クラスFrom.Text = gudt項目Data(9).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt09クラスFrom.Text = gudt項目Data(C_クラス).mlngInitFrom                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt09クラスFrom.Focus()
                 mblnERR_On = True
 
@@ -809,7 +809,7 @@ LostFocus_Out:
 
             If Me.txt09クラスTo.Text = Nothing Then
                 'データが入力されていない時
-                Me.txt09クラスTo.Text = gudt項目Data(9).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
+                Me.txt09クラスTo.Text = gudt項目Data(C_クラス).mlngInitTo                'gudt項目Data（） 項目ファイル（形体定義含む）
                 Me.txt09クラスTo.Focus()
                 mblnERR_On = True
 

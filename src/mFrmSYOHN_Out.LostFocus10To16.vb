@@ -253,7 +253,7 @@ Partial Public Class mFrmSYOHN_Out
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt11担当From.NnsErrValue Then
             ElseIf txt11担当From.Text = Nothing Then
-                txt11担当From.Text = CStr(gudt項目Data(11).mlngInitFrom)
+                txt11担当From.Text = CStr(gudt項目Data(C_担当).mlngInitFrom)
                 txt11担当From.Focus()
                 mblnERR_On = True
             Else
@@ -302,7 +302,7 @@ Partial Public Class mFrmSYOHN_Out
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt11担当To.NnsErrValue Then
             ElseIf txt11担当To.Text = Nothing Then
-                txt11担当To.Text = CStr(gudt項目Data(11).mlngInitTo)
+                txt11担当To.Text = CStr(gudt項目Data(C_担当).mlngInitTo)
                 txt11担当To.Focus()
                 mblnERR_On = True
             Else
@@ -366,7 +366,7 @@ Partial Public Class mFrmSYOHN_Out
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt12顧客From.NnsErrValue Then
             ElseIf txt12顧客From.Text = Nothing Then
-                txt12顧客From.Text = CStr(gudt項目Data(12).mlngInitFrom)
+                txt12顧客From.Text = CStr(gudt項目Data(C_顧客).mlngInitFrom)
                 txt12顧客From.Focus()
                 mblnERR_On = True
             Else
@@ -422,7 +422,7 @@ Partial Public Class mFrmSYOHN_Out
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt12顧客To.NnsErrValue Then
             ElseIf txt12顧客To.Text = Nothing Then
-                txt12顧客To.Text = CStr(gudt項目Data(12).mlngInitTo)
+                txt12顧客To.Text = CStr(gudt項目Data(C_顧客).mlngInitTo)
                 txt12顧客To.Focus()
                 mblnERR_On = True
             Else
@@ -489,7 +489,7 @@ Partial Public Class mFrmSYOHN_Out
         '入力のかんんちぇこく
         If mblnChk_Cancel Or txt13客層From.NnsErrValue Then
         ElseIf txt13客層From.Text = Nothing Then
-            txt13客層From.Text = CStr(gudt項目Data(13).mlngInitFrom)
+            txt13客層From.Text = CStr(gudt項目Data(C_客層).mlngInitFrom)
             txt13客層From.Focus()
             mblnERR_On = True
         End If
@@ -515,7 +515,7 @@ Partial Public Class mFrmSYOHN_Out
         Else
             '入力のかんんちぇこく
             If txt13客層To.Text = Nothing Then
-                txt13客層To.Text = CStr(gudt項目Data(13).mlngInitTo)
+                txt13客層To.Text = CStr(gudt項目Data(C_客層).mlngInitTo)
                 txt13客層To.Focus()
                 mblnERR_On = True
             End If
@@ -640,9 +640,9 @@ Partial Public Class mFrmSYOHN_Out
                 mblnERR_On = True
             Else
                 'パチック 兼用レジチェック
-                If gudt項目Data(3).mintFlag = 1 Then
+                If gudt項目Data(C_店舗).mintFlag = 1 Then
                     Dim drRegmf As DataRow
-                    If gudt項目Data(3).mintToTxtFlag = 1 Then
+                    If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                         ' In single-store mode, a store range spanning several stores clears the
                         ' label, since a register number alone does not give a full key.
                         If txt03店舗From.Text = txt03店舗To.Text Then
@@ -721,9 +721,9 @@ Partial Public Class mFrmSYOHN_Out
                 mblnERR_On = True
             Else
                 'パチック 兼用レジチェック
-                If gudt項目Data(3).mintFlag = 1 Then
+                If gudt項目Data(C_店舗).mintFlag = 1 Then
                     Dim drRegmf As DataRow
-                    If gudt項目Data(3).mintToTxtFlag = 1 Then
+                    If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                         If txt03店舗From.Text = txt03店舗To.Text Then
                             ' The To handler also takes the store from the store From field, in
                             ' both modes.
@@ -804,7 +804,7 @@ Partial Public Class mFrmSYOHN_Out
         '入力のかんんちぇこく
         If mblnChk_Cancel Or txt16棚番号From.NnsErrValue Then
         ElseIf txt16棚番号From.Text = Nothing Then
-            txt16棚番号From.Text = CStr(gudt項目Data(16).mlngInitFrom)
+            txt16棚番号From.Text = CStr(gudt項目Data(C_棚番号).mlngInitFrom)
             txt16棚番号From.Focus()
             mblnERR_On = True
         End If

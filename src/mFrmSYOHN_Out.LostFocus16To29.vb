@@ -22,7 +22,7 @@ Partial Public Class mFrmSYOHN_Out
         If txt16棚番号To.Text = Nothing Then
             ' The stored default is written into the field, and focus stays here so the user sees
             ' the filled value.
-            txt16棚番号To.Text = gudt項目Data(16).mlngInitTo
+            txt16棚番号To.Text = gudt項目Data(C_棚番号).mlngInitTo
             txt16棚番号To.Focus()
             mblnERR_On = True
         End If
@@ -54,7 +54,7 @@ EventExitSub:
             GoTo EventExitSub
         End If
         If txt17端末番号From.Text = Nothing Then
-            txt17端末番号From.Text = gudt項目Data(17).mlngInitFrom
+            txt17端末番号From.Text = gudt項目Data(C_端末番号).mlngInitFrom
             txt17端末番号From.Focus()
             mblnERR_On = True
         End If
@@ -69,7 +69,7 @@ EventExitSub:
             GoTo EventExitSub
         End If
         If txt17端末番号To.Text = Nothing Then
-            txt17端末番号To.Text = gudt項目Data(17).mlngInitTo
+            txt17端末番号To.Text = gudt項目Data(C_端末番号).mlngInitTo
             txt17端末番号To.Focus()
             mblnERR_On = True
         End If
@@ -249,7 +249,7 @@ EventExitSub:
             GoTo EventExitSub
         End If
         If txt22委託From.Text = Nothing Then
-            txt22委託From.Text = gudt項目Data(22).mlngInitFrom
+            txt22委託From.Text = gudt項目Data(C_委託).mlngInitFrom
             txt22委託From.Focus()
             mblnERR_On = True
         End If
@@ -264,7 +264,7 @@ EventExitSub:
             GoTo EventExitSub
         End If
         If txt22委託To.Text = Nothing Then
-            txt22委託To.Text = gudt項目Data(22).mlngInitTo
+            txt22委託To.Text = gudt項目Data(C_委託).mlngInitTo
             txt22委託To.Focus()
             mblnERR_On = True
         End If

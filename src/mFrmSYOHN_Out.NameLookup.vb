@@ -58,8 +58,7 @@ Partial Public Class mFrmSYOHN_Out
             .SetBounds(Me.txt06部門From.Left, _
                        .Top, intSaveBumonLeft - Me.txt06部門From.Left + .Size.Width, _
                        .Height)
-            ' Set on every open, so the row count cannot drift from C_商品.
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
 
         End With
     End Sub
@@ -121,7 +120,7 @@ Partial Public Class mFrmSYOHN_Out
             .SetBounds(Me.txt06部門To.Left, _
                        .Top, intSaveBumonLeft - Me.txt06部門To.Left + .Size.Width, _
                        .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
 
         End With
     End Sub

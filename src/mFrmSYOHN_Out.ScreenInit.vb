@@ -301,18 +301,18 @@ Partial Public Class mFrmSYOHN_Out
         lbl30ダミー3NmTo.Text = Nothing
         ' ### 20090126 ADD END ###
 
-        Fkey(1) = True
+        Fkey(F終了) = True
         ' These flags only record the function key states; they take effect when subFkey_Function
         ' runs, so they must all be set before that call.
-        Fkey(3) = True
+        Fkey(F中止) = True
 
-        Fkey(5) = False
-        Fkey(6) = False
-        Fkey(7) = False
-        Fkey(8) = False
+        Fkey(F印刷) = False
+        Fkey(F即印刷) = False
+        Fkey(FＰＤＦ) = False
+        Fkey(FＣＳＶ) = False
 
-        Fkey(13) = True
-        Fkey(17) = True
+        Fkey(F担当) = True
+        Fkey(F設定) = True
 
         Call subFkey_Function()
 
@@ -411,7 +411,7 @@ Partial Public Class mFrmSYOHN_Out
 
         ' Element 0 holds the title row. Its mintHome is set before the title definition is
         ' converted.
-        gudt項目Data(0).mintHome = C_酒級
+        gudt項目Data(C_タイトル).mintHome = 14
 
 
 

@@ -13,148 +13,148 @@ Partial Public Class mFrmSYOHN_Out
 		    '  0　--->　開始のみ
 		    '2009/7/9(木) 追加 ブロック更新修正 END
 		    '01日付
-        If gudt項目Data(1).mintFlag = 1 Then
+        If gudt項目Data(C_日付).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(1).mintToTxtFlag = 1 Then
+            If gudt項目Data(C_日付).mintToTxtFlag = 1 Then
                 ' Only items whose mintFlag is 1 are written here. Entries for other items are not
                 ' touched, so they keep whatever gPara基本 held before this call. Any mintToTxtFlag
                 ' other than exactly 1 takes the Else branch as a single value. blnWhereFlag True
                 ' records that From and To came from two separate boxes.
-                gPara基本(1).blnWhereFlag = True
+                gPara基本(C_日付).blnWhereFlag = True
                 ' Slashes are stripped so the date can be held as a number, e.g. "2009/07/09"
                 ' becomes "20090709". With Option Strict Off the string is assigned with no
                 ' explicit cast, so any conversion happens at run time. Empty or non-digit text
                 ' therefore fails while the program runs, not when it compiles.
-                gPara基本(1).lngFrom = Replace((txt01日付From.Text),"/","")
+                gPara基本(C_日付).lngFrom = Replace((txt01日付From.Text),"/","")
                 ' From and To are stored as typed. Nothing here checks that From is not later than
                 ' To.
-                gPara基本(1).lngTo = Replace((txt01日付To.Text),"/","")
+                gPara基本(C_日付).lngTo = Replace((txt01日付To.Text),"/","")
             Else
                 ' In single-value mode the To box is ignored, even if it holds text.
-                gPara基本(1).blnWhereFlag = False
-                gPara基本(1).lngFrom = Replace((txt01日付From.Text),"/","")
+                gPara基本(C_日付).blnWhereFlag = False
+                gPara基本(C_日付).lngFrom = Replace((txt01日付From.Text),"/","")
                 ' To is copied from the From box, so the pair becomes a range of one value, e.g.
                 ' From 20090709 and To 20090709. Every selected item therefore carries both
                 ' bounds, whichever mode was chosen.
-                gPara基本(1).lngTo = Replace((txt01日付From.Text),"/","")
+                gPara基本(C_日付).lngTo = Replace((txt01日付From.Text),"/","")
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'02時間（秒）
-        If gudt項目Data(2).mintFlag = 1 Then
+        If gudt項目Data(C_時間).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(2).mintToTxtFlag = 1 Then
-                gPara基本(2).blnWhereFlag = True
+            If gudt項目Data(C_時間).mintToTxtFlag = 1 Then
+                gPara基本(C_時間).blnWhereFlag = True
                 ' Colons are stripped, e.g. "12:34:56" becomes "123456". If the field is numeric,
                 ' a leading zero is lost: "09:05:00" becomes 90500. Such a value orders correctly
                 ' only as a number, not as six-character text.
-                gPara基本(2).lngFrom = Replace((txt02時間From.Text),":","")
-                gPara基本(2).lngTo = Replace((txt02時間To.Text),":","")
+                gPara基本(C_時間).lngFrom = Replace((txt02時間From.Text),":","")
+                gPara基本(C_時間).lngTo = Replace((txt02時間To.Text),":","")
             Else
-                gPara基本(2).blnWhereFlag = False
-                gPara基本(2).lngFrom = Replace((txt02時間From.Text),":","")
+                gPara基本(C_時間).blnWhereFlag = False
+                gPara基本(C_時間).lngFrom = Replace((txt02時間From.Text),":","")
                 ' Time follows the same single-value rule as the date: To mirrors the From box.
-                gPara基本(2).lngTo = Replace((txt02時間From.Text),":","")
+                gPara基本(C_時間).lngTo = Replace((txt02時間From.Text),":","")
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'03店舗
-        If gudt項目Data(3).mintFlag = 1 Then
+        If gudt項目Data(C_店舗).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(3).mintToTxtFlag = 1 Then
-                gPara基本(3).blnWhereFlag = True
+            If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
+                gPara基本(C_店舗).blnWhereFlag = True
                 ' Code items pass the box text through unchanged. Unlike dates and times, no
                 ' separator is removed, so any non-digit character reaches the field as typed.
-                gPara基本(3).lngFrom = (txt03店舗From.Text)
-                gPara基本(3).lngTo = (txt03店舗To.Text)
+                gPara基本(C_店舗).lngFrom = (txt03店舗From.Text)
+                gPara基本(C_店舗).lngTo = (txt03店舗To.Text)
             Else
-                gPara基本(3).blnWhereFlag = False
-                gPara基本(3).lngFrom = (txt03店舗From.Text)
-                gPara基本(3).lngTo = (txt03店舗From.Text)
+                gPara基本(C_店舗).blnWhereFlag = False
+                gPara基本(C_店舗).lngFrom = (txt03店舗From.Text)
+                gPara基本(C_店舗).lngTo = (txt03店舗From.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'04大分類
-        If gudt項目Data(4).mintFlag = 1 Then
+        If gudt項目Data(C_大分類).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(4).mintToTxtFlag = 1 Then
-                gPara基本(4).blnWhereFlag = True
-                gPara基本(4).lngFrom = (txt04大分類From.Text)
-                gPara基本(4).lngTo = (txt04大分類To.Text)
+            If gudt項目Data(C_大分類).mintToTxtFlag = 1 Then
+                gPara基本(C_大分類).blnWhereFlag = True
+                gPara基本(C_大分類).lngFrom = (txt04大分類From.Text)
+                gPara基本(C_大分類).lngTo = (txt04大分類To.Text)
             Else
-                gPara基本(4).blnWhereFlag = False
-                gPara基本(4).lngFrom = (txt04大分類From.Text)
-                gPara基本(4).lngTo = (txt04大分類From.Text)
+                gPara基本(C_大分類).blnWhereFlag = False
+                gPara基本(C_大分類).lngFrom = (txt04大分類From.Text)
+                gPara基本(C_大分類).lngTo = (txt04大分類From.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'05分類
-        If gudt項目Data(5).mintFlag = 1 Then
+        If gudt項目Data(C_分類).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(5).mintToTxtFlag = 1 Then
-                gPara基本(5).blnWhereFlag = True
-                gPara基本(5).lngFrom = (txt05分類From.Text)
-                gPara基本(5).lngTo = (txt05分類To.Text)
+            If gudt項目Data(C_分類).mintToTxtFlag = 1 Then
+                gPara基本(C_分類).blnWhereFlag = True
+                gPara基本(C_分類).lngFrom = (txt05分類From.Text)
+                gPara基本(C_分類).lngTo = (txt05分類To.Text)
             Else
-                gPara基本(5).blnWhereFlag = False
-                gPara基本(5).lngFrom = (txt05分類From.Text)
-                gPara基本(5).lngTo = (txt05分類From.Text)
+                gPara基本(C_分類).blnWhereFlag = False
+                gPara基本(C_分類).lngFrom = (txt05分類From.Text)
+                gPara基本(C_分類).lngTo = (txt05分類From.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'06部門
-        If gudt項目Data(6).mintFlag = 1 Then
+        If gudt項目Data(C_部門).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(6).mintToTxtFlag = 1 Then
-                gPara基本(6).blnWhereFlag = True
-                gPara基本(6).lngFrom = (txt06部門From.Text)
-                gPara基本(6).lngTo = (txt06部門To.Text)
+            If gudt項目Data(C_部門).mintToTxtFlag = 1 Then
+                gPara基本(C_部門).blnWhereFlag = True
+                gPara基本(C_部門).lngFrom = (txt06部門From.Text)
+                gPara基本(C_部門).lngTo = (txt06部門To.Text)
             Else
-                gPara基本(6).blnWhereFlag = False
-                gPara基本(6).lngFrom = (txt06部門From.Text)
-                gPara基本(6).lngTo = (txt06部門From.Text)
+                gPara基本(C_部門).blnWhereFlag = False
+                gPara基本(C_部門).lngFrom = (txt06部門From.Text)
+                gPara基本(C_部門).lngTo = (txt06部門From.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'07仕入
-        If gudt項目Data(7).mintFlag = 1 Then
+        If gudt項目Data(C_仕入).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(7).mintToTxtFlag = 1 Then
-                gPara基本(7).blnWhereFlag = True
-                gPara基本(7).lngFrom = (txt07仕入From.Text)
-                gPara基本(7).lngTo = (txt07仕入To.Text)
+            If gudt項目Data(C_仕入).mintToTxtFlag = 1 Then
+                gPara基本(C_仕入).blnWhereFlag = True
+                gPara基本(C_仕入).lngFrom = (txt07仕入From.Text)
+                gPara基本(C_仕入).lngTo = (txt07仕入To.Text)
             Else
-                gPara基本(7).blnWhereFlag = False
-                gPara基本(7).lngFrom = (txt07仕入From.Text)
-                gPara基本(7).lngTo = (txt07仕入From.Text)
+                gPara基本(C_仕入).blnWhereFlag = False
+                gPara基本(C_仕入).lngFrom = (txt07仕入From.Text)
+                gPara基本(C_仕入).lngTo = (txt07仕入From.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'08メーカー
-        If gudt項目Data(8).mintFlag = 1 Then
+        If gudt項目Data(C_メーカー).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(8).mintToTxtFlag = 1 Then
-                gPara基本(8).blnWhereFlag = True
-                gPara基本(8).lngFrom = (txt08メーカーFrom.Text)
-                gPara基本(8).lngTo = (txt08メーカーTo.Text)
+            If gudt項目Data(C_メーカー).mintToTxtFlag = 1 Then
+                gPara基本(C_メーカー).blnWhereFlag = True
+                gPara基本(C_メーカー).lngFrom = (txt08メーカーFrom.Text)
+                gPara基本(C_メーカー).lngTo = (txt08メーカーTo.Text)
             Else
-                gPara基本(8).blnWhereFlag = False
-                gPara基本(8).lngFrom = (txt08メーカーFrom.Text)
-                gPara基本(8).lngTo = (txt08メーカーFrom.Text)
+                gPara基本(C_メーカー).blnWhereFlag = False
+                gPara基本(C_メーカー).lngFrom = (txt08メーカーFrom.Text)
+                gPara基本(C_メーカー).lngTo = (txt08メーカーFrom.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'09クラス
-        If gudt項目Data(9).mintFlag = 1 Then
+        If gudt項目Data(C_クラス).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(9).mintToTxtFlag = 1 Then
-                gPara基本(9).blnWhereFlag = True
-                gPara基本(9).lngFrom = (txt09クラスFrom.Text)
-                gPara基本(9).lngTo = (txt09クラスTo.Text)
+            If gudt項目Data(C_クラス).mintToTxtFlag = 1 Then
+                gPara基本(C_クラス).blnWhereFlag = True
+                gPara基本(C_クラス).lngFrom = (txt09クラスFrom.Text)
+                gPara基本(C_クラス).lngTo = (txt09クラスTo.Text)
             Else
-                gPara基本(9).blnWhereFlag = False
-                gPara基本(9).lngFrom = (txt09クラスFrom.Text)
-                gPara基本(9).lngTo = (txt09クラスFrom.Text)
+                gPara基本(C_クラス).blnWhereFlag = False
+                gPara基本(C_クラス).lngFrom = (txt09クラスFrom.Text)
+                gPara基本(C_クラス).lngTo = (txt09クラスFrom.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
@@ -176,46 +176,46 @@ Partial Public Class mFrmSYOHN_Out
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'12担当
-        If gudt項目Data(11).mintFlag = 1 Then
+        If gudt項目Data(C_担当).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(11).mintToTxtFlag = 1 Then
+            If gudt項目Data(C_担当).mintToTxtFlag = 1 Then
                 ' The array index, not the number in the heading comment above, ties this block to
                 ' its criteria slot.
-                gPara基本(11).blnWhereFlag = True
-                gPara基本(11).lngFrom = (txt11担当From.Text)
-                gPara基本(11).lngTo = (txt11担当To.Text)
+                gPara基本(C_担当).blnWhereFlag = True
+                gPara基本(C_担当).lngFrom = (txt11担当From.Text)
+                gPara基本(C_担当).lngTo = (txt11担当To.Text)
             Else
-                gPara基本(11).blnWhereFlag = False
-                gPara基本(11).lngFrom = (txt11担当From.Text)
-                gPara基本(11).lngTo = (txt11担当From.Text)
+                gPara基本(C_担当).blnWhereFlag = False
+                gPara基本(C_担当).lngFrom = (txt11担当From.Text)
+                gPara基本(C_担当).lngTo = (txt11担当From.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'13顧客
-        If gudt項目Data(12).mintFlag = 1 Then
+        If gudt項目Data(C_顧客).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(12).mintToTxtFlag = 1 Then
-                gPara基本(12).blnWhereFlag = True
-                gPara基本(12).lngFrom = (txt12顧客From.Text)
-                gPara基本(12).lngTo = (txt12顧客To.Text)
+            If gudt項目Data(C_顧客).mintToTxtFlag = 1 Then
+                gPara基本(C_顧客).blnWhereFlag = True
+                gPara基本(C_顧客).lngFrom = (txt12顧客From.Text)
+                gPara基本(C_顧客).lngTo = (txt12顧客To.Text)
             Else
-                gPara基本(12).blnWhereFlag = False
-                gPara基本(12).lngFrom = (txt12顧客From.Text)
-                gPara基本(12).lngTo = (txt12顧客From.Text)
+                gPara基本(C_顧客).blnWhereFlag = False
+                gPara基本(C_顧客).lngFrom = (txt12顧客From.Text)
+                gPara基本(C_顧客).lngTo = (txt12顧客From.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'14客層
-        If gudt項目Data(13).mintFlag = 1 Then
+        If gudt項目Data(C_客層).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(13).mintToTxtFlag = 1 Then
-                gPara基本(13).blnWhereFlag = True
-                gPara基本(13).lngFrom = (txt13客層From.Text)
-                gPara基本(13).lngTo = (txt13客層To.Text)
+            If gudt項目Data(C_客層).mintToTxtFlag = 1 Then
+                gPara基本(C_客層).blnWhereFlag = True
+                gPara基本(C_客層).lngFrom = (txt13客層From.Text)
+                gPara基本(C_客層).lngTo = (txt13客層To.Text)
             Else
-                gPara基本(13).blnWhereFlag = False
-                gPara基本(13).lngFrom = (txt13客層From.Text)
-                gPara基本(13).lngTo = (txt13客層From.Text)
+                gPara基本(C_客層).blnWhereFlag = False
+                gPara基本(C_客層).lngFrom = (txt13客層From.Text)
+                gPara基本(C_客層).lngTo = (txt13客層From.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
@@ -248,30 +248,30 @@ Partial Public Class mFrmSYOHN_Out
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'17棚番号
-        If gudt項目Data(16).mintFlag = 1 Then
+        If gudt項目Data(C_棚番号).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(16).mintToTxtFlag = 1 Then
-                gPara基本(16).blnWhereFlag = True
-                gPara基本(16).lngFrom = (txt16棚番号From.Text)
-                gPara基本(16).lngTo = (txt16棚番号To.Text)
+            If gudt項目Data(C_棚番号).mintToTxtFlag = 1 Then
+                gPara基本(C_棚番号).blnWhereFlag = True
+                gPara基本(C_棚番号).lngFrom = (txt16棚番号From.Text)
+                gPara基本(C_棚番号).lngTo = (txt16棚番号To.Text)
             Else
-                gPara基本(16).blnWhereFlag = False
-                gPara基本(16).lngFrom = (txt16棚番号From.Text)
-                gPara基本(16).lngTo = (txt16棚番号From.Text)
+                gPara基本(C_棚番号).blnWhereFlag = False
+                gPara基本(C_棚番号).lngFrom = (txt16棚番号From.Text)
+                gPara基本(C_棚番号).lngTo = (txt16棚番号From.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'18機械番号
-        If gudt項目Data(17).mintFlag = 1 Then
+        If gudt項目Data(C_端末番号).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(17).mintToTxtFlag = 1 Then
-                gPara基本(17).blnWhereFlag = True
-                gPara基本(17).lngFrom = (txt17端末番号From.Text)
-                gPara基本(17).lngTo = (txt17端末番号To.Text)
+            If gudt項目Data(C_端末番号).mintToTxtFlag = 1 Then
+                gPara基本(C_端末番号).blnWhereFlag = True
+                gPara基本(C_端末番号).lngFrom = (txt17端末番号From.Text)
+                gPara基本(C_端末番号).lngTo = (txt17端末番号To.Text)
             Else
-                gPara基本(17).blnWhereFlag = False
-                gPara基本(17).lngFrom = (txt17端末番号From.Text)
-                gPara基本(17).lngTo = (txt17端末番号From.Text)
+                gPara基本(C_端末番号).blnWhereFlag = False
+                gPara基本(C_端末番号).lngFrom = (txt17端末番号From.Text)
+                gPara基本(C_端末番号).lngTo = (txt17端末番号From.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
@@ -332,16 +332,16 @@ Partial Public Class mFrmSYOHN_Out
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If
 		'20委託
-        If gudt項目Data(22).mintFlag = 1 Then
+        If gudt項目Data(C_委託).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
-            If gudt項目Data(22).mintToTxtFlag = 1 Then
-                gPara基本(22).blnWhereFlag = True
-                gPara基本(22).lngFrom = (txt22委託From.Text)
-                gPara基本(22).lngTo = (txt22委託To.Text)
+            If gudt項目Data(C_委託).mintToTxtFlag = 1 Then
+                gPara基本(C_委託).blnWhereFlag = True
+                gPara基本(C_委託).lngFrom = (txt22委託From.Text)
+                gPara基本(C_委託).lngTo = (txt22委託To.Text)
             Else
-                gPara基本(22).blnWhereFlag = False
-                gPara基本(22).lngFrom = (txt22委託From.Text)
-                gPara基本(22).lngTo = (txt22委託From.Text)
+                gPara基本(C_委託).blnWhereFlag = False
+                gPara基本(C_委託).lngFrom = (txt22委託From.Text)
+                gPara基本(C_委託).lngTo = (txt22委託From.Text)
             End If
             '	2009/7/9(木) 追加 ブロック更新修正 END
         End If

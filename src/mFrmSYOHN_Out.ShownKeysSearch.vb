@@ -94,70 +94,70 @@ Partial Public Class mFrmSYOHN_Out
         CntFP.mcntFPintF_FUNC(0) = True
         'ファンクションキーコントロール　初期化
         'F1（終了）キー
-        CntFP.mcntFPintF_FUNC(1) = True
-        CntFP.mcntFPstrL_NAME(1) = "F" & 1
-        CntFP.mcntFPstrB_NAME(1) = "終了"
-        CntFP.mcntFPcolBColor(1) = Color.LightCoral
-        CntFP.mcntFPcolFColor(1) = Color.Black
+        CntFP.mcntFPintF_FUNC(F終了) = True
+        CntFP.mcntFPstrL_NAME(F終了) = "F" & F終了
+        CntFP.mcntFPstrB_NAME(F終了) = "終了"
+        CntFP.mcntFPcolBColor(F終了) = Color.LightCoral
+        CntFP.mcntFPcolFColor(F終了) = Color.Black
 
         'F3（中止）キー
-        CntFP.mcntFPintF_FUNC(3) = False
-        CntFP.mcntFPstrL_NAME(3) = "F" & 3
-        CntFP.mcntFPstrB_NAME(3) = "中止"
-        CntFP.mcntFPcolBColor(3) = Color.LightPink
-        CntFP.mcntFPcolFColor(3) = Color.Red
+        CntFP.mcntFPintF_FUNC(F中止) = False
+        CntFP.mcntFPstrL_NAME(F中止) = "F" & F中止
+        CntFP.mcntFPstrB_NAME(F中止) = "中止"
+        CntFP.mcntFPcolBColor(F中止) = Color.LightPink
+        CntFP.mcntFPcolFColor(F中止) = Color.Red
 
         'F5（表示）キー
-        CntFP.mcntFPintF_FUNC(5) = True
-        CntFP.mcntFPstrL_NAME(5) = "F" & 5
-        CntFP.mcntFPstrB_NAME(5) = "表示"
-        CntFP.mcntFPcolBColor(5) = gcolB表示
-        CntFP.mcntFPcolFColor(5) = gcolF表示
+        CntFP.mcntFPintF_FUNC(F印刷) = True
+        CntFP.mcntFPstrL_NAME(F印刷) = "F" & F印刷
+        CntFP.mcntFPstrB_NAME(F印刷) = "表示"
+        CntFP.mcntFPcolBColor(F印刷) = gcolB表示
+        CntFP.mcntFPcolFColor(F印刷) = gcolF表示
 
         'F6（即印字）キー
-        CntFP.mcntFPintF_FUNC(6) = True
-        CntFP.mcntFPstrL_NAME(6) = "F" & 6
-        CntFP.mcntFPstrB_NAME(6) = "即印字"
-        CntFP.mcntFPcolBColor(6) = gcolB即印字
-        CntFP.mcntFPcolFColor(6) = gcolF即印字
+        CntFP.mcntFPintF_FUNC(F即印刷) = True
+        CntFP.mcntFPstrL_NAME(F即印刷) = "F" & F即印刷
+        CntFP.mcntFPstrB_NAME(F即印刷) = "即印字"
+        CntFP.mcntFPcolBColor(F即印刷) = gcolB即印字
+        CntFP.mcntFPcolFColor(F即印刷) = gcolF即印字
 
         'F7（ＰＤＦ）キー
-        CntFP.mcntFPintF_FUNC(7) = True
-        CntFP.mcntFPstrL_NAME(7) = "F" & 7
-        CntFP.mcntFPstrB_NAME(7) = "ＰＤＦ"
-        CntFP.mcntFPcolBColor(7) = gcolBＰＤＦ
-        CntFP.mcntFPcolFColor(7) = gcolFＰＤＦ
+        CntFP.mcntFPintF_FUNC(FＰＤＦ) = True
+        CntFP.mcntFPstrL_NAME(FＰＤＦ) = "F" & FＰＤＦ
+        CntFP.mcntFPstrB_NAME(FＰＤＦ) = "ＰＤＦ"
+        CntFP.mcntFPcolBColor(FＰＤＦ) = gcolBＰＤＦ
+        CntFP.mcntFPcolFColor(FＰＤＦ) = gcolFＰＤＦ
         'F8（ＣＳＶ）キー
-        CntFP.mcntFPintF_FUNC(8) = True
-        CntFP.mcntFPstrL_NAME(8) = "F" & 8
-        CntFP.mcntFPstrB_NAME(8) = "ＣＳＶ"
-        CntFP.mcntFPcolBColor(8) = gcolBＣＳＶ
-        CntFP.mcntFPcolFColor(8) = gcolFＣＳＶ
+        CntFP.mcntFPintF_FUNC(FＣＳＶ) = True
+        CntFP.mcntFPstrL_NAME(FＣＳＶ) = "F" & FＣＳＶ
+        CntFP.mcntFPstrB_NAME(FＣＳＶ) = "ＣＳＶ"
+        CntFP.mcntFPcolBColor(FＣＳＶ) = gcolBＣＳＶ
+        CntFP.mcntFPcolFColor(FＣＳＶ) = gcolFＣＳＶ
 
         'F11（検索）キー
-        CntFP.mcntFPintF_FUNC(11) = True
-        CntFP.mcntFPstrL_NAME(11) = "F" & 11
-        CntFP.mcntFPstrB_NAME(11) = "検索"
-        CntFP.mcntFPcolBColor(11) = Color.LightGray
-        CntFP.mcntFPcolFColor(11) = Color.Black
+        CntFP.mcntFPintF_FUNC(F検索) = True
+        CntFP.mcntFPstrL_NAME(F検索) = "F" & F検索
+        CntFP.mcntFPstrB_NAME(F検索) = "検索"
+        CntFP.mcntFPcolBColor(F検索) = Color.LightGray
+        CntFP.mcntFPcolFColor(F検索) = Color.Black
         'F12（選択）キー
-        CntFP.mcntFPintF_FUNC(12) = False
-        CntFP.mcntFPstrL_NAME(12) = "F" & 12
-        CntFP.mcntFPstrB_NAME(12) = "選択"
-        CntFP.mcntFPcolBColor(12) = Color.WhiteSmoke
-        CntFP.mcntFPcolFColor(12) = Color.DarkGreen
+        CntFP.mcntFPintF_FUNC(F選択) = False
+        CntFP.mcntFPstrL_NAME(F選択) = "F" & F選択
+        CntFP.mcntFPstrB_NAME(F選択) = "選択"
+        CntFP.mcntFPcolBColor(F選択) = Color.WhiteSmoke
+        CntFP.mcntFPcolFColor(F選択) = Color.DarkGreen
         'F13（担当者）キー
-        CntFP.mcntFPintF_FUNC(13) = False
-        CntFP.mcntFPstrL_NAME(13) = "F" & 13
-        CntFP.mcntFPstrB_NAME(13) = "担当者"
-        CntFP.mcntFPcolBColor(13) = Color.LightGray
-        CntFP.mcntFPcolFColor(13) = Color.Black
+        CntFP.mcntFPintF_FUNC(F担当) = False
+        CntFP.mcntFPstrL_NAME(F担当) = "F" & F担当
+        CntFP.mcntFPstrB_NAME(F担当) = "担当者"
+        CntFP.mcntFPcolBColor(F担当) = Color.LightGray
+        CntFP.mcntFPcolFColor(F担当) = Color.Black
         'F17（設定）キー
-        CntFP.mcntFPintF_FUNC(17) = False
-        CntFP.mcntFPstrL_NAME(17) = "F" & 17
-        CntFP.mcntFPstrB_NAME(17) = "設定"
-        CntFP.mcntFPcolBColor(17) = Color.LightGray
-        CntFP.mcntFPcolFColor(17) = Color.Black
+        CntFP.mcntFPintF_FUNC(F設定) = False
+        CntFP.mcntFPstrL_NAME(F設定) = "F" & F設定
+        CntFP.mcntFPstrB_NAME(F設定) = "設定"
+        CntFP.mcntFPcolBColor(F設定) = Color.LightGray
+        CntFP.mcntFPcolFColor(F設定) = Color.Black
 
         'ファンクションキー情報退避
         For i = 1 To 24
@@ -338,12 +338,12 @@ Partial Public Class mFrmSYOHN_Out
             ' restores the panel. Zero rows turn it back off.
             If mintInMode = 0 Then
                 'データが表示されたら次行入力可
-                Fkey(12) = True
+                Fkey(F選択) = True
             End If
             myRow = CDec(gDBTable.Rows.Count)
 
             If gDBTable.Rows.Count = 0 Then
-                Fkey(12) = False
+                Fkey(F選択) = False
                 If gobjCommDB.FncGET_MSG(15, 15) = True Then
                     MsgBox(gobjCommDB.mstrMsg_1)
                 End If

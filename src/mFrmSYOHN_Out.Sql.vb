@@ -215,12 +215,9 @@ Partial Public Class mFrmSYOHN_Out
 
                         If strFILED <> Nothing Then
 
-                            ' The first selected column must not get a leading comma. The check
-                            ' relies on the length of mstrSQL_Main before any column ("SELECT" +
-                            ' vbCrLf + Space(7), 15 characters) being no more than C_レジ番号, and the
-                            ' length after one column being more than it. Changing the opening
-                            ' text or the constant breaks this.
-                            If Me.mstrSQL_Main.Length > C_レジ番号 Then
+                            ' The first selected column must not get a leading comma. Before any
+                            ' column, mstrSQL_Main holds "SELECT" + vbCrLf + Space(7), 15 characters.
+                            If Me.mstrSQL_Main.Length > 15 Then
                                 mstrSQL_Main &= "   , " & strFILED & vbCrLf
                             Else
                                 mstrSQL_Main &= strFILED & vbCrLf
@@ -322,7 +319,7 @@ Partial Public Class mFrmSYOHN_Out
                 mstrSQL_Where &= "    AND S.KAISYA = " & gintIni会社 & vbCrLf
 
                 '店舗
-                If gudt項目Data(3).mintToTxtFlag = 1 And Val(txt03店舗From.Text) <> Val(txt03店舗To.Text) Then
+                If gudt項目Data(C_店舗).mintToTxtFlag = 1 And Val(txt03店舗From.Text) <> Val(txt03店舗To.Text) Then
                     ' The full range 0 to 99999 adds no condition, so every store is included.
                     If Val(txt03店舗From.Text) <> 0 Or Val(txt03店舗To.Text) <> 99999 Then
                         Me.mstrSQL_Where &= "    AND S.TENPO BETWEEN " & Val(txt03店舗From.Text) & " AND " & Val(txt03店舗To.Text) & vbCrLf
@@ -331,7 +328,7 @@ Partial Public Class mFrmSYOHN_Out
                     Me.mstrSQL_Where &= "    AND S.TENPO = " & Val(txt03店舗From.Text) & vbCrLf
                 End If
                 '部門
-                If gudt項目Data(6).mintToTxtFlag = 1 And Val(txt06部門From.Text) <> Val(txt06部門To.Text) Then
+                If gudt項目Data(C_部門).mintToTxtFlag = 1 And Val(txt06部門From.Text) <> Val(txt06部門To.Text) Then
                     ' The full range 0 to 9999 adds no condition.
                     If Val(txt06部門From.Text) <> 0 Or Val(txt06部門To.Text) <> 9999 Then
                         Me.mstrSQL_Where &= "    AND S.BUMON BETWEEN " & Val(txt06部門From.Text) & " AND " & Val(txt06部門To.Text) & vbCrLf
@@ -340,7 +337,7 @@ Partial Public Class mFrmSYOHN_Out
                     Me.mstrSQL_Where &= "    AND S.BUMON = " & Val(txt06部門From.Text) & vbCrLf
                 End If
                 'メーカー
-                If gudt項目Data(8).mintToTxtFlag = 1 And Val(txt08メーカーFrom.Text) <> Val(txt08メーカーTo.Text) Then
+                If gudt項目Data(C_メーカー).mintToTxtFlag = 1 And Val(txt08メーカーFrom.Text) <> Val(txt08メーカーTo.Text) Then
                     ' The full range 0 to 999999999 adds no condition.
                     If Val(txt08メーカーFrom.Text) <> 0 Or Val(txt08メーカーTo.Text) <> 999999999 Then
                         Me.mstrSQL_Where &= "    AND S.MAKER BETWEEN " & Val(txt08メーカーFrom.Text) & " AND " & Val(txt08メーカーTo.Text) & vbCrLf
@@ -349,7 +346,7 @@ Partial Public Class mFrmSYOHN_Out
                     Me.mstrSQL_Where &= "    AND S.MAKER = " & Val(txt08メーカーFrom.Text) & vbCrLf
                 End If
                 'クラス
-                If gudt項目Data(9).mintToTxtFlag = 1 And Val(txt09クラスFrom.Text) <> Val(txt09クラスTo.Text) Then
+                If gudt項目Data(C_クラス).mintToTxtFlag = 1 And Val(txt09クラスFrom.Text) <> Val(txt09クラスTo.Text) Then
                     ' The full range 0 to 9999 adds no condition.
                     If Val(txt09クラスFrom.Text) <> 0 Or Val(txt09クラスTo.Text) <> 9999 Then
                         Me.mstrSQL_Where &= "    AND S.CLASS BETWEEN " & Val(txt09クラスFrom.Text) & " AND " & Val(txt09クラスTo.Text) & vbCrLf
@@ -358,7 +355,7 @@ Partial Public Class mFrmSYOHN_Out
                     Me.mstrSQL_Where &= "    AND S.CLASS = " & Val(txt09クラスFrom.Text) & vbCrLf
                 End If
                 '設定日
-                If gudt項目Data(1).mintToTxtFlag = 1 Then
+                If gudt項目Data(C_日付).mintToTxtFlag = 1 Then
                     Me.mstrSQL_Where &= "    AND S.SETDATE BETWEEN "
                 Else
                     Me.mstrSQL_Where &= "    AND S.SETDATE = "
@@ -375,7 +372,7 @@ Partial Public Class mFrmSYOHN_Out
                     Me.mstrSQL_Where &= strBUF
                 End If
 
-                If gudt項目Data(1).mintToTxtFlag = 1 Then
+                If gudt項目Data(C_日付).mintToTxtFlag = 1 Then
                     Me.mstrSQL_Where &= " AND "
                     strBUF = Nothing
                     ' Only the To date is trimmed before CDate. An invalid To date falls back to
@@ -391,7 +388,7 @@ Partial Public Class mFrmSYOHN_Out
                 End If
 
                 '棚番号
-                If gudt項目Data(16).mintToTxtFlag = 1 And Val(txt16棚番号From.Text) <> Val(txt16棚番号To.Text) Then
+                If gudt項目Data(C_棚番号).mintToTxtFlag = 1 And Val(txt16棚番号From.Text) <> Val(txt16棚番号To.Text) Then
                     ' The full range 0 to 99999999 adds no condition.
                     If Val(txt16棚番号From.Text) <> 0 Or Val(txt16棚番号To.Text) <> 99999999 Then
                         Me.mstrSQL_Where &= "    AND S.TANABAN BETWEEN " & Val(txt16棚番号From.Text) & " AND " & Val(txt16棚番号To.Text) & vbCrLf
@@ -436,13 +433,13 @@ Partial Public Class mFrmSYOHN_Out
     Private Sub txt01日付From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt01日付From.KeyDown
         ' Copies the start date into the end field on Enter or Tab, only when copying is enabled
         ' for this item.
-        If gudt項目Data(1).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt01日付From.Text IsNot Nothing Then
+        If gudt項目Data(C_日付).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt01日付From.Text IsNot Nothing Then
             txt01日付To.Text = txt01日付From.Text
         End If
     End Sub
 
     Private Sub txt02時間From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt02時間From.KeyDown
-        If gudt項目Data(2).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt02時間From.Text IsNot Nothing Then
+        If gudt項目Data(C_時間).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt02時間From.Text IsNot Nothing Then
             txt02時間To.Text = txt02時間From.Text
         End If
     End Sub
@@ -450,14 +447,14 @@ Partial Public Class mFrmSYOHN_Out
     Private Sub txt03店舗From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt03店舗From.KeyDown
         ' A store start of 0 is not copied, so the end field keeps its value. AndAlso stops before
         ' CInt when an earlier test fails, so an empty start is not converted.
-        If gudt項目Data(3).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt03店舗From.Text <> "" AndAlso CInt(txt03店舗From.Text) <> 0 Then
+        If gudt項目Data(C_店舗).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt03店舗From.Text <> "" AndAlso CInt(txt03店舗From.Text) <> 0 Then
             txt03店舗To.Text = txt03店舗From.Text
         End If
     End Sub
 
     Private Sub txt04大分類From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt04大分類From.KeyDown
         ' A category start of 0 is not copied, in the same way as the store.
-        If gudt項目Data(4).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt04大分類From.Text <> "" AndAlso CInt(txt04大分類From.Text) <> 0 Then
+        If gudt項目Data(C_大分類).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt04大分類From.Text <> "" AndAlso CInt(txt04大分類From.Text) <> 0 Then
             txt04大分類To.Text = txt04大分類From.Text
         End If
     End Sub

@@ -22,15 +22,15 @@ Partial Public Class mFrmSYOHN_Out
             gudtラジオボタン項目Data(intIndex).mstrSumNm2 = strData(7)
             gudtラジオボタン項目Data(intIndex).mstrRbnNm2 = strData(8)
             gudtラジオボタン項目Data(intIndex).mintRbnFlag3 = CInt(strData(9))
-            gudtラジオボタン項目Data(intIndex).mstrSumNm3 = strData(C_商品)
+            gudtラジオボタン項目Data(intIndex).mstrSumNm3 = strData(10)
             gudtラジオボタン項目Data(intIndex).mstrRbnNm3 = strData(11)
             gudtラジオボタン項目Data(intIndex).mintRbnFlag4 = CInt(strData(12))
             gudtラジオボタン項目Data(intIndex).mstrSumNm4 = strData(13)
-            gudtラジオボタン項目Data(intIndex).mstrRbnNm4 = strData(C_酒級)
-            gudtラジオボタン項目Data(intIndex).mintLocationX = CInt(strData(C_レジ番号))
+            gudtラジオボタン項目Data(intIndex).mstrRbnNm4 = strData(14)
+            gudtラジオボタン項目Data(intIndex).mintLocationX = CInt(strData(15))
             gudtラジオボタン項目Data(intIndex).mintLocationY = CInt(strData(16))
             gudtラジオボタン項目Data(intIndex).mintSizeWidth = CInt(strData(17))
-            gudtラジオボタン項目Data(intIndex).mintSizeHeight = CInt(strData(C_区分))
+            gudtラジオボタン項目Data(intIndex).mintSizeHeight = CInt(strData(18))
         Else
             ' A row of one field only clears the flag; the other members keep their earlier
             ' values.
@@ -53,16 +53,16 @@ Partial Public Class mFrmSYOHN_Out
             gudt項目Data(intIndex).mintTabStop = CInt(strData(7))
             gudt項目Data(intIndex).mintHome = CInt(strData(8))
             gudt項目Data(intIndex).mintOrder = CInt(strData(9))
-            gudt項目Data(intIndex).mintNoteFlag = CInt(strData(C_商品))
+            gudt項目Data(intIndex).mintNoteFlag = CInt(strData(10))
             gudt項目Data(intIndex).mstrNoteContents = strData(11)
             gudt項目Data(intIndex).mintToTxtFlag = CInt(strData(12))
             ' The initial range is read as Long, unlike the other numbers.
             gudt項目Data(intIndex).mlngInitFrom = CLng(strData(13))
-            gudt項目Data(intIndex).mlngInitTo = CLng(strData(C_酒級))
-            gudt項目Data(intIndex).mintNnsMaxByte = CInt(strData(C_レジ番号))
+            gudt項目Data(intIndex).mlngInitTo = CLng(strData(14))
+            gudt項目Data(intIndex).mintNnsMaxByte = CInt(strData(15))
             gudt項目Data(intIndex).mintCopyFlag = CInt(strData(16))
             gudt項目Data(intIndex).mstrMemo1 = strData(17)
-            gudt項目Data(intIndex).mstrMemo2 = strData(C_区分)
+            gudt項目Data(intIndex).mstrMemo2 = strData(18)
         Else
             gudt項目Data(intIndex).mintFlag = 0
         End If
