@@ -174,7 +174,7 @@ Public Module ModSYOHN_Out_Main
     Public gintIni端末 As Integer
     Public gstrIni端末名称 As String
     Public glngIni担当者 As Long
-    Public gintInt複数起動 As Integer
+    Public gintIni複数起動 As Integer
     Public gstrIniオラクル As String
     Public gstrIniCSV_READ_PATH As String
     Public gstrIniCSV_READ_PATHLast As String
@@ -194,7 +194,7 @@ Public Module ModSYOHN_Out_Main
     Public gintIniPrintNo As Integer
     Public gintIni検索 As Integer
     Public gintIni処理店舗 As Integer
-    Public gstriniプリンター As String
+    Public gstrIniプリンター As String
     Public gintIniTotalPage As Integer
 
     '起動日時（ＤＢ）

@@ -3,7 +3,7 @@ Option Explicit On
 
 ''' <summary>
 ''' 印刷フォーム（F5 表示・F6 即印字・F7 ＰＤＦ）。帳票 rptSYOHN_Out に gDBTable を流し、
-''' gintPrintType で出力先を選ぶ：1 プレビュー（閉じるまで表示）、2 gstriniプリンターへ印刷して閉じる、
+''' gintPrintType で出力先を選ぶ：1 プレビュー（閉じるまで表示）、2 gstrIniプリンターへ印刷して閉じる、
 ''' 3 gobjCommDB.mstrCSV_Write_File_Name（fncPDFFile_Out で選ばれたファイル）へＰＤＦを書いて閉じる。
 ''' </summary>
 Public Class mFrmRptPrint
@@ -25,7 +25,7 @@ Public Class mFrmRptPrint
                 Case 1 'プレビュー
                     arvMain.Document = mrpt.Document
                 Case 2 '即印字
-                    mrpt.Document.Print(gstriniプリンター)
+                    mrpt.Document.Print(gstrIniプリンター)
                 Case 3 'ＰＤＦ
                     mrpt.Document.ExportPdf(gobjCommDB.mstrCSV_Write_File_Name)
             End Select

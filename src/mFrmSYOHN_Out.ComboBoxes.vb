@@ -291,7 +291,7 @@ Partial Public Class mFrmSYOHN_Out
 
         With cbo04大分類_F
             intSaveDbnriLeft = .Left
-            intsaveDbnriSize = .Width
+            intSaveDbnriSize = .Width
             .SetBounds(txt04大分類From.Left, .Top, intSaveDbnriLeft - txt04大分類From.Left + .Size.Width, .Height)
             .MaxDropDownItems = 10
         End With
@@ -300,7 +300,7 @@ Partial Public Class mFrmSYOHN_Out
     Private Sub cbo04大分類_F_DropDownClose(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo04大分類_F.DropDownClosed
 
         With cbo04大分類_F
-            .SetBounds(intSaveDbnriLeft, .Top, intsaveDbnriSize, .Height)
+            .SetBounds(intSaveDbnriLeft, .Top, intSaveDbnriSize, .Height)
             .Refresh()
         End With
 
@@ -314,7 +314,7 @@ Partial Public Class mFrmSYOHN_Out
         ' The row index must match the list order, as with the maker list.
         dr = gdtbDbnri.Rows(cbo04大分類_F.SelectedIndex)
         With cbo04大分類_F
-            .SetBounds(intSaveDbnriLeft, .Top, intsaveDbnriSize, .Height)
+            .SetBounds(intSaveDbnriLeft, .Top, intSaveDbnriSize, .Height)
             .Refresh()
         End With
 
@@ -328,7 +328,7 @@ Partial Public Class mFrmSYOHN_Out
 
         With cbo04大分類_T
             intSaveDbnriLeft = .Left
-            intsaveDbnriSize = .Width
+            intSaveDbnriSize = .Width
             .SetBounds(txt04大分類To.Left, .Top, intSaveDbnriLeft - txt04大分類To.Left + .Size.Width, .Height)
             .MaxDropDownItems = 10
         End With
@@ -337,7 +337,7 @@ Partial Public Class mFrmSYOHN_Out
     Private Sub cbo04大分類_T_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo04大分類_T.DropDownClosed
 
         With cbo04大分類_T
-            .SetBounds(intSaveDbnriLeft, .Top, intsaveDbnriSize, .Height)
+            .SetBounds(intSaveDbnriLeft, .Top, intSaveDbnriSize, .Height)
             .Refresh()
         End With
 
@@ -352,7 +352,7 @@ Partial Public Class mFrmSYOHN_Out
 
         dr = gdtbDbnri.Rows(cbo04大分類_T.SelectedIndex)
         With cbo04大分類_T
-            .SetBounds(intSaveDbnriLeft, .Top, intsaveDbnriSize, .Height)
+            .SetBounds(intSaveDbnriLeft, .Top, intSaveDbnriSize, .Height)
             .Refresh()
         End With
 

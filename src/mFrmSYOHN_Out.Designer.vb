@@ -4,6 +4,16 @@ Partial Class mFrmSYOHN_Out
     'テキストボックスオブジェクト配列（1～30:From、31～60:To）
     Private cntTextBox(60) As WelvolorTextBox.WelvolorTextBox
 
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents lbl12顧客Note As System.Windows.Forms.Label
+    Friend WithEvents gbxMain2 As System.Windows.Forms.GroupBox
+    Friend WithEvents gbxMain1 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbn4_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn3_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn2_1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn1_1 As System.Windows.Forms.RadioButton
+
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing AndAlso components IsNot Nothing Then
@@ -2300,6 +2310,7 @@ Partial Class mFrmSYOHN_Out
     End Sub
 
 
+    Private WithEvents txt20伝票番号To As NnsTextBox.NnsTextBox
     Friend WithEvents lblMemo1 As System.Windows.Forms.Label
     Friend WithEvents lblTITLE As System.Windows.Forms.Label
     Friend WithEvents CntFP As cntFkeyPanel86.cntFkeyPanel86

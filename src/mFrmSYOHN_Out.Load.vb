@@ -1,8 +1,6 @@
 Partial Public Class mFrmSYOHN_Out
     Inherits System.Windows.Forms.Form
 
-    Private WithEvents txt20伝票番号To As NnsTextBox.NnsTextBox
-
     ' 項目の使用有効無効
     '----------------------------------------------------------------------------
 
@@ -41,7 +39,7 @@ Partial Public Class mFrmSYOHN_Out
     ''' 【備考】      ： 
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub mFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub mFrmSYOHN_Out_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim i As Integer
 
@@ -285,7 +283,7 @@ Partial Public Class mFrmSYOHN_Out
 
         glngIni担当者 = gobjCommDB.Xml初期設定.Xml担当者
 
-        gintInt複数起動 = gobjCommDB.Xml初期設定.Xml複数起動
+        gintIni複数起動 = gobjCommDB.Xml初期設定.Xml複数起動
 
 
         gstrIniオラクル = gobjCommDB.Xml初期設定.Xmlオラクル
@@ -340,7 +338,7 @@ Partial Public Class mFrmSYOHN_Out
         gintIni処理店舗 = gobjCommDB.Xml初期設定.Xml処理店舗
 
 
-        gstriniプリンター = gobjCommDB.Xml初期設定.Xmlプリンター
+        gstrIniプリンター = gobjCommDB.Xml初期設定.Xmlプリンター
 
 
         gintIniTotalPage = gobjCommDB.Xml初期設定.XmlTotalPage

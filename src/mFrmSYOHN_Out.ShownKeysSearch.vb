@@ -9,7 +9,7 @@ Partial Public Class mFrmSYOHN_Out
     '************************
     ' イベント処理
     '************************
-    Private Sub FrmSYOHN_Out_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub mFrmSYOHN_Out_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Dim i As Integer
 
         'テキストボックスオブジェクト配列に参照をセットする
@@ -240,7 +240,7 @@ Partial Public Class mFrmSYOHN_Out
         lblMemo1.Text = gudt項目Data(mintArrayNo).mstrMemo1
     End Sub
 
-    Private Sub FrmSYOHN_Out_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub mFrmSYOHN_Out_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim mintCurs As Integer
 
         If e.KeyCode = Keys.ShiftKey Then
@@ -279,7 +279,7 @@ Partial Public Class mFrmSYOHN_Out
         End If
     End Sub
 
-    Private Sub FrmMT1210_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub mFrmSYOHN_Out_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If e.KeyCode = Keys.ShiftKey Then
             'ファンクションキー情報の表示
             CntFP.cntsubFP_Disp(1)

@@ -8,16 +8,6 @@ Imports System.Text
 Partial Public Class mFrmSYOHN_Out
     Inherits System.Windows.Forms.Form
 
-    Private components As System.ComponentModel.IContainer
-
-    Friend WithEvents lbl12顧客Note As System.Windows.Forms.Label
-    Friend WithEvents gbxMain2 As System.Windows.Forms.GroupBox
-    Friend WithEvents gbxMain1 As System.Windows.Forms.GroupBox
-    Friend WithEvents rbn4_1 As System.Windows.Forms.RadioButton
-    Friend WithEvents rbn3_1 As System.Windows.Forms.RadioButton
-    Friend WithEvents rbn2_1 As System.Windows.Forms.RadioButton
-    Friend WithEvents rbn1_1 As System.Windows.Forms.RadioButton
-
     '検索マスター選択後の処理用
     Public mblnIn有効() As Boolean
 
@@ -26,8 +16,7 @@ Partial Public Class mFrmSYOHN_Out
     '呼び出し元コード
     Public mintInKaisya As Integer
     ''' <summary>
-    ''' Public so the calling or called screen can set them directly. They are read as input for the
-    ''' search master.
+    ''' Set by the calling screen and read as input for the search master.
     ''' </summary>
     Public mintInMaster As Integer
     Public mintInTenpo As Integer
@@ -67,9 +56,6 @@ Partial Public Class mFrmSYOHN_Out
     '-- Private const val
     '-- function fix
     Private Const F終了 As Integer = 1
-    ''' <summary>
-    ''' Each action has its own number. Two actions sharing a value could not be told apart.
-    ''' </summary>
     Private Const F中止 As Integer = 3
     Private Const F印刷 As Integer = 5
     Private Const F即印刷 As Integer = 6
@@ -167,8 +153,7 @@ Partial Public Class mFrmSYOHN_Out
     '検索条件 処理区分
     Private Const C_有効 As Integer = 1
     ''' <summary>
-    ''' Condition state for a row: 1 is valid and 0 is invalid. Keep these values distinct from each
-    ''' other.
+    ''' Condition state for a row: 1 is valid and 0 is invalid.
     ''' </summary>
     Private Const C_無効 As Integer = 0
     Private intTag As Integer
@@ -187,11 +172,7 @@ Partial Public Class mFrmSYOHN_Out
     Private intSaveBunriSize As Integer
 
     Private intSaveDbnriLeft As Integer
-    ''' <summary>
-    ''' The lowercase "s" does not matter. Visual Basic names are case-insensitive, so this is the
-    ''' same name as intSaveDbnriSize.
-    ''' </summary>
-    Private intsaveDbnriSize As Integer
+    Private intSaveDbnriSize As Integer
 
     Private intSaveTenpoLeft As Integer
     Private intSaveTenpoSize As Integer
@@ -209,7 +190,7 @@ Partial Public Class mFrmSYOHN_Out
     ''' <summary>
     ''' The To half repeats the From layout, shifted right by 327 at the text box (121 to 448) and
     ''' by 326 at the combo and name (223 to 549, 244 to 570). The 21-pixel gap between combo and
-    ''' name is the same on both sides. Keep these gaps equal on both halves when moving a column.
+    ''' name is the same on both sides.
     ''' </summary>
     Private Const C_Left_ToTx = 448     'コントロール前の罫線左座標(から)
     Private Const C_Left_ToCm = 549     'コントロール左座標(から)
@@ -220,7 +201,7 @@ Partial Public Class mFrmSYOHN_Out
     Private Const C_Top_Note = 22       'コントロール(特売チェック)位置
 
     ''' <summary>
-    ''' Start and end rows of a range. Dim at class level is Private.
+    ''' Top and bottom Y of the shown condition rows, from which the header height is set.
     ''' </summary>
     Dim intStartLine As Integer
     Dim intEndLine As Integer
