@@ -501,8 +501,8 @@ Partial Public Class mFrmSYOHN_Out
         'ＤＢテーブルセット
         Dim dtb As New DataTable
         Dim dtr As DataRow, drwResult As DataRow
-        Dim i As Integer, lngTENPO As Integer, strSIIRE As Integer, lngJAN As Long, strEOSCD As Long
-        Dim strKEY As Object() = New Object(1) {}
+        Dim i As Integer, intTENPO As Integer, intSIIRE As Integer, lngJAN As Long, lngEOSCD As Long
+        Dim objKEY As Object() = New Object(1) {}
 
         ' If the fetch returns False, no rows are added and no message is shown.
         With gobjEOSCD
@@ -519,29 +519,29 @@ Partial Public Class mFrmSYOHN_Out
                     dtr = dtb.Rows(i)
                     ' CInt and CLng throw on DBNull. A null in any of these four fields stops the
                     ' load at that row, and rows added before it stay in the table.
-                    lngTENPO = CInt(dtr.Item("TENPO"))
+                    intTENPO = CInt(dtr.Item("TENPO"))
                     lngJAN = CLng(dtr.Item("JAN"))
-                    strSIIRE = CInt(dtr.Item("SIIRE"))
-                    strEOSCD = CLng(dtr.Item("EOSCD"))
+                    intSIIRE = CInt(dtr.Item("SIIRE"))
+                    lngEOSCD = CLng(dtr.Item("EOSCD"))
 
                     ' The key order must match the PrimaryKey order, TENPO first and then SYOHN.
                     ' Swapping them makes Find compare a store number with a product code.
-                    strKEY(0) = lngTENPO
-                    strKEY(1) = lngJAN
+                    objKEY(0) = intTENPO
+                    objKEY(1) = lngJAN
 
                     ' gdtbEOSCD is not cleared before loading, so rows from an earlier load are
                     ' found here and raise the duplicate message.
-                    drwResult = gdtbEOSCD.Rows.Find(strKEY)
+                    drwResult = gdtbEOSCD.Rows.Find(objKEY)
 
                     '一致キーがない場合(mdatマスターWHERE検索とタイプが異なっています)
                     If drwResult Is Nothing Then
 
                         drwResult = gdtbEOSCD.NewRow
 
-                        drwResult("TENPO") = lngTENPO
+                        drwResult("TENPO") = intTENPO
                         drwResult("SYOHN") = lngJAN
-                        drwResult("SIIRE") = strSIIRE
-                        drwResult("EOSCD") = strEOSCD
+                        drwResult("SIIRE") = intSIIRE
+                        drwResult("EOSCD") = lngEOSCD
 
                         'テーブルに追加
                         gdtbEOSCD.Rows.Add(drwResult)

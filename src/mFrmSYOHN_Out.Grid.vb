@@ -1093,7 +1093,7 @@ Partial Public Class mFrmSYOHN_Out
                 Case "MENKUBN"
                     ' MENKUBN needs both gintTaxFree = 1 and its own flag; with either off, it is
                     ' left out of the grid.
-                    If gintTaxFree = 1 Then
+                    If gintTaxFree = C_免税 Then
                         If gbln有効(108) = True Then
                             colDGVCol = New DataGridViewTextBoxColumn
                             'ボディへのカラム設定

@@ -50,15 +50,15 @@ Partial Public Class mFrmSYOHN_Out
     End Sub
 
     Private Sub subHome_Key_Down(ByVal intTag As Integer)
-        Dim Key As Integer
-        Key = gudt項目Data(intTag).mintHome
+        Dim intMaster As Integer
+        intMaster = gudt項目Data(intTag).mintHome
 
         ' Cleared first, so a cancelled dialog leaves no code or name from an earlier lookup.
         mstrCd = ""
         mstrNm = ""
         mintHomeFlag = 0
         With gFrmMs_Get
-            Select Case Key
+            Select Case intMaster
                 Case 4      '店舗検索
                     If gudt項目Data(C_店舗).mintFlag = 1 Then
                         If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
@@ -100,7 +100,7 @@ Partial Public Class mFrmSYOHN_Out
             .mstrInCond2_Name = ""
             .mlngInCond2_From = 0
             .mlngInCond2_To = 0
-            .mintInMaster = Key
+            .mintInMaster = intMaster
             .mintInKaisya = gintIni会社
 
             ' The next subTANTO_Get call skips its check once and then resets this flag.
@@ -260,12 +260,9 @@ Partial Public Class mFrmSYOHN_Out
             .mstrCSV_Write_Filter_Chk = ".CSV"
             .pfcCSV_Write_Main()
 
-            Dim strファイル名 As String = .mstrCSV_Write_File_Name
-            Dim intRtn As Integer = .mintCSV_Write_Status
-
             ' 0 means a file was chosen, 1 that it was cancelled, 2 that it is not a CSV. Any
             ' other value is an error.
-            Select Case intRtn
+            Select Case .mintCSV_Write_Status
                 Case 0
                     CntFP.mcntFPstrMsg = "ＣＳＶ書出し中です。"
                     CntFP.cntsubFP_Disp(5)
@@ -300,11 +297,8 @@ Partial Public Class mFrmSYOHN_Out
     Private Function fncCSV_Write_Head() As Boolean
 
         Dim blnRtn As Boolean
-        Dim strMsg As String
 
-
-        strMsg = "商品マスター(SYOHN)"
-        If gobjCommDB.pfcCSV_Write_Item(gstrPGMID, False, strMsg) = True Then
+        If gobjCommDB.pfcCSV_Write_Item(gstrPGMID, False, "商品マスター(SYOHN)") = True Then
             If fncCSV_Write_Title() = True Then
 
                 blnRtn = True

@@ -36,7 +36,6 @@ Partial Public Class mFrmSYOHN_Out
     '------------------------------------------------------------
 
     Private Sub txt03店舗To_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt03店舗To.LostFocus
-        Dim intTmp As Integer
 
         ' Each LostFocus starts with no error. Only the empty-box default or a reversed range sets
         ' the flag again.
@@ -72,9 +71,8 @@ Partial Public Class mFrmSYOHN_Out
                 ' Only the first five characters are converted. For example, 00123 becomes the key
                 ' 123, and 1234567 becomes 12345. This branch is reached only when Text is not
                 ' Nothing.
-                intTmp = CInt(Mid(Me.txt03店舗To.Text, 1, 5))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt03店舗To.Text, 1, 5))
                 ' Rows.Find takes one key value, so gdtbTenpo must have a one-column primary key
                 ' that matches an Integer. When no row matches, Find returns Nothing and the name
                 ' label is blanked.
@@ -130,7 +128,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt04大分類From_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt04大分類From.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -157,9 +154,8 @@ LostFocus_Out:
             Else
                 ' Department group codes use four characters. The key must match the one-column
                 ' primary key of gdtbDbnri.
-                intTmp = CInt(Mid(Me.txt04大分類From.Text, 1, 4))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt04大分類From.Text, 1, 4))
                 Dim dtTMP As DataRow = gdtbDbnri.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl04大分類NmFrom.Text = ""
@@ -187,7 +183,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt04大分類To_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt04大分類To.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -210,9 +205,8 @@ LostFocus_Out:
                 mblnERR_On = True
 
             Else
-                intTmp = CInt(Mid(Me.txt04大分類To.Text, 1, 4))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt04大分類To.Text, 1, 4))
                 Dim dtTMP As DataRow = gdtbDbnri.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl04大分類NmTo.Text = ""
@@ -256,7 +250,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt05分類From_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt05分類From.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -280,9 +273,8 @@ LostFocus_Out:
 
             Else
                 ' Section codes use four characters and are looked up in gdtbBunri.
-                intTmp = CInt(Mid(Me.txt05分類From.Text, 1, 4))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt05分類From.Text, 1, 4))
                 Dim dtTMP As DataRow = gdtbBunri.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl05分類NmFrom.Text = ""
@@ -309,7 +301,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt05分類To_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt05分類To.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -332,9 +323,8 @@ LostFocus_Out:
                 mblnERR_On = True
 
             Else
-                intTmp = CInt(Mid(Me.txt05分類To.Text, 1, 4))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt05分類To.Text, 1, 4))
                 Dim dtTMP As DataRow = gdtbBunri.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl05分類NmTo.Text = ""
@@ -376,7 +366,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt06部門From_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt06部門From.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -400,9 +389,8 @@ LostFocus_Out:
 
             Else
                 ' Department codes use four characters and are looked up in gdtbBumon.
-                intTmp = CInt(Mid(Me.txt06部門From.Text, 1, 4))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt06部門From.Text, 1, 4))
                 Dim dtTMP As DataRow = gdtbBumon.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl06部門NmFrom.Text = ""
@@ -429,7 +417,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt06部門To_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt06部門To.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -452,9 +439,8 @@ LostFocus_Out:
                 mblnERR_On = True
 
             Else
-                intTmp = CInt(Mid(Me.txt06部門To.Text, 1, 4))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt06部門To.Text, 1, 4))
                 Dim dtTMP As DataRow = gdtbBumon.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl06部門NmTo.Text = ""
@@ -495,7 +481,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt07仕入From_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt07仕入From.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -520,9 +505,8 @@ LostFocus_Out:
             Else
                 ' Supplier codes use six characters. For example, 123456 becomes the key 123456 in
                 ' gdtbSiire.
-                intTmp = CInt(Mid(Me.txt07仕入From.Text, 1, 6))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt07仕入From.Text, 1, 6))
                 Dim dtTMP As DataRow = gdtbSiire.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl07仕入NmFrom.Text = ""
@@ -549,7 +533,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt07仕入To_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt07仕入To.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -573,9 +556,8 @@ LostFocus_Out:
 
             Else
                 ' Six characters are used here, the same width as the supplier From box.
-                intTmp = CInt(Mid(Me.txt07仕入To.Text, 1, 6))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt07仕入To.Text, 1, 6))
                 Dim dtTMP As DataRow = gdtbSiire.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl07仕入NmTo.Text = ""
@@ -616,7 +598,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt08メーカーFrom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt08メーカーFrom.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -641,9 +622,8 @@ LostFocus_Out:
             Else
                 ' Maker codes use up to nine characters. The largest, 999999999, still fits under
                 ' Integer's limit of 2,147,483,647, so CInt can hold it.
-                intTmp = CInt(Mid(Me.txt08メーカーFrom.Text, 1, 9))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt08メーカーFrom.Text, 1, 9))
                 Dim dtTMP As DataRow = gdtbMaker.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl08メーカーNmFrom.Text = ""
@@ -670,7 +650,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt08メーカーTo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt08メーカーTo.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -695,9 +674,8 @@ LostFocus_Out:
             Else
                 ' Same nine-character rule as the From box. The all-nines To code 999999999 fits
                 ' in an Integer.
-                intTmp = CInt(Mid(Me.txt08メーカーTo.Text, 1, 9))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt08メーカーTo.Text, 1, 9))
                 Dim dtTMP As DataRow = gdtbMaker.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl08メーカーNmTo.Text = ""
@@ -738,7 +716,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt09クラスFrom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt09クラスFrom.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -762,9 +739,8 @@ LostFocus_Out:
 
             Else
                 ' Class codes use four characters and are looked up in gdtbClass.
-                intTmp = CInt(Mid(Me.txt09クラスFrom.Text, 1, 4))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt09クラスFrom.Text, 1, 4))
                 Dim dtTMP As DataRow = gdtbClass.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl09クラスNmFrom.Text = ""
@@ -791,7 +767,6 @@ LostFocus_Out:
     '------------------------------------------------------------
 
     Private Sub txt09クラスTo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt09クラスTo.LostFocus
-        Dim intTmp As Integer
 
         mblnERR_On = False
         mconCONTROL = Me.ActiveControl
@@ -814,9 +789,8 @@ LostFocus_Out:
                 mblnERR_On = True
 
             Else
-                intTmp = CInt(Mid(Me.txt09クラスTo.Text, 1, 4))
                 Dim fkey(0) As Object
-                fkey(0) = intTmp
+                fkey(0) = CInt(Mid(Me.txt09クラスTo.Text, 1, 4))
                 Dim dtTMP As DataRow = gdtbClass.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl09クラスNmTo.Text = ""

@@ -240,7 +240,6 @@ Partial Public Class mFrmSYOHN_Out
     Private Sub txt11担当From_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt11担当From.LostFocus
         ' Staff handler: no store is involved, and the name comes from the in-memory table
         ' gdtbTanto.
-        Dim wkintTANTO As Integer
         Dim kwAry(0) As Object
 
         mblnERR_On = False                     'ｴﾗｰがあったもどる時のフラグ｡
@@ -258,8 +257,7 @@ Partial Public Class mFrmSYOHN_Out
                 mblnERR_On = True
             Else
                 ' Only the first 5 characters count as the staff code.
-                wkintTANTO = CInt(Mid(txt11担当From.Text, 1, 5))
-                kwAry(0) = wkintTANTO
+                kwAry(0) = CInt(Mid(txt11担当From.Text, 1, 5))
 
                 ' Rows.Find needs gdtbTanto to have a one-column primary key matching kwAry. It
                 ' raises MissingPrimaryKeyException if no key is set, and returns Nothing when no
@@ -289,7 +287,6 @@ Partial Public Class mFrmSYOHN_Out
     '*  処理説明:担当c(ＴＯ)処理
     '************************************************************************************************
     Private Sub txt11担当To_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt11担当To.LostFocus
-        Dim wkintTANTO As Integer
         Dim kwAry(0) As Object
 
         mblnERR_On = False                     'ｴﾗｰがあったもどる時のフラグ｡
@@ -307,8 +304,7 @@ Partial Public Class mFrmSYOHN_Out
                 mblnERR_On = True
             Else
                 '2011/08/05 店間通信不要なら担当取得時に店舗を見ない
-                wkintTANTO = CInt(Mid(txt11担当To.Text, 1, 5))
-                kwAry(0) = wkintTANTO
+                kwAry(0) = CInt(Mid(txt11担当To.Text, 1, 5))
 
 
                 Dim drTanto As DataRow = gdtbTanto.Rows.Find(kwAry)

@@ -287,7 +287,6 @@ EventExitSub:
     ''' the cancel, error and default steps are skipped.
     ''' </summary>
     Private Sub txt23移動先店舗From_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt23移動先店舗From.LostFocus
-        Dim aryIdx As Object
         Dim ary(0) As Object
         Dim dr As DataRow
 
@@ -313,8 +312,7 @@ EventExitSub:
             Else
                 ' The first five characters are converted to the key of gdtbTenpo. Rows.Find needs
                 ' a single-column primary key on that table to match the one-element ary.
-                aryIdx = CInt(Mid(txt23移動先店舗From.Text, 1, 5))
-                ary(0) = aryIdx
+                ary(0) = CInt(Mid(txt23移動先店舗From.Text, 1, 5))
 
                 dr = gdtbTenpo.Rows.Find(ary)
                 ' Rows.Find returns Nothing when no row matches. The name label is then left empty
@@ -341,7 +339,6 @@ EventExitSub:
     ''' EventExitSub.
     ''' </summary>
     Private Sub txt23移動先店舗To_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt23移動先店舗To.LostFocus
-        Dim aryIdx As Object
         Dim ary(0) As Object
         Dim dr As DataRow
 
@@ -363,8 +360,7 @@ EventExitSub:
                 txt23移動先店舗To.Focus()
                 mblnERR_On = True
             Else
-                aryIdx = CInt(Mid(txt23移動先店舗To.Text, 1, 5))
-                ary(0) = aryIdx
+                ary(0) = CInt(Mid(txt23移動先店舗To.Text, 1, 5))
 
                 dr = gdtbTenpo.Rows.Find(ary)
                 If dr Is Nothing Then

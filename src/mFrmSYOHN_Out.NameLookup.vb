@@ -83,13 +83,10 @@ Partial Public Class mFrmSYOHN_Out
 
     Private Sub cbo06部門_F_SelectionChangeCommited(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo06部門_F.SelectionChangeCommitted
         Dim dr As DataRow
-        Dim intIndex As Integer
 
         ' SelectedIndex is used as a row number in gdtbBumon, so it must be 0 or more and below
         ' the row count.
-        intIndex = Me.cbo06部門_F.SelectedIndex
-
-        dr = gdtbBumon.Rows(intIndex)
+        dr = gdtbBumon.Rows(Me.cbo06部門_F.SelectedIndex)
         ' The saved bounds are restored here as well as on close, so committing a choice also
         ' shrinks the widened combo.
         With Me.cbo06部門_F
@@ -140,11 +137,8 @@ Partial Public Class mFrmSYOHN_Out
 
     Private Sub cbo06部門_T_SelectionChangeCommited(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo06部門_T.SelectionChangeCommitted
         Dim dr As DataRow
-        Dim intIndex As Integer
 
-        intIndex = Me.cbo06部門_T.SelectedIndex
-
-        dr = gdtbBumon.Rows(intIndex)
+        dr = gdtbBumon.Rows(Me.cbo06部門_T.SelectedIndex)
         With Me.cbo06部門_T
             '----------------------
             ' ドロップダウン消去

@@ -419,7 +419,7 @@ Partial Public Class mFrmSYOHN_Out
         ' given index. The order of the calls does not matter because each call writes to its own
         ' index.
         strData = Split(mXml画面定義.Xmlタイトル, ",")
-        Call sub各項目定義変換処理(strData, 0)
+        Call sub各項目定義変換処理(strData, C_タイトル)
 
         strData = Split(mXml画面定義.Xml日付, ",")
         Call sub各項目定義変換処理(strData, C_日付)
@@ -521,11 +521,11 @@ Partial Public Class mFrmSYOHN_Out
         'ラジオボタン1
         strData = Split(mXml画面定義.Xmlラジオボタン1, ",")
         ' The second argument selects which radio button group the list defines.
-        Call subラジオボタン定義変換処理(strData, 1)
+        Call subラジオボタン定義変換処理(strData, C_ラジオボタン1)
 
         'ラジオボタン2
         strData = Split(mXml画面定義.Xmlラジオボタン2, ",")
-        Call subラジオボタン定義変換処理(strData, 2)
+        Call subラジオボタン定義変換処理(strData, C_ラジオボタン2)
 
 
     End Sub
@@ -537,20 +537,17 @@ Partial Public Class mFrmSYOHN_Out
     ''' <remarks></remarks>
     Private Sub sub帳票ヘッダー項目定義変換処理(ByVal strData() As String)
 
-        Dim len As Integer
+        Dim intIdx As Integer
 
         'カンマ区切り毎に帳票ヘッダー項目配列に格納
-        For len = 0 To strData.Length - 1
-            ' The array grows one slot per entry, so its final length always matches the number of
-            ' comma-separated values.
-            ReDim Preserve gstr帳票ヘッダ項目Data(len)
-            gstr帳票ヘッダ項目Data(len) = strData(len)
+        For intIdx = 0 To strData.Length - 1
+            ReDim Preserve gstr帳票ヘッダ項目Data(intIdx)
+            gstr帳票ヘッダ項目Data(intIdx) = strData(intIdx)
         Next
 
         '76項目目は"免税区分"と出力したい
         If Trim(gstr帳票ヘッダ項目Data(76)) = Nothing Then
-            ' Trim turns a blank or whitespace-only entry into an empty string, and VB treats that
-            ' as equal to Nothing, so those entries also get this default. The header list must
+            ' A blank or whitespace-only entry also gets this default. The header list must
             ' have at least 77 entries; a shorter list raises IndexOutOfRangeException, which
             ' reaches the Catch in subXml_画面定義_Read and closes the screen.
             gstr帳票ヘッダ項目Data(76) = "免税区分"

@@ -225,8 +225,7 @@ Partial Public Class mFrmSYOHN_Out
     Private Sub subTextBox_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
         CType(sender, TextBox).SelectAll()
         ' The box's Tag is its index into gudt項目Data and selects the memo text shown for that box.
-        Dim temp As Integer = CInt(CType(sender, TextBox).Tag)
-        subメモ設定(temp)
+        subメモ設定(CInt(CType(sender, TextBox).Tag))
     End Sub
 
     Private Sub subTextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -235,26 +234,23 @@ Partial Public Class mFrmSYOHN_Out
     End Sub
 
     Private Sub subメモ設定(ByVal intTag As Integer)
-        Dim mintArrayNo As Integer = 0
-        mintArrayNo = intTag
-        lblMemo1.Text = gudt項目Data(mintArrayNo).mstrMemo1
+        lblMemo1.Text = gudt項目Data(intTag).mstrMemo1
     End Sub
 
     Private Sub mFrmSYOHN_Out_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim mintCurs As Integer
+        Dim intCurTag As Integer
 
         If e.KeyCode = Keys.ShiftKey Then
             'Shift
         ElseIf e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F24 Then
-            ' F1 to F24 have consecutive key codes, so this maps them to 1 to 24, e.g. F5 gives 5.
             CntFP.cntFkey_Down_Chk(e.KeyCode - (Keys.F1 - 1))
         ElseIf e.KeyCode = Keys.Home Then
             ' The focused control's Tag indexes gudt項目Data. A positive mintHome marks items that
             ' have a Home action.
-            mintCurs = CInt(Me.ActiveControl.Tag)
+            intCurTag = CInt(Me.ActiveControl.Tag)
             '移動行列だったらHOME動作実行
-            If gudt項目Data(mintCurs).mintHome > 0 Then
-                subHome_Key_Down(mintCurs)
+            If gudt項目Data(intCurTag).mintHome > 0 Then
+                subHome_Key_Down(intCurTag)
             End If
         ElseIf e.KeyCode = Keys.Up Then
             ' This compares the focused control's Name property with the text "mTxtBox", not with
@@ -262,7 +258,6 @@ Partial Public Class mFrmSYOHN_Out
             If Me.ActiveControl.Name = "mTxtBox" Then
                 mblnChk_Cancel = True
             End If
-            ' Moves to the previous tab stop, including nested controls, and wraps at the start.
             Me.SelectNextControl(Me.ActiveControl, False, True, True, True)
         ElseIf e.KeyCode = Keys.Down Then
             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
@@ -316,11 +311,9 @@ Partial Public Class mFrmSYOHN_Out
     ''' </summary>
     Private Function fcGet_Exec() As Boolean
 
-        Dim TenRow As Integer
-        Dim EOSCD As Integer
-        Dim CD As Long
-        Dim mblnret As Boolean = False
-        Dim myRow As Decimal = 0
+        Dim intRow As Integer
+        Dim intTenpo As Integer
+        Dim lngCD As Long
         'フォームのメセージラベルに"抽出中"メッセージ を表示
         Me.Refresh()
         CntFP.mcntFPstrMsg = "抽出中です。"
@@ -340,7 +333,6 @@ Partial Public Class mFrmSYOHN_Out
                 'データが表示されたら次行入力可
                 Fkey(F選択) = True
             End If
-            myRow = CDec(gDBTable.Rows.Count)
 
             If gDBTable.Rows.Count = 0 Then
                 Fkey(F選択) = False
@@ -398,23 +390,19 @@ Partial Public Class mFrmSYOHN_Out
             End If
 
 
-            If myRow <= 10 Then
-                dgvBody.Width = 792
-            Else
-                dgvBody.Width = 792
-            End If
+            dgvBody.Width = 792
 
             ' The EOS loop below reads the bound rows, so it must run after binding. The grid
             ' needs columns named "CD" and "EOSCD".
             dgvBody.DataSource = gDBTable
 
             If gintEOSCD = 1 Then
-                For TenRow = 0 To dgvBody.Rows.Count - 1
+                For intRow = 0 To dgvBody.Rows.Count - 1
                     ' Every row uses the store from the From box, not a store taken from the row.
-                    EOSCD = CInt(txt03店舗From.Text)
-                    CD = CLng(dgvBody.Rows(TenRow).Cells("CD").Value)
-                    dgvBody.Rows(TenRow).Cells("EOSCD").Value = Format(FncEOSCD_Get(EOSCD, CD), "#0")
-                Next TenRow
+                    intTenpo = CInt(txt03店舗From.Text)
+                    lngCD = CLng(dgvBody.Rows(intRow).Cells("CD").Value)
+                    dgvBody.Rows(intRow).Cells("EOSCD").Value = Format(FncEOSCD_Get(intTenpo, lngCD), "#0")
+                Next intRow
             End If
 
             dgvBody.Visible = True

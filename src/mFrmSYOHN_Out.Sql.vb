@@ -401,7 +401,7 @@ Partial Public Class mFrmSYOHN_Out
                 'ダミー1
                 If gudt項目Data(C_ダミー1).mintFlag = 1 Then
                     If Trim(txt28ダミー1From.Text) <> Nothing Then
-                        If gudtラジオボタン項目Data(1).mintFlag = 1 Then
+                        If gudtラジオボタン項目Data(C_ラジオボタン1).mintFlag = 1 Then
                             If rbn1_1.Checked = True Then
                                 ' When rbn1_1 is checked, the name must start with the text.
                                 ' Otherwise it may appear anywhere in the name. Single quotes are

@@ -5,10 +5,7 @@ Partial Public Class mFrmSYOHN_Out
 
 #End Region
 
-    Private Sub subラジオボタン定義変換処理(ByVal strData() As String, ByVal intI As Integer)
-        Dim intIndex As Integer
-
-        intIndex = intI
+    Private Sub subラジオボタン定義変換処理(ByVal strData() As String, ByVal intIndex As Integer)
         'ラジオボタンデータ項目にセット
         If (strData.Length > 1) Then
             ' Field 0 is never read; a row with more than one field must have at least 19 fields
@@ -39,9 +36,7 @@ Partial Public Class mFrmSYOHN_Out
 
     End Sub
 
-    Private Sub sub各項目定義変換処理(ByVal strData() As String, ByVal intI As Integer)
-        Dim intIndex As Integer
-        intIndex = intI
+    Private Sub sub各項目定義変換処理(ByVal strData() As String, ByVal intIndex As Integer)
         If (strData.Length > 1) Then
             ' Same rule as the radio-button rows: at least 19 fields, numeric ones convertible.
             gudt項目Data(intIndex).mstrName = strData(1)
