@@ -19,9 +19,7 @@ Partial Public Class mFrmSYOHN_Out
         With cbo08メーカー_F
             intSaveMakerLeft = .Left
             intSaveMakerSize = .Width
-            ' Widens the list to the left so it starts at the code box while its right edge stays
-            ' put. The width is old Left minus box Left plus old Width. With the box at 100 and
-            ' the list at 220, 30 wide, the list becomes 100 to 250, 150 wide.
+            ' Widens the list to the left so it starts at the code box while its right edge stays put.
             .SetBounds(txt08メーカーFrom.Left, .Top, intSaveMakerLeft - txt08メーカーFrom.Left + .Size.Width, .Height)
             ' At most ten rows show before the list scrolls.
             .MaxDropDownItems = 10
@@ -32,7 +30,6 @@ Partial Public Class mFrmSYOHN_Out
 
         With cbo08メーカー_F
             .SetBounds(intSaveMakerLeft, .Top, intSaveMakerSize, .Height)
-            ' Repaints at once so the list is drawn at its restored width.
             .Refresh()
         End With
         Me.SelectNextControl(txt08メーカーFrom, True, True, True, True)
@@ -54,12 +51,8 @@ Partial Public Class mFrmSYOHN_Out
             .Refresh()
         End With
 
-        ' CD must be non-null and numeric. "####0" drops leading zeros but keeps one digit, so 7
-        ' gives "7" and 0 gives "0".
         Me.txt08メーカーFrom.Text = Format(CLng(dr("CD")), "####0")
         Me.lbl08メーカーNmFrom.Text = dr("NM").ToString
-        ' Focus moves forward from the code box, skipping controls without a tab stop and wrapping
-        ' at the end. It lands on the control after the box in tab order, not after the list.
         Me.SelectNextControl(txt08メーカーFrom, True, True, True, True)
 
     End Sub
@@ -95,7 +88,6 @@ Partial Public Class mFrmSYOHN_Out
             .Refresh()
         End With
 
-        ' CInt here, unlike CLng on the From side, requires CD to fit in an Integer.
         Me.txt08メーカーTo.Text = Format(CInt(dr("CD")), "####0")
         Me.lbl08メーカーNmTo.Text = dr("NM").ToString
         Me.SelectNextControl(txt08メーカーTo, True, True, True, True)
@@ -147,7 +139,6 @@ Partial Public Class mFrmSYOHN_Out
             .Refresh()
         End With
 
-        ' "#####0" likewise drops leading zeros but keeps one digit.
         Me.txt07仕入From.Text = Format(CLng(dr("CD")), "#####0")
         Me.lbl07仕入NmFrom.Text = dr("NM").ToString
         Me.SelectNextControl(txt07仕入From, True, True, True, True)
@@ -185,7 +176,6 @@ Partial Public Class mFrmSYOHN_Out
             .Refresh()
         End With
 
-        ' CInt requires CD to fit in an Integer.
         Me.txt07仕入To.Text = Format(CInt(dr("CD")), "#####0")
         Me.lbl07仕入NmTo.Text = dr("NM").ToString
         Me.SelectNextControl(txt07仕入To, True, True, True, True)
@@ -270,7 +260,6 @@ Partial Public Class mFrmSYOHN_Out
             .Refresh()
         End With
 
-        ' CInt requires CD to fit in an Integer.
         Me.txt05分類To.Text = Format(CInt(dr("CD")), "####0")
         Me.lbl05分類NmTo.Text = dr("NM").ToString
         Me.SelectNextControl(txt05分類To, True, True, True, True)
@@ -356,7 +345,6 @@ Partial Public Class mFrmSYOHN_Out
             .Refresh()
         End With
 
-        ' CInt requires CD to fit in an Integer.
         Me.txt04大分類To.Text = Format(CInt(dr("CD")), "####0")
         Me.lbl04大分類NmTo.Text = dr("NM").ToString
         Me.SelectNextControl(txt04大分類To, True, True, True, True)
@@ -444,7 +432,6 @@ Partial Public Class mFrmSYOHN_Out
             .Refresh()
         End With
 
-        ' CInt requires CD to fit in an Integer.
         Me.txt03店舗To.Text = Format(CInt(dr("CD")), "####0")
         Me.lbl03店舗NmTo.Text = dr("NM").ToString
         Me.SelectNextControl(txt03店舗To, True, True, True, True)

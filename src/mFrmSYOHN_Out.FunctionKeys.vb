@@ -193,9 +193,7 @@ Partial Public Class mFrmSYOHN_Out
         With cbo09クラス_F
             intSaveClassLeft = .Left
             intSaveClassSize = .Width
-            ' Widens the list leftward to start at the text box while keeping the right edge
-            ' fixed. With the text box Left 100, combo Left 160 and Width 40, the bounds become
-            ' Left 100 and Width 100, so the right edge stays at 200.
+            ' Widens the list leftward to start at the text box while keeping the right edge fixed.
             .SetBounds(txt09クラスFrom.Left, .Top, intSaveClassLeft - txt09クラスFrom.Left + .Size.Width, .Height)
             .MaxDropDownItems = 10
         End With
@@ -227,8 +225,6 @@ Partial Public Class mFrmSYOHN_Out
             .Refresh()
         End With
 
-        ' The format "####0" shows the code without separators and keeps a single 0 for zero, for
-        ' example 12345 becomes "12345".
         txt09クラスFrom.Text = Format(CLng(dtrRow("CD")), "####0")
         lbl09クラスNmFrom.Text = dtrRow("NM").ToString()
 

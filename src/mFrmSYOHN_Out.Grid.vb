@@ -39,9 +39,6 @@ Partial Public Class mFrmSYOHN_Out
         '============================================================
         'グリッド内 全列を解除
         For L_idx = dgvBody.Columns.Count - 1 To 0 Step -1
-            ' Columns are removed from the last index down, so each RemoveAt index is still valid
-            ' after the removals before it. This lets the method run again on a grid that already
-            ' has columns.
             dgvBody.Columns.RemoveAt(L_idx)
         Next
         '============================================================
@@ -74,9 +71,6 @@ Partial Public Class mFrmSYOHN_Out
                         ' other column is NotSortable.
                         colDGVCol.SortMode = DataGridViewColumnSortMode.Automatic
                         colDGVCol.Width = 90
-                        ' Cell formats take effect only when the table column holds numbers; a
-                        ' string value is shown as stored. With "#0", 0 shows as "0" and 12 as
-                        ' "12".
                         colDGVCol.DefaultCellStyle.Format = "#0"
                         colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(1)
                         ' Alignment convention in this method: amounts and quantities are
@@ -117,8 +111,6 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "EOSCD"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.Automatic
                         colDGVCol.Width = 90
-                        ' "#" prints nothing for zero, unlike the "#0" used on SCD. 0 shows as an
-                        ' empty cell and 1234 as "1234".
                         colDGVCol.DefaultCellStyle.Format = "#"
                         ' The heading is fixed text, not an entry of gstr帳票ヘッダ項目Data, so heading
                         ' settings never rename this column.
@@ -212,10 +204,6 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "TEIKA"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
-                        ' In a .NET custom numeric format, "\\" is an escaped backslash, so one
-                        ' literal backslash is printed before the number. 1234.5 shows as
-                        ' "\1,234.50", 0 as "\0.00" and -1234.5 as "-\1,234.50". Every two-decimal
-                        ' amount column below uses the same pattern.
                         colDGVCol.DefaultCellStyle.Format = "\\#,##0.00"
                         colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(9)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
@@ -295,8 +283,6 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "MIX"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 60
-                        ' "000" pads to three digits: 7 shows as "007". A longer value is not cut,
-                        ' so 1234 shows as "1234".
                         colDGVCol.DefaultCellStyle.Format = "000"
                         colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(15)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
@@ -310,7 +296,6 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "TANABAN"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 60
-                        ' Zero-padded to eight digits: 123 shows as "00000123".
                         colDGVCol.DefaultCellStyle.Format = "00000000"
                         colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(16)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
@@ -337,7 +322,6 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "DOSUU"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 40
-                        ' Always two decimals: 5 shows as "5.00" and 12.3 as "12.30".
                         colDGVCol.DefaultCellStyle.Format = "#0.00"
                         colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(18)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
@@ -351,7 +335,6 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "YOURYOU"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 60
-                        ' Thousands separator with two decimals: 1500 shows as "1,500.00".
                         colDGVCol.DefaultCellStyle.Format = "#,##0.00"
                         colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(19)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
@@ -420,8 +403,6 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "SIIRE1"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 60
-                        ' Six-digit pad: 42 shows as "000042". A value with more than six digits
-                        ' prints in full.
                         colDGVCol.DefaultCellStyle.Format = "000000"
                         colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(24)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
@@ -447,7 +428,6 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "EOSCD1"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
-                        ' Fourteen-digit pad: 123 shows as "00000000000123".
                         colDGVCol.DefaultCellStyle.Format = "00000000000000"
                         colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(26)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
@@ -822,7 +802,6 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "GENKA"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 100
-                        ' Same backslash prefix with no decimals: 98765 shows as "\98,765".
                         colDGVCol.DefaultCellStyle.Format = "\\#,##0"
                         colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(55)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleRight 'ヘッダーの位置調整
@@ -1032,9 +1011,6 @@ Partial Public Class mFrmSYOHN_Out
                         colDGVCol.DataPropertyName = "UDATE"
                         colDGVCol.SortMode = DataGridViewColumnSortMode.NotSortable
                         colDGVCol.Width = 80
-                        ' "/" has no special meaning in a numeric format and is copied as is.
-                        ' 12345678 shows as "1234/56/78", and a short value is padded from the
-                        ' left, so 1234 shows as "0000/12/34".
                         colDGVCol.DefaultCellStyle.Format = "0000/00/00"
                         colDGVCol.HeaderText = gstr帳票ヘッダ項目Data(71)
                         colDGVCol.HeaderCell.Style.Alignment = MiddleCenter 'ヘッダーの位置調整
@@ -1115,10 +1091,8 @@ Partial Public Class mFrmSYOHN_Out
             If Not colDGVCol Is Nothing Then
                 dgvBody.Columns.Insert(L_ipos, colDGVCol)
                 colDGVCol = Nothing
-                ' L_ipos always equals the number of columns inserted so far, so each insert lands
-                ' after the previous one. The grid's order therefore follows gDBTable's column
-                ' order, not the order of the Case branches. Example: table columns NM, CD, KANA,
-                ' all enabled, give grid positions 0 = NM, 1 = CD, 2 = KANA.
+                ' L_ipos always equals the number of columns inserted so far, so the grid follows
+                ' gDBTable's column order.
                 L_ipos = L_ipos + 1
             End If
         Next

@@ -44,7 +44,6 @@ Partial Public Class mFrmSYOHN_Out
             Fkey(FＣＳＶ) = False
         End If
 
-        ' Called only after all flags are set.
         subFkey_Function()
 
     End Sub
@@ -121,8 +120,6 @@ Partial Public Class mFrmSYOHN_Out
                 mintHomeFlag = 1
                 Select Case .mintInMaster
                     Case 3  '処理区分
-                        ' Leading # add neither padding nor a length limit, so 7 gives "7" and 0
-                        ' gives "0". Only the trailing 0 forces a digit.
                         mstrCd = Format(.mlngOutCD, "####0")
                         mstrNm = gFrmMs_Get.mstrOutNM
                         Me.SelectNextControl(ActiveControl, True, True, True, True)

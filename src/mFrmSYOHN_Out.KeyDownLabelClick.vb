@@ -81,8 +81,6 @@ Partial Public Class mFrmSYOHN_Out
         If (gudt項目Data(C_商品).mintCopyFlag = 1) Then
             If (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) Then
                 If (txt10商品From.Text <> "") Then
-                    ' Product codes are converted with CLng rather than CInt, which allows values
-                    ' beyond the Integer range. The staff, customer, 客層 and ダミー items do the same.
                     If CLng(txt10商品From.Text) <> 0 Then
                         txt10商品To.Text = txt10商品From.Text
                     End If
@@ -480,8 +478,6 @@ Partial Public Class mFrmSYOHN_Out
         ' this box. After the handler runs, it shows whether the last focus loss was rejected.
         mblnERR_On = False
 
-        ' Records whichever control is active when this handler runs, for use elsewhere in the
-        ' form.
         mconCONTROL = Me.ActiveControl
 
         ' A cancel key, or an error already flagged by the control, skips all checks.
@@ -493,8 +489,7 @@ Partial Public Class mFrmSYOHN_Out
             End If
 
         If txt01日付From.Text = Nothing Then
-            ' An empty box is refilled with the start date and focus is returned to it. For
-            ' example, 12345678 formatted with "0000/00/00" gives "1234/56/78".
+            ' An empty box is refilled with the start date and focus is returned to it.
             txt01日付From.Text = Format(gintSTART_Date, "0000/00/00")
 
             Me.txt01日付From.Focus()
@@ -570,8 +565,7 @@ Partial Public Class mFrmSYOHN_Out
             End If
 
         If txt02時間From.Text = Nothing Then
-            ' The hours and minutes of gintSTART_Time (HHmmss). For example, 123456 gives "12:34"
-            ' and 93015 gives "09:30".
+            ' The hours and minutes of gintSTART_Time (HHmmss).
             txt02時間From.Text = Format(CInt(Mid(Format(gintSTART_Time, "000000"), 1, 4)), "00:00")
             Me.txt02時間From.Focus()
             mblnERR_On = True
@@ -662,8 +656,7 @@ Partial Public Class mFrmSYOHN_Out
             Exit Sub
             End If
 
-        ' Only the first five characters form the store code, so "1234567" gives 12345. Those
-        ' characters must be numeric, or CInt raises an exception.
+        ' Only the first five characters form the store code; they must be numeric.
         intTEN = CInt(Mid(txt03店舗From.Text, 1, 5))
         objFindKey(0) = intTEN
 
@@ -671,8 +664,6 @@ Partial Public Class mFrmSYOHN_Out
         ' matches.
         gintTenpo = intTEN
 
-        ' Rows.Find requires gdtbTenpo to have a single-column primary key on the store code.
-        ' Without a primary key it throws.
         dtrRow = gdtbTenpo.Rows.Find(objFindKey)
         If dtrRow Is Nothing Then
             ' An unknown code, including 0, leaves the name label blank and gstrTenpoNm unchanged.

@@ -91,8 +91,6 @@ Partial Public Class mFrmSYOHN_Out
             End If
 
 
-            ' ReDim gives indexes 0 to gintMax画面項目, and the loop fills only 1 upward, so index 0
-            ' stays False. For example, a maximum of 20 gives 21 slots with 20 enabled.
             ReDim mblnIn有効(gintMax画面項目)
 
 
@@ -354,8 +352,6 @@ Partial Public Class mFrmSYOHN_Out
             .mudtSNAME(0).mintMAIN = 999
             .mudtSNAME(0).mlngSUB = 40
             If .fncその他名_get = True Then
-                ' mdecVALUE1 is a Decimal assigned to an Integer, so VB rounds it to the nearest
-                ' even whole number. For example, 2.5 becomes 2.
                 mintSyohnTenpoLock = .mudtSNAME(0).mdecVALUE1
             End If
         End With

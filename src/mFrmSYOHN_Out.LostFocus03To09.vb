@@ -68,14 +68,8 @@ Partial Public Class mFrmSYOHN_Out
                 mblnERR_On = True
 
             Else
-                ' Only the first five characters are converted. For example, 00123 becomes the key
-                ' 123, and 1234567 becomes 12345. This branch is reached only when Text is not
-                ' Nothing.
                 Dim fkey(0) As Object
                 fkey(0) = CInt(Mid(Me.txt03店舗To.Text, 1, 5))
-                ' Rows.Find takes one key value, so gdtbTenpo must have a one-column primary key
-                ' that matches an Integer. When no row matches, Find returns Nothing and the name
-                ' label is blanked.
                 Dim dtTMP As DataRow = gdtbTenpo.Rows.Find(fkey)
                 If dtTMP Is Nothing Then
                     Me.lbl03店舗NmTo.Text = ""
@@ -152,8 +146,7 @@ LostFocus_Out:
                 mblnERR_On = True
 
             Else
-                ' Department group codes use four characters. The key must match the one-column
-                ' primary key of gdtbDbnri.
+                ' 大分類 codes use four characters and are looked up in gdtbDbnri.
                 Dim fkey(0) As Object
                 fkey(0) = CInt(Mid(Me.txt04大分類From.Text, 1, 4))
                 Dim dtTMP As DataRow = gdtbDbnri.Rows.Find(fkey)
@@ -272,7 +265,7 @@ LostFocus_Out:
                 mblnERR_On = True
 
             Else
-                ' Section codes use four characters and are looked up in gdtbBunri.
+                ' 分類 codes use four characters and are looked up in gdtbBunri.
                 Dim fkey(0) As Object
                 fkey(0) = CInt(Mid(Me.txt05分類From.Text, 1, 4))
                 Dim dtTMP As DataRow = gdtbBunri.Rows.Find(fkey)
@@ -503,8 +496,7 @@ LostFocus_Out:
                 mblnERR_On = True
 
             Else
-                ' Supplier codes use six characters. For example, 123456 becomes the key 123456 in
-                ' gdtbSiire.
+                ' Supplier codes use six characters and are looked up in gdtbSiire.
                 Dim fkey(0) As Object
                 fkey(0) = CInt(Mid(Me.txt07仕入From.Text, 1, 6))
                 Dim dtTMP As DataRow = gdtbSiire.Rows.Find(fkey)
@@ -620,8 +612,7 @@ LostFocus_Out:
                 mblnERR_On = True
 
             Else
-                ' Maker codes use up to nine characters. The largest, 999999999, still fits under
-                ' Integer's limit of 2,147,483,647, so CInt can hold it.
+                ' Maker codes use up to nine characters.
                 Dim fkey(0) As Object
                 fkey(0) = CInt(Mid(Me.txt08メーカーFrom.Text, 1, 9))
                 Dim dtTMP As DataRow = gdtbMaker.Rows.Find(fkey)
@@ -672,8 +663,6 @@ LostFocus_Out:
                 mblnERR_On = True
 
             Else
-                ' Same nine-character rule as the From box. The all-nines To code 999999999 fits
-                ' in an Integer.
                 Dim fkey(0) As Object
                 fkey(0) = CInt(Mid(Me.txt08メーカーTo.Text, 1, 9))
                 Dim dtTMP As DataRow = gdtbMaker.Rows.Find(fkey)

@@ -30,8 +30,7 @@ Partial Public Class mFrmSYOHN_Out
             '入力のかんんちぇこく
             If mblnChk_Cancel Or txt10商品From.NnsErrValue Then
             ElseIf txt10商品From.Text = Nothing Then
-                ' An empty field gets the configured initial From value. Focus stays here and
-                ' mblnERR_On marks the field so the form returns to it.
+                ' An empty field gets the configured initial From value, and focus stays here.
                 txt10商品From.Text = CStr(gudt項目Data(C_商品).mlngInitFrom)
                 txt10商品From.Focus()
                 mblnERR_On = True
@@ -49,14 +48,10 @@ Partial Public Class mFrmSYOHN_Out
                         If txt03店舗From.Text = txt03店舗To.Text Then
 
                             ' Only the first 5 characters of the store code and the first 13 of
-                            ' the product code are used. CInt and CLng raise an exception if those
-                            ' characters are not numeric.
+                            ' the product code count.
                             wkintTENPO = CInt(Mid(txt03店舗From.Text, 1, 5))
                             wklngCd = CLng(Mid(txt10商品From.Text, 1, 13))
 
-                            ' ReDim without Preserve replaces the shared array with one empty
-                            ' element, so no key from an earlier lookup remains. The keys set
-                            ' below are the only values in the entry when fnc商品_get is called.
                             ReDim gobjSyohn.mudtSYOHN(0)
 
                             With gobjSyohn
@@ -259,9 +254,6 @@ Partial Public Class mFrmSYOHN_Out
                 ' Only the first 5 characters count as the staff code.
                 kwAry(0) = CInt(Mid(txt11担当From.Text, 1, 5))
 
-                ' Rows.Find needs gdtbTanto to have a one-column primary key matching kwAry. It
-                ' raises MissingPrimaryKeyException if no key is set, and returns Nothing when no
-                ' row matches.
                 Dim drTanto As DataRow = gdtbTanto.Rows.Find(kwAry)
                 If drTanto Is Nothing Then
                     lbl11担当NmFrom.Text = ""
@@ -373,7 +365,6 @@ Partial Public Class mFrmSYOHN_Out
                 ' Only the first 13 characters count as the customer code.
                 wklngCCD = CLng(Mid(txt12顧客From.Text, 1, 13))
 
-                ' Same ReDim rule as for products: one fresh entry before the keys are set.
                 ReDim gobjKmf.mudtKMF(0)
 
                 With gobjKmf

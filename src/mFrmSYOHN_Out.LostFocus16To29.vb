@@ -310,8 +310,6 @@ EventExitSub:
                 txt23移動先店舗From.Focus()
                 mblnERR_On = True
             Else
-                ' The first five characters are converted to the key of gdtbTenpo. Rows.Find needs
-                ' a single-column primary key on that table to match the one-element ary.
                 ary(0) = CInt(Mid(txt23移動先店舗From.Text, 1, 5))
 
                 dr = gdtbTenpo.Rows.Find(ary)
@@ -398,8 +396,7 @@ EventExitSub:
             GoTo EventExitSub
         End If
         If txt24年月From.Text = Nothing Then
-            ' The default is the first six characters of gintSTART_Date, read as year and month:
-            ' 12345678 gives 123456, shown as "1234/56".
+            ' The default is the first six characters of gintSTART_Date, read as year and month.
             txt24年月From.Text = Format(CInt(Mid(gintSTART_Date, 1, 6)), "0000/00")
             txt24年月From.Focus()
             mblnERR_On = True
@@ -442,7 +439,6 @@ EventExitSub:
             GoTo EventExitSub
         End If
         If txt25伝票日付From.Text = Nothing Then
-            ' gintSTART_Date is formatted with slashes: 12345678 becomes "1234/56/78".
             txt25伝票日付From.Text = Format(gintSTART_Date, "0000/00/00")
             txt25伝票日付From.Focus()
             mblnERR_On = True
@@ -555,7 +551,7 @@ EventExitSub:
     End Sub
 
     ''' <summary>
-    ''' Dummy 1 has no default value. Losing focus here only clears the cancel flag.
+    ''' Dummy 1 has no default value; losing focus here only resets the flags.
     ''' </summary>
     Private Sub txt28ダミー1From_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt28ダミー1From.LostFocus
         mblnERR_On = False

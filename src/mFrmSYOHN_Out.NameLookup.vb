@@ -52,9 +52,7 @@ Partial Public Class mFrmSYOHN_Out
             intSaveBumonLeft = Me.cbo06部門_F.Left
             '幅
             intSaveBumonSize = Me.cbo06部門_F.Width
-            ' Widens the combo leftward to the code box's left edge while its right edge stays
-            ' put, e.g. combo Left 120 and Width 200 with box Left 40 gives Left 40 and Width 280,
-            ' right edge still 320.
+            ' Widens the combo leftward to the code box's left edge while its right edge stays put.
             .SetBounds(Me.txt06部門From.Left, _
                        .Top, intSaveBumonLeft - Me.txt06部門From.Left + .Size.Width, _
                        .Height)
@@ -76,7 +74,6 @@ Partial Public Class mFrmSYOHN_Out
             .Refresh()
         End With
 
-        ' Moves focus forward, tab stops only, into nested controls, wrapping at the end.
         SelectNextControl(Me.txt06部門From, True, True, True, True)
 
     End Sub
@@ -98,7 +95,6 @@ Partial Public Class mFrmSYOHN_Out
             .Refresh()
         End With
 
-        ' "####0" drops leading zeros but keeps one digit, e.g. 7 becomes "7" and 0 becomes "0".
         Me.txt06部門From.Text = Format(CLng(dr("CD")), "####0")
         Me.lbl06部門NmFrom.Text = dr("NM").ToString
 

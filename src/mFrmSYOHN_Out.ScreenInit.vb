@@ -112,10 +112,8 @@ Partial Public Class mFrmSYOHN_Out
         txt22委託From.Text = CType(gudt項目Data(C_委託).mlngInitFrom, String)
 
         txt23移動先店舗From.Text = CType(gudt項目Data(C_移動先店舗).mlngInitFrom, String)
-        ' The first six digits of the yyyymmdd start date give the year and month, for example
-        ' 12345678 becomes 123456 and shows as "1234/56".
+        ' The first six digits of the yyyymmdd start date give the year and month.
         txt24年月From.Text = Format(CType(Mid(gintSTART_Date, 1, 6), Integer), "0000/00")
-        ' The full eight digits are shown as a date, for example 12345678 shows as "1234/56/78".
         txt25伝票日付From.Text = Format(gintSTART_Date, "0000/00/00")
         txt26入荷日付From.Text = Format(gintSTART_Date, "0000/00/00")
         txt27発注日付From.Text = Format(gintSTART_Date, "0000/00/00")
@@ -390,8 +388,6 @@ Partial Public Class mFrmSYOHN_Out
 
             ObjCommDB = Nothing
 
-            ' The Try may already have closed the reader; calling Close again on a StreamReader is
-            ' allowed and does nothing more.
             objReader.Close()
             ' Any failure while deserializing, loading field data or applying it to the screen
             ' closes the form, because it cannot run without a valid layout.
@@ -415,9 +411,7 @@ Partial Public Class mFrmSYOHN_Out
 
 
 
-        ' Each XML property is a comma-separated list that is converted into the field data at the
-        ' given index. The order of the calls does not matter because each call writes to its own
-        ' index.
+        ' Each XML property is a comma-separated list converted into the field data at the given index.
         strData = Split(mXml画面定義.Xmlタイトル, ",")
         Call sub各項目定義変換処理(strData, C_タイトル)
 

@@ -22,9 +22,7 @@ Partial Public Class mFrmSYOHN_Out
                 ' records that From and To came from two separate boxes.
                 gPara基本(C_日付).blnWhereFlag = True
                 ' Slashes are stripped so the date can be held as a number, e.g. "2009/07/09"
-                ' becomes "20090709". With Option Strict Off the string is assigned with no
-                ' explicit cast, so any conversion happens at run time. Empty or non-digit text
-                ' therefore fails while the program runs, not when it compiles.
+                ' becomes "20090709".
                 gPara基本(C_日付).lngFrom = Replace((txt01日付From.Text),"/","")
                 ' From and To are stored as typed. Nothing here checks that From is not later than
                 ' To.
@@ -45,9 +43,7 @@ Partial Public Class mFrmSYOHN_Out
             '	2009/7/9(木) 追加 ブロック更新修正 START
             If gudt項目Data(C_時間).mintToTxtFlag = 1 Then
                 gPara基本(C_時間).blnWhereFlag = True
-                ' Colons are stripped, e.g. "12:34:56" becomes "123456". If the field is numeric,
-                ' a leading zero is lost: "09:05:00" becomes 90500. Such a value orders correctly
-                ' only as a number, not as six-character text.
+                ' Colons are stripped, e.g. "12:34:56" becomes 123456 and "09:05:00" becomes 90500.
                 gPara基本(C_時間).lngFrom = Replace((txt02時間From.Text),":","")
                 gPara基本(C_時間).lngTo = Replace((txt02時間To.Text),":","")
             Else
@@ -162,9 +158,6 @@ Partial Public Class mFrmSYOHN_Out
         If gudt項目Data(C_商品).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
             If gudt項目Data(C_商品).mintToTxtFlag = 1 Then
-                ' C_商品 and the other named constants index the same arrays as the numeric literals
-                ' in this method. A new item needs a slot distinct from every index used here, or
-                ' one block overwrites another's criteria.
                 gPara基本(C_商品).blnWhereFlag = True
                 gPara基本(C_商品).lngFrom = (txt10商品From.Text)
                 gPara基本(C_商品).lngTo = (txt10商品To.Text)
@@ -179,8 +172,6 @@ Partial Public Class mFrmSYOHN_Out
         If gudt項目Data(C_担当).mintFlag = 1 Then
             '	2009/7/9(木) 追加 ブロック更新修正 START
             If gudt項目Data(C_担当).mintToTxtFlag = 1 Then
-                ' The array index, not the number in the heading comment above, ties this block to
-                ' its criteria slot.
                 gPara基本(C_担当).blnWhereFlag = True
                 gPara基本(C_担当).lngFrom = (txt11担当From.Text)
                 gPara基本(C_担当).lngTo = (txt11担当To.Text)

@@ -367,8 +367,6 @@ Partial Public Class mFrmSYOHN_Out
                         If gobjCommDB.FncGET_MSG(47, 0) = True Then
                             Dim msg5 As String = gobjCommDB.mstrMsg_1
 
-                            ' The count is zero-padded to at least seven digits, e.g. 1234 rows
-                            ' show as "0001234"; larger counts print in full.
                             Dim msg As String = msg1 + vbCrLf + msg3 +
                             Format(gDBTable.Rows.Count, "0000000") +
                             msg4 + vbCrLf + msg2 + vbCrLf + msg5

@@ -445,8 +445,7 @@ Partial Public Class mFrmSYOHN_Out
     End Sub
 
     Private Sub txt03店舗From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt03店舗From.KeyDown
-        ' A store start of 0 is not copied, so the end field keeps its value. AndAlso stops before
-        ' CInt when an earlier test fails, so an empty start is not converted.
+        ' A store start of 0 is not copied, so the end field keeps its value.
         If gudt項目Data(C_店舗).mintCopyFlag = 1 AndAlso (e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab) AndAlso txt03店舗From.Text <> "" AndAlso CInt(txt03店舗From.Text) <> 0 Then
             txt03店舗To.Text = txt03店舗From.Text
         End If
