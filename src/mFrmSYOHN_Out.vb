@@ -86,7 +86,6 @@ Partial Public Class mFrmSYOHN_Out
     Private mTxtBox As WelvolorTextBox.WelvolorTextBox
 
     '商品マスターの中止判定用
-    Private mblOutFlag As Boolean
     Private mintSearchMode As Integer
     Private mstrSearch1 As String
     Private mstrSearch2 As String

@@ -44,17 +44,17 @@ Namespace ActiveReports
         ''' <summary>Lays the rows of DataSource out on pages into Document.Pages.</summary>
         Public Sub Run()
             Dim rows As List(Of DataRow) = GetRows()
-            Dim ph As Section = FindSection(SectionType.PageHeader)
-            Dim dt As Section = FindSection(SectionType.Detail)
-            Dim pf As Section = FindSection(SectionType.PageFooter)
-            Dim hH As Single = If(ph Is Nothing, 0, ph.Height)
-            Dim fH As Single = If(pf Is Nothing, 0, pf.Height)
-            Dim dH As Single = If(dt Is Nothing, 0, dt.Height)
+            Dim pageHeader As Section = FindSection(SectionType.PageHeader)
+            Dim detail As Section = FindSection(SectionType.Detail)
+            Dim pageFooter As Section = FindSection(SectionType.PageFooter)
+            Dim headerHeight As Single = If(pageHeader Is Nothing, 0, pageHeader.Height)
+            Dim footerHeight As Single = If(pageFooter Is Nothing, 0, pageFooter.Height)
+            Dim detailHeight As Single = If(detail Is Nothing, 0, detail.Height)
 
             ' Rows a page: what fits between the header and the footer (at least one).
             Dim perPage As Integer = Math.Max(rows.Count, 1)
-            If dH > 0 Then
-                perPage = Math.Max(1, CInt(Math.Floor((PageHeight - MarginTop - MarginBottom - hH - fH) / dH + 0.0001)))
+            If detailHeight > 0 Then
+                perPage = Math.Max(1, CInt(Math.Floor((PageHeight - MarginTop - MarginBottom - headerHeight - footerHeight) / detailHeight + 0.0001)))
             End If
             _PageCount = Math.Max(1, CInt(Math.Ceiling(rows.Count / perPage)))
 
@@ -63,18 +63,18 @@ Namespace ActiveReports
                 _PageNumber = p
                 Dim page As New ReportPage(PageWidth, PageHeight)
                 Dim y As Single = MarginTop
-                If ph IsNot Nothing Then
-                    ph.Draw(page, MarginLeft, y, Nothing)
-                    y += hH
+                If pageHeader IsNot Nothing Then
+                    pageHeader.Draw(page, MarginLeft, y, Nothing)
+                    y += headerHeight
                 End If
-                If dt IsNot Nothing Then
+                If detail IsNot Nothing Then
                     For i As Integer = (p - 1) * perPage To Math.Min(p * perPage, rows.Count) - 1
-                        dt.Draw(page, MarginLeft, y, rows(i))
-                        y += dH
+                        detail.Draw(page, MarginLeft, y, rows(i))
+                        y += detailHeight
                     Next
                 End If
-                If pf IsNot Nothing Then
-                    pf.Draw(page, MarginLeft, PageHeight - MarginBottom - fH, Nothing)
+                If pageFooter IsNot Nothing Then
+                    pageFooter.Draw(page, MarginLeft, PageHeight - MarginBottom - footerHeight, Nothing)
                 End If
                 Document.Pages.Add(page)
             Next
@@ -121,7 +121,7 @@ Namespace ActiveReports
             Next
             RaiseEvent Format(Me, EventArgs.Empty)
             For Each c As ReportControl In Controls
-                If c.Visible Then c.Draw(page, left, top)
+                c.Draw(page, left, top)
             Next
         End Sub
     End Class
@@ -131,7 +131,6 @@ Namespace ActiveReports
         Public Property Name As String
         Public Property Location As PointF
         Public Property Size As SizeF
-        Public Property Visible As Boolean = True
         Friend MustOverride Sub Draw(ByVal page As ReportPage, ByVal left As Single, ByVal top As Single)
     End Class
 
@@ -177,7 +176,7 @@ Namespace ActiveReports
         Inherits ReportControl
 
         ''' <summary>Pen width in mm.</summary>
-        Public Property LineWidth As Single = 0.2!
+        Private Const LineWidth As Single = 0.2!
 
         Friend Overrides Sub Draw(ByVal page As ReportPage, ByVal left As Single, ByVal top As Single)
             page.Items.Add(New PageLine(left + Location.X, top + Location.Y,

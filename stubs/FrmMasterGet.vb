@@ -113,9 +113,6 @@ Namespace FrmMASTER_GET
         End Sub
 
         ''' <summary>
-        ''' 表示のたびに条件から一覧を作り直す（ShowDialog ごと。Shown は最初の１回しか来ない）。
-        ''' </summary>
-        ''' <summary>
         ''' 閉じたら呼出し元の入力項目にフォーカスを戻す（Windows がモーダル画面を閉じたときと同じ。
         ''' 呼出し元はその項目の LostFocus で選ばれたコードを受け取る）。
         ''' </summary>
@@ -127,6 +124,9 @@ Namespace FrmMASTER_GET
             If ctl入力 IsNot Nothing Then ctl入力.Focus()
         End Function
 
+        ''' <summary>
+        ''' 表示のたびに条件から一覧を作り直す（ShowDialog ごと。Shown は最初の１回しか来ない）。
+        ''' </summary>
         Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
 
             If Visible Then
@@ -169,11 +169,10 @@ Namespace FrmMASTER_GET
             If strTable IsNot Nothing Then
                 Dim strSQL As String
                 If strTable = "SYOHN" Then
-                    strSQL = "SELECT CD, MIN(NM) AS NM FROM SYOHN WHERE KAISYA = @KAISYA AND DELDATE = 0"
+                    strSQL = "SELECT CD, MIN(NM) AS NM FROM SYOHN WHERE KAISYA = @KAISYA AND DELDATE = 0 GROUP BY CD"
                 Else
                     strSQL = "SELECT CD, NM FROM " & strTable & " WHERE KAISYA = @KAISYA"
                 End If
-                If strTable = "SYOHN" Then strSQL &= " GROUP BY CD"
                 strSQL &= " ORDER BY CD"
 
                 Try

@@ -4,7 +4,6 @@ Public Class SettingsLookupTests
     ''' <summary>F17 でパスワード（Nothing はキャンセル）を答え、設定画面が開けば F1 で閉じる</summary>
     Private Shared Function OpenSettings(ByVal strPassWord As String, ByRef blnEnabled As Boolean, ByRef blnClosed As Boolean) As DialogWatcher
         Dim w As New DialogWatcher
-        Dim enabled As Boolean
         w.OnForm = Function(f As Form)
                        If TypeOf f Is cls共通処理.FrmPassWord Then
                            f.Controls.OfType(Of TextBox).First.Text = strPassWord
@@ -16,11 +15,12 @@ Public Class SettingsLookupTests
         Dim frm = StartForm()
         Ui.PressKey(frm, 17)
         '設定画面はモードレス：閉じるまで待つ
+        blnEnabled = False
         blnClosed = False
         For i = 1 To 50
             Dim frm設定 = Application.OpenForms.OfType(Of FrmSYOHN_Out_設定).FirstOrDefault
             If frm設定 Is Nothing Then blnClosed = True : Exit For
-            If frm設定.Enabled Then enabled = True : Ui.PressKey(frm設定, 1)
+            If frm設定.Enabled Then blnEnabled = True : Ui.PressKey(frm設定, 1)
             Ui.Pump(100)
         Next
         For Each frm設定 In Application.OpenForms.OfType(Of FrmSYOHN_Out_設定).ToList
@@ -29,7 +29,6 @@ Public Class SettingsLookupTests
         Next
         frm.Close()
         w.Dispose()
-        blnEnabled = enabled
         Return w
     End Function
 
